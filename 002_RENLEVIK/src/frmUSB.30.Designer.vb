@@ -1,0 +1,69 @@
+Namespace RENLEVIK
+Partial Class frmUSB
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TabPage8 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage9 As System.Windows.Forms.TabPage
+    Friend WithEvents Boxes As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage13 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage10 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage11 As System.Windows.Forms.TabPage
+    Friend WithEvents Button13 As System.Windows.Forms.Button
+    Friend WithEvents LVDTS As System.Windows.Forms.TabPage
+    Friend WithEvents LV_help As System.Windows.Forms.Button
+    Friend WithEvents LV_FedOption_Dual As System.Windows.Forms.RadioButton
+    Friend WithEvents LV_FedOption_Single As System.Windows.Forms.RadioButton
+    Friend WithEvents Label363 As System.Windows.Forms.Label
+    Friend WithEvents Label364 As System.Windows.Forms.Label
+    Friend WithEvents LV_Total_Winds As System.Windows.Forms.TextBox
+    Friend WithEvents Label365 As System.Windows.Forms.Label
+    Friend WithEvents LV_Total_Coil_Width As System.Windows.Forms.TextBox
+    Friend WithEvents LV_Load_Table As System.Windows.Forms.Button
+    Friend WithEvents LV_Save_Table As System.Windows.Forms.Button
+    Friend WithEvents LV_CopyCommands As System.Windows.Forms.Button
+    Friend WithEvents LV_LVDT_Tab_Control As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage12 As System.Windows.Forms.TabPage
+    Friend WithEvents LV_LVDT_Table As System.Windows.Forms.DataGridView
+    Friend WithEvents TabPage14 As System.Windows.Forms.TabPage
+    Friend WithEvents LV_LVDT_RTB As System.Windows.Forms.RichTextBox
+    Friend WithEvents LV_RampOption As System.Windows.Forms.CheckBox
+    Friend WithEvents Label366 As System.Windows.Forms.Label
+    Friend WithEvents Label367 As System.Windows.Forms.Label
+    Friend WithEvents Label368 As System.Windows.Forms.Label
+    Friend WithEvents LV_FedOption_Label As System.Windows.Forms.Label
+    Friend WithEvents Label369 As System.Windows.Forms.Label
+    Friend WithEvents Label370 As System.Windows.Forms.Label
+    Friend WithEvents Label371 As System.Windows.Forms.Label
+    Friend WithEvents Label372 As System.Windows.Forms.Label
+    Friend WithEvents Label373 As System.Windows.Forms.Label
+    Friend WithEvents Label374 As System.Windows.Forms.Label
+    Friend WithEvents Label375 As System.Windows.Forms.Label
+    Friend WithEvents LV_RampStartSpeed As System.Windows.Forms.TextBox
+    Friend WithEvents LV_RampWinds As System.Windows.Forms.TextBox
+    Friend WithEvents LV_RampStep As System.Windows.Forms.TextBox
+    Friend WithEvents LV_CalcWireSize As System.Windows.Forms.TextBox
+    Friend WithEvents LV_FedRes As System.Windows.Forms.TextBox
+    Friend WithEvents LV_WireSize As System.Windows.Forms.TextBox
+    Friend WithEvents LV_PrimarySpeed As System.Windows.Forms.TextBox
+    Friend WithEvents Label376 As System.Windows.Forms.Label
+    Friend WithEvents LV_Layer_Gen As System.Windows.Forms.TextBox
+    Friend WithEvents Label377 As System.Windows.Forms.Label
+    Friend WithEvents Label378 As System.Windows.Forms.Label
+    Friend WithEvents LV_Seg_Width As System.Windows.Forms.TextBox
+    Friend WithEvents LV_Segment_Gen As System.Windows.Forms.TextBox
+    Friend WithEvents LV_CreateCommands As System.Windows.Forms.Button
+    Friend WithEvents LV_Gen_Table As System.Windows.Forms.Button
+    Friend WithEvents LV_reloadsample As System.Windows.Forms.Button
+    Friend WithEvents Label161 As System.Windows.Forms.Label
+    Friend WithEvents PictureBox21 As System.Windows.Forms.PictureBox
+    Friend WithEvents MessageLabel As System.Windows.Forms.Label
+    Friend WithEvents TurnOutput4OFF As System.Windows.Forms.CheckBox
+    Friend WithEvents TurnOutput4On As System.Windows.Forms.CheckBox
+    Friend WithEvents LinkLabel4 As System.Windows.Forms.LinkLabel
+    Friend WithEvents Label354 As System.Windows.Forms.Label
+    Friend WithEvents LinkLabel5 As System.Windows.Forms.LinkLabel
+    Friend WithEvents Label355 As System.Windows.Forms.Label
+    Friend WithEvents checkswitchon4 As System.Windows.Forms.CheckBox
+    Friend WithEvents ABcheckswitchon4 As System.Windows.Forms.CheckBox
+End Class
+End Namespace
