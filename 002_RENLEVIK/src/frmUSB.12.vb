@@ -77,6 +77,66 @@ Partial Public Class frmUSB
             End If
         End If
     End Sub
+    ''' <summary>
+    ''' Loads the pickup selected in ComboBox3 from its own key under Guitar Pickups. This only runs
+    ''' when pickup is 2 and regcount2 is above 0.
+    ''' </summary>
+    Private Sub drop2()
+        If pickup = 2 Then
+            If regcount2 > 0 Then
+                Dim pickupkey As String = "HKEY_CURRENT_USER\Software\CyvaLor\CNC Coil Winder Arm\Guitar Pickups\" & ComboBox3.SelectedItem
+                Dim staffsearch As String
+                staffsearch = My.Computer.Registry.GetValue(pickupkey, "notes", Nothing)
+                notes.Text = staffsearch
+                staffsearch = My.Computer.Registry.GetValue(pickupkey, "ACWireSize", Nothing)
+                Bwire.Text = staffsearch
+                staffsearch = My.Computer.Registry.GetValue(pickupkey, "Winds", Nothing)
+                GBTotalWinds.Text = staffsearch
+                staffsearch = My.Computer.Registry.GetValue(pickupkey, "Bobbinheight", Nothing)
+                GBBobbinHeight.Text = staffsearch
+                staffsearch = My.Computer.Registry.GetValue(pickupkey, "BobbinWidth", Nothing)
+                Pickupwidth1.Text = staffsearch
+                staffsearch = My.Computer.Registry.GetValue(pickupkey, "BobbinLength", Nothing)
+                Blength.Text = staffsearch
+                staffsearch = My.Computer.Registry.GetValue(pickupkey, "resistance", Nothing)
+                Resistance.Text = staffsearch
+                staffsearch = My.Computer.Registry.GetValue(pickupkey, "ramppause", Nothing)
+                ramppause.Text = staffsearch
+                staffsearch = My.Computer.Registry.GetValue(pickupkey, "steps", Nothing)
+                increments.Text = staffsearch
+                staffsearch = My.Computer.Registry.GetValue(pickupkey, "BobbinDirection", Nothing)
+                If staffsearch = 0 Then
+                    DIRCCW.Checked = True
+                Else
+                    DIRCW.Checked = True
+                End If
+                If AxisTHREE.Checked = True Then
+                    staffsearch = My.Computer.Registry.GetValue(pickupkey, "CheckMoveWireGuide", Nothing)
+                    CheckMoveWireGuide.Checked = (staffsearch <> 0)
+                End If
+                staffsearch = My.Computer.Registry.GetValue(pickupkey, "WireDirection", Nothing)
+                If staffsearch = 1 Then
+                    WireRight.Checked = True
+                Else
+                    RadioButton5.Checked = True
+                End If
+                staffsearch = My.Computer.Registry.GetValue(pickupkey, "Speed", Nothing)
+                SpeedGB.Text = staffsearch
+                staffsearch = My.Computer.Registry.GetValue(pickupkey, "RampEachLayer", Nothing)
+                rampeachlayer.Checked = (staffsearch = 1)
+                staffsearch = My.Computer.Registry.GetValue(pickupkey, "PauseEachLayer", Nothing)
+                pauseatendofeachlayer.Checked = (staffsearch = 1)
+                staffsearch = My.Computer.Registry.GetValue(pickupkey, "HomeOffset", Nothing)
+                OffsetMM.Text = staffsearch
+                staffsearch = My.Computer.Registry.GetValue(pickupkey, "AxisThreeOFFSET", Nothing)
+                AxisThreeOFFSET.Text = staffsearch
+                ptype.Text = ComboBox3.SelectedItem
+
+                ' The pickup just loaded is recorded under LastSelected in the Guitar Pickups key.
+                My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\CyvaLor\CNC Coil Winder Arm\Guitar Pickups", "LastSelected", ComboBox3.SelectedItem)
+            End If
+        End If
+    End Sub
     Private Sub goright()
         ' ReverseFeeder swaps the meaning of bit0, so the same button moves the feeder the other
         ' way.

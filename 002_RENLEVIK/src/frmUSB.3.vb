@@ -73,7 +73,13 @@ Partial Public Class frmUSB
             Dim Pitch = Math.Round(Val(LV_WireSize.Text) / result2) * result2
             LV_CalcWireSize.Text = Pitch.ToString
 
-            If LV_LVDT_Table.GetCellCount(DataGridViewElementStates.Visible) < 1 Then
+            ' Visible rows times visible columns is the number of visible cells. Mono leaves Visible
+            ' out of a cell's State, so GetCellCount(Visible) would always give 0 there.
+            Dim visiblecolumns = 0
+            For Each column As DataGridViewColumn In LV_LVDT_Table.Columns
+                If column.Visible Then visiblecolumns += 1
+            Next
+            If LV_LVDT_Table.Rows.GetRowCount(DataGridViewElementStates.Visible) * visiblecolumns < 1 Then
                 LV_error = True
                 LV_Error_list.Add("Table is empty.")
                 ' LV_error is already True, so this skips the path checks and the pitch check and

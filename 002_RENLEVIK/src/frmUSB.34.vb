@@ -292,6 +292,28 @@ quitfor:
             Application.DoEvents()
         Next
     End Sub
+    ''' <summary>
+    ''' Asks the controller to restart its script memory from sector resetFshmem: the reset flag in
+    ''' byte 59 with the sector in bytes 40-43, where the flash read puts its sector.
+    ''' </summary>
+    Private Sub dothereset()
+        replytype = 1
+        buffermode = 0
+        bit4value = "0"
+        bit5value = "0"
+        bit6value = "0"
+        bit7value = "0"
+        calcit()
+        LongToBytes(Val(resetFshmem))
+        BufferOut(39) = 0
+        BufferOut(40) = btByte(0)
+        BufferOut(41) = btByte(1)
+        BufferOut(42) = btByte(2)
+        BufferOut(43) = btByte(3)
+        BufferOut(59) = 1
+        hidWriteEx(VendorID, ProductID, BufferOut(0))
+        BufferOut(59) = 0
+    End Sub
     Private Sub YTresult_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles YTresult.TextChanged
 
     End Sub

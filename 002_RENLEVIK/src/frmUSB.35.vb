@@ -701,6 +701,80 @@ Partial Public Class frmUSB
 
     End Sub
 
+    ''' <summary>
+    ''' Moves the wire guide back by the travel of the current tab (80 while homing), waits for
+    ''' the guide-done reply, and puts back the travel boxes.
+    ''' </summary>
+    Private Sub moveguideback()
+        Dim COUNTERCHECK = AxisThreeTRAVEL.Text
+        Dim ADCOUNTERCHECK = ADAxisThreeTRAVEL.Text
+        If homeoption = 1 Then
+            ADAxisThreeTRAVEL.Text = 80
+            AxisThreeTRAVEL.Text = 80
+        End If
+        movetheguide(0)
+        AxisThreeTRAVEL.Text = COUNTERCHECK
+        ADAxisThreeTRAVEL.Text = ADCOUNTERCHECK
+    End Sub
+
+    ''' <summary>
+    ''' Mirror of moveguideback with direction byte 6 = 1; byte 9 is left as it is.
+    ''' </summary>
+    Private Sub moveguideforward()
+        movetheguide(1)
+    End Sub
+
+    ''' <summary>
+    ''' The guide move packet: bytes 2-5 steps, 6 direction, 7-8 step delay, 9 homing (back only),
+    ''' 34 = 1 for this one write. The bytes it uses are saved and written back at the end.
+    ''' </summary>
+    Private Sub movetheguide(ByVal forward As Byte)
+        Dim value
+        If whattab = 2 Then
+            value = Val(ADAxisThreeTRAVEL.Text) / Val(WireMotorResolution.Text)
+        Else
+            value = Val(AxisThreeTRAVEL.Text) / Val(WireMotorResolution.Text)
+        End If
+        Dim saved(7) As Byte
+        Array.Copy(BufferOut, 2, saved, 0, 8)
+        LongToBytes(Math.Round(value))
+        BufferOut(2) = btByte(0)
+        BufferOut(3) = btByte(1)
+        BufferOut(4) = btByte(2)
+        BufferOut(5) = btByte(3)
+        BufferOut(6) = forward
+        ' Speed per minute / 60 gives speed per second; 1000 / that / 2 is the delay, low byte
+        ' then high byte. For example, 600 gives 50, 0.
+        Dim stepDelay = 1000 / (Val(WIREGUIDEspeed.Text) / 60.0) / 2
+        BufferOut(7) = CByte(Int(stepDelay) Mod 256)
+        BufferOut(8) = CByte(Int(stepDelay) \ 256)
+        If forward = 0 Then BufferOut(9) = homeoption
+        BufferOut(0) = 0
+        BufferOut(34) = 1
+        ok3jog = 0
+        HIDDLLInterface.hidWriteEx(VendorID, ProductID, BufferOut(0))
+        BufferOut(34) = 0
+        Dim stopped As Boolean = False
+        Do Until ok3jog = 1
+            Application.DoEvents()
+            If stopit = 1 Then
+                stopped = True
+                Exit Do
+            End If
+        Loop
+        ' The position moves only for a completed, non-homing move with its counter box ticked; a
+        ' forward move inside a script (G5inscript) leaves it alone.
+        If Not stopped And homeoption = 0 And (forward = 0 Or G5inscript = 0) Then
+            Dim sign = If(forward = 1, 1, -1)
+            If whattab = 2 Then
+                If CheckBox4.Checked Then ADGpos.Text = Format(Val(ADGpos.Text) + sign * Val(ADAxisThreeTRAVEL.Text), "00.0000")
+            ElseIf CheckBox3.Checked Then
+                GPOS.Text = Format(Val(GPOS.Text) + sign * Val(AxisThreeTRAVEL.Text), "00.0000")
+            End If
+        End If
+        Array.Copy(saved, 0, BufferOut, 2, If(forward = 0, 8, 7))
+    End Sub
+
     Private Sub AxisThreeOFFSET_click(sender As Object, e As EventArgs) Handles AxisThreeOFFSET.Click
         ' The field stays editable only while editinginrpogress is 1. Something outside this
         ' method clears that flag to end the edit.

@@ -27,7 +27,53 @@ Partial Public Class CommandExecutor
     Private WithEvents _process As Process
 
     Private disposedValue As Boolean = False ' To detect redundant calls
+
+    Public Delegate Sub OutputReadEventHandler(ByVal output As String)
+
+    ' Starts the command with its output redirected and returns at once; each line arrives
+    ' through OutputRead on a worker thread.
+    Public Sub Execute(ByVal command As String, ByVal arguments As String)
+        _process = New Process()
+        _process.StartInfo = New ProcessStartInfo(command, arguments)
+        _process.StartInfo.UseShellExecute = False
+        _process.StartInfo.RedirectStandardOutput = True
+        _process.StartInfo.RedirectStandardError = True
+        _process.StartInfo.CreateNoWindow = True
+        _process.EnableRaisingEvents = True
+        Try
+            _process.Start()
+        Catch ex As Exception
+            RaiseEvent OutputRead("Error: " & ex.Message)
+            Exit Sub
+        End Try
+        _process.BeginOutputReadLine()
+        _process.BeginErrorReadLine()
+    End Sub
+
+    Private Sub _process_DataReceived(ByVal sender As Object, ByVal e As DataReceivedEventArgs) Handles _process.OutputDataReceived, _process.ErrorDataReceived
+        If e.Data IsNot Nothing Then RaiseEvent OutputRead(e.Data)
+    End Sub
+
+    Protected Overridable Sub Dispose(ByVal disposing As Boolean)
+        If Not disposedValue Then
+            If disposing AndAlso _process IsNot Nothing Then
+                Try
+                    If Not _process.HasExited Then _process.Kill()
+                Catch ex As InvalidOperationException
+                End Try
+                _process.Dispose()
+            End If
+        End If
+        disposedValue = True
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Dispose(True)
+        GC.SuppressFinalize(Me)
+    End Sub
 End Class
+
+    Delegate Sub processCommandOutputDelegate(ByVal output As String)
 #End Region
 
     Private Sub LayerWGb_click(sender As Object, e As System.EventArgs) Handles LayerWGb.Click

@@ -174,6 +174,14 @@ Partial Public Class frmUSB
             Application.DoEvents()
         Loop
     End Sub
+    ''' <summary>
+    ''' Waits msdelay milliseconds by the clock without pumping messages.
+    ''' </summary>
+    Public Sub Ndelay(ByVal msdelay As Long)
+        Dim started As Stopwatch = Stopwatch.StartNew()
+        Do While started.ElapsedMilliseconds <= msdelay
+        Loop
+    End Sub
     Private Sub Fillplots_CheckedChanged(sender As Object, e As EventArgs)
 
 

@@ -100,6 +100,48 @@ Partial Public Class frmUSB
     Dim LV_DualFeeder As Boolean = False
 
     Dim LVDTCalc = New LVDTCalcualtions()
+    Dim Commands As New List(Of String)
+    Dim myPort As String()
+    Dim temptextin = ""
+    Dim Ahometrig = 0
+    Dim Apausetrig = 0
+    Dim Astarttrig = 0
+    Dim Astoptrig = 0
+    Dim DCcount = 0
+    Dim MainFramCount = 0
+    Dim MainFramSector = 0
+    Dim ScriptRPMtarget = 0
+    Dim TPLScriptcountit = 0
+    Dim adtravel = 0
+    Dim bufferdegree = 0
+    Dim bufferfinish = 0
+    Dim controlbits = 0
+    Dim counterGB = 0
+    Dim counterwind = 0
+    Dim countflasher = 0
+    Dim diags = 0
+    Dim direction = 0
+    Dim donotupdateondegree = 0
+    Dim helpopen = 0
+    Dim layerpausecheck = 0
+    Dim machinecheck = 0
+    Dim machinetype = 0
+    Public mannotice = 0
+    Dim motorconfigval = 0
+    Dim motorenables = 0
+    Dim onlycommanddone = 0
+    Dim passit = 0
+    Dim pausetype = 0
+    Dim puaseforthis = 0
+    Dim regcount5 = 0
+    Dim resetFshmem = 0
+    Dim setkeypress = 0
+    Dim steptype = 0
+    Dim stepup1 = 0
+    Dim temppospause = 0
+    Dim tempwindpause = 0
+    Dim tempyspeed = 0
+    Dim timmerout = 0
 #End Region
 
     Public Sub New()

@@ -1,0 +1,345 @@
+// Stand-in for the USB HID winding controller and the Windows HID DLL that the program talked to
+// it through; neither can be had here. It answers each 65-byte packet the way the controller does
+// as the program reads the replies (../../../shared/notes/device.md sections 1, 2 and 2d, checked
+// against frmUSB.6.vb OnRead and the loops that wait on it). Replies are never given inside
+// hidWriteEx: they are queued with a due time and a WinForms Timer hands them over on the UI thread
+// by calling the form's Public OnPlugged / OnUnplugged / OnChanged / OnRead, as the DLL's window
+// messages did.
+using System;
+using System.Collections.Generic;
+using System.Diagnostics;
+using System.Reflection;
+using System.Runtime.ExceptionServices;
+using System.Windows.Forms;
+
+namespace RENLEVIK
+{
+    [Microsoft.VisualBasic.CompilerServices.StandardModule]
+    public sealed class HIDDLLInterface
+    {
+        const int VID = 6017, Handle = 1;
+        static readonly int[] PIDs = { 2186, 2202, 2314 };
+        // Label77 shows characters 1-51; the version gate reads characters 49-51.
+        static readonly string Firmware = "WINDING CONTROLLER STAND-IN, FIRMWARE VERSION".PadRight(48) + "3.0";
+
+        class Ev { public long Due; public string Name; public byte[] Data; }
+
+        // A move (one packet) or a buffered run (the stored lines), replied to as it goes.
+        class Job
+        {
+            public List<byte[]> Segs = new List<byte[]>();
+            public bool Buffered;
+            public int Seg, Yc;          // current segment; YC replies sent in it
+            public long Start, Done;     // clock when it last (re)started; ms run before that
+            public long CumX, CumY;      // buffered run: pulses of the finished lines
+        }
+
+        static Form form;
+        static int devPid = 2186;
+        static bool plugged, notify = true, paused;
+        static Timer timer;
+        static readonly Stopwatch clock = Stopwatch.StartNew();
+        static readonly List<Ev> queue = new List<Ev>();
+        static readonly List<byte[]> lines = new List<byte[]>();
+        static byte[] current;
+        static Job job;
+        static long lastX, lastY;
+        static int lastLine, lastDir;
+
+        /// <summary>For tests: every packet the device received, 65 bytes each, index 0 the report ID.</summary>
+        public static List<byte[]> Received { get; } = new List<byte[]>();
+
+        public static bool ConnectToHID(ref Form targetForm)
+        {
+            DisconnectFromHID();
+            form = targetForm;
+            var f = form.GetType().GetField("ProductID", BindingFlags.Instance | BindingFlags.Public | BindingFlags.NonPublic);
+            devPid = f != null ? Convert.ToInt32(f.GetValue(form)) : 2186;
+            plugged = true;
+            notify = true;
+            timer = new Timer { Interval = 20 };
+            timer.Tick += Tick;
+            Queue(0, "OnPlugged", null);
+            Queue(0, "OnChanged", null);
+            timer.Start();
+            return true;
+        }
+
+        public static bool DisconnectFromHID()
+        {
+            if (timer != null) { timer.Stop(); timer.Dispose(); timer = null; }
+            queue.Clear();
+            job = null;
+            paused = false;
+            plugged = false;
+            form = null;
+            return true;
+        }
+
+        /// <summary>For tests: the lead is pulled out; the form hears OnUnplugged(handle).</summary>
+        public static void Unplug()
+        {
+            plugged = false;
+            job = null;
+            paused = false;
+            queue.Clear();
+            Queue(0, "OnUnplugged", null);
+        }
+
+        public static int hidGetVendorID(int h) { return h == Handle ? VID : 0; }
+        public static int hidGetProductID(int h) { return h == Handle ? devPid : 0; }
+        public static int hidGetHandle(int vid, int pid) { return plugged && vid == VID && pid == devPid ? Handle : 0; }
+        public static void hidSetReadNotify(int h, bool value) { if (h == Handle) notify = value; }
+
+        public static unsafe bool hidRead(int pHandle, ref byte pData)
+        {
+            if (current == null) return false;
+            fixed (byte* b = &pData) for (int i = 0; i < 65; i++) b[i] = current[i];
+            current = null;
+            return true;
+        }
+
+        public static unsafe bool hidWriteEx(int vendorID, int productID, ref byte pData)
+        {
+            if (!plugged || vendorID != VID || Array.IndexOf(PIDs, productID) < 0) return false;
+            var p = new byte[65];
+            fixed (byte* b = &pData) for (int i = 0; i < 65; i++) p[i] = b[i];
+            Received.Add(p);
+            Answer(p);
+            return true;
+        }
+
+        // First matching rule wins. Many packets carry bytes left over from earlier ones, so the
+        // order matters; see device.md 2d.
+        static void Answer(byte[] p)
+        {
+            int b1 = p[1];
+            long now = clock.ElapsedMilliseconds;
+            if ((b1 & 0xFC) == 0xFC)                       // info request: firmware text
+            {
+                var r = new byte[65];
+                for (int i = 0; i < 51; i++) r[i + 1] = (byte)Firmware[i];
+                Send(r, 30);
+            }
+            else if ((b1 & 0x80) != 0) { job = null; paused = false; }   // stop: no reply
+            else if (p[63] == 1) { var r = Reply("DS"); r[3] = (byte)'0'; Send(r, 20); }   // hood shut
+            else if (p[34] == 1)                           // guide move
+            {
+                var r = Reply("GD");
+                Array.Copy(p, 2, r, 3, 4);
+                Send(r, 50);
+                if (p[9] == 1 && p[6] == 0) Send((byte[])r.Clone(), 150);   // homeguide waits twice
+            }
+            else if (b1 == 0 && (p[55] == 1 || p[49] == 2 || p[49] == 3)) { }   // disengage, output 4
+            else if (p[60] == 1)                           // buffer load line: loopback echo
+            {
+                job = null;
+                paused = false;
+                lines.Add(p);
+                var r = new byte[65];
+                Array.Copy(p, 1, r, 1, 64);
+                Send(r, 5);
+            }
+            else if (p[59] == 1 || p[61] == 1) lines.Clear();   // reset / init the line store
+            else if (p[39] == 1 || p[40] == 1)             // flash read (sector at 40-43) / ReadFF
+            {
+                long a = p[39] == 1 ? U32(p, 40) / 64 : 0;
+                var r = new byte[65];
+                if (a < lines.Count) Array.Copy(lines[(int)a], 1, r, 1, 64);
+                Send(r, 20);
+            }
+            else if (p[58] == 1) Send(Reply("OK"), 20);    // memory count and sector: 0, 0
+            else if (p[57] == 1 && b1 == 0)                // processor ID
+            {
+                var r = Reply("ID");
+                Put32(r, 3, 0x0A1B2C3D); Put32(r, 7, 0x00C0FFEE); Put32(r, 11, 0x12345678);
+                Send(r, 20);
+            }
+            else if (p[62] == 1 && (job == null || !job.Buffered))   // play the stored lines
+            {
+                job = new Job { Buffered = true, Start = now };
+                job.Segs.AddRange(lines);
+                paused = false;
+            }
+            else if ((b1 & 0x08) != 0)                    // pause (also a jog while paused)
+            {
+                if (job != null && !paused) job.Done += now - job.Start;
+                paused = true;
+                var r = Reply("PP");
+                long x = lastX, y = lastY;
+                int line = lastLine, dir = lastDir;
+                if (job != null && job.Seg < job.Segs.Count)
+                {
+                    var s = job.Segs[job.Seg];
+                    double f = Math.Min(1.0, job.Done / (double)Dur(s, job.Buffered));
+                    x = job.CumX + (long)(U32(s, 2) * f);
+                    y = job.CumY + (long)(U32(s, 6) * f);
+                    line = job.Buffered ? job.Seg + 1 : 0;
+                    dir = s[1] & 1;
+                }
+                Put32(r, 7, x); Put32(r, 11, y); Put32(r, 15, line * 64L);
+                r[19] = (byte)dir;
+                Send(r, 20);
+            }
+            else if (paused && U32(p, 2) == 0)             // resume: no reply now
+            {
+                paused = false;
+                if (job != null) job.Start = now;
+            }
+            else if (p[46] == 1) { job = null; paused = false; Send(Reply("LH"), 200); }   // home seek
+            else                                           // any other move
+            {
+                paused = false;
+                job = new Job { Start = now };
+                job.Segs.Add(p);
+            }
+        }
+
+        // Move time: the slower axis at its frequency (Hz x 100 in bytes 14-17 / 18-21).
+        static long Dur(byte[] s, bool line)
+        {
+            double ms = Math.Max(AxisMs(U32(s, 2), U32(s, 14)), AxisMs(U32(s, 6), U32(s, 18)));
+            return (long)Math.Max(line ? 20 : 50, Math.Min(1000, ms));
+        }
+
+        static double AxisMs(long pulses, long freq)
+        {
+            return pulses == 0 ? 0 : freq == 0 ? 1000 : pulses * 100000.0 / freq;
+        }
+
+        // A single move reports a YC at each whole bobbin turn before the last (at most 500, then
+        // every few turns); the CD ends it. Returns the turn of the next YC, or 0 when none is left.
+        static long NextTurn(byte[] s)
+        {
+            long spr = s[42] | s[43] << 8, y = U32(s, 6);
+            if (job.Buffered || spr == 0 || y < 2 * spr) return 0;
+            long n = y / spr, step = (n - 1 + 499) / 500, t = (job.Yc + 1) * step;
+            return t < n ? t : 0;
+        }
+
+        // Clock time of the job's next reply, or long.MaxValue when nothing is running.
+        static long JobDue()
+        {
+            if (job == null || paused) return long.MaxValue;
+            if (job.Seg >= job.Segs.Count) return job.Start;
+            var s = job.Segs[job.Seg];
+            long d = Dur(s, job.Buffered), t = NextTurn(s);
+            if (t > 0) d = d * t * (s[42] | s[43] << 8) / U32(s, 6);
+            return job.Start - job.Done + d;
+        }
+
+        static Ev Step()
+        {
+            if (job.Seg >= job.Segs.Count)                 // buffered run finished
+            {
+                var e = Reply("CB");
+                Put32(e, 7, job.CumX); Put32(e, 11, job.CumY); Put32(e, 15, job.Segs.Count * 64L);
+                e[19] = (byte)lastDir;
+                lastX = job.CumX; lastY = job.CumY; lastLine = job.Segs.Count;
+                job = null;
+                return new Ev { Name = "OnRead", Data = e };
+            }
+            var s = job.Segs[job.Seg];
+            long x = U32(s, 2), y = U32(s, 6), turn = NextTurn(s);
+            var r = Reply(turn > 0 ? "YC" : "CD");
+            r[19] = (byte)(s[1] & 1);
+            if (turn > 0)
+            {
+                // Speed as OnRead turns it back into RPM: raw x 12000 / steps-per-turn for speed
+                // band 0, x 3000 for band 1, x 60000 for band 3 (byte 38).
+                long spr = s[42] | s[43] << 8;
+                double hz = U32(s, 18) / 100.0;
+                int band = s[38];
+                long raw = Math.Min(65535, (long)Math.Ceiling(hz / (band == 1 ? 50 : band == 3 ? 1000 : 200)));
+                r[5] = (byte)(raw >> 8); r[6] = (byte)raw;
+                Put32(r, 7, x * turn * spr / y); Put32(r, 11, turn * spr);
+                job.Yc++;
+            }
+            else if (!job.Buffered)
+            {
+                Put32(r, 7, x); Put32(r, 11, y);
+                lastX = x; lastY = y; lastLine = 0; lastDir = r[19];
+                job = null;
+            }
+            else                                           // a buffered line is done: running totals
+            {
+                job.CumX += x; job.CumY += y; job.Seg++;
+                Put32(r, 7, job.CumX); Put32(r, 11, job.CumY); Put32(r, 15, job.Seg * 64L);
+                lastDir = r[19];
+                job.Done = 0; job.Start = clock.ElapsedMilliseconds;
+            }
+            return new Ev { Name = "OnRead", Data = r };
+        }
+
+        // One event per tick. While OnRead runs the timer stays stopped, because OnRead pumps
+        // DoEvents and reads BufferIn again afterwards. The plug handlers may wait in DoEvents for
+        // replies (a firmware read), so they are posted with BeginInvoke and run after this tick
+        // has returned: Mono does not fire a timer again while its Tick handler is running.
+        static void Tick(object sender, EventArgs e)
+        {
+            timer.Stop();
+            long now = clock.ElapsedMilliseconds;
+            Ev ev = null;
+            if (queue.Count > 0 && queue[0].Due <= now) { ev = queue[0]; queue.RemoveAt(0); }
+            else if (now >= JobDue()) ev = Step();
+            if (ev == null || ev.Name != "OnRead") Arm();
+            if (ev == null) return;
+            if (ev.Name != "OnRead")
+            {
+                string name = ev.Name;
+                if (form != null && form.IsHandleCreated) form.BeginInvoke((Action)(() => Call(name)));
+                else Call(name);
+                return;
+            }
+            try
+            {
+                current = ev.Data;
+                if (notify) Call("OnRead");
+            }
+            finally { current = null; Arm(); }
+        }
+
+        static void Arm()
+        {
+            if (timer == null) return;
+            long next = Math.Min(queue.Count > 0 ? queue[0].Due : long.MaxValue, JobDue());
+            long wait = next - clock.ElapsedMilliseconds;
+            timer.Interval = (int)Math.Max(1, Math.Min(20, wait));
+            timer.Start();
+        }
+
+        static void Call(string name)
+        {
+            if (form == null || form.IsDisposed) return;
+            var m = form.GetType().GetMethod(name, BindingFlags.Public | BindingFlags.Instance);
+            if (m == null) return;
+            try { m.Invoke(form, m.GetParameters().Length == 1 ? new object[] { Handle } : null); }
+            catch (TargetInvocationException x) { ExceptionDispatchInfo.Capture(x.InnerException).Throw(); }
+        }
+
+        static void Queue(long delay, string name, byte[] data)
+        {
+            var ev = new Ev { Due = clock.ElapsedMilliseconds + delay, Name = name, Data = data };
+            int i = queue.Count;
+            while (i > 0 && queue[i - 1].Due > ev.Due) i--;
+            queue.Insert(i, ev);
+        }
+
+        static void Send(byte[] r, long delay) { Queue(delay, "OnRead", r); }
+
+        static byte[] Reply(string code)
+        {
+            var r = new byte[65];
+            r[1] = (byte)code[0];
+            r[2] = (byte)code[1];
+            return r;
+        }
+
+        static long U32(byte[] b, int i) { return (uint)(b[i] | b[i + 1] << 8 | b[i + 2] << 16 | b[i + 3] << 24); }
+
+        static void Put32(byte[] b, int i, long v)
+        {
+            for (int k = 0; k < 4; k++) b[i + k] = (byte)(v >> (8 * k));
+        }
+    }
+}
