@@ -4,6 +4,44 @@ Namespace RENLEVIK
 
 #Region "Methods"
         ''' <summary>
+        ''' The controller was plugged in: when it is ours, the four status boxes show it and the
+        ''' firmware version is read into Label77.
+        ''' </summary>
+        Public Sub OnPlugged(ByVal pHandle As Integer)
+            If hidGetVendorID(pHandle) = VendorID And hidGetProductID(pHandle) = ProductID Then
+                For Each box As TextBox In New TextBox() {TextBox40, TextBox11, manconststatus, Ascriptplugged}
+                    box.Text = "Plugged"
+                    box.BackColor = Color.LawnGreen
+                Next
+                checkF2()
+            End If
+        End Sub
+
+        ''' <summary>
+        ''' The controller was unplugged: the status boxes go back to "Un-Plugged".
+        ''' </summary>
+        Public Sub OnUnplugged(ByVal pHandle As Integer)
+            If hidGetVendorID(pHandle) = VendorID And hidGetProductID(pHandle) = ProductID Then
+                hidSetReadNotify(hidGetHandle(VendorID, ProductID), False)
+                For Each box As TextBox In New TextBox() {TextBox40, TextBox11, manconststatus, Ascriptplugged}
+                    box.Text = "Un-Plugged"
+                    box.BackColor = Color.Red
+                Next
+            End If
+        End Sub
+
+        ''' <summary>
+        ''' A device was plugged or unplugged: replies from ours are read as they arrive.
+        ''' </summary>
+        Public Sub OnChanged()
+            hidSetReadNotify(hidGetHandle(VendorID, ProductID), True)
+        End Sub
+
+        Private Sub Form1_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs) Handles Me.FormClosed
+            DisconnectFromHID()
+        End Sub
+
+        ''' <summary>
         ''' Handles one reply from the USB controller. Bytes 1 to 64 of BufferIn are used; index 0
         ''' is only passed to hidRead. Nothing happens if hidRead returns False. Many branches end
         ''' with Exit Sub, so where a test sits in this method decides whether later tests ever see
