@@ -60,6 +60,30 @@ Friend Module Program
         Pump(Function() False, ms)
     End Sub
 
+    ''' <summary>Clicks a control that has no PerformClick (a text box, label or picture).</summary>
+    Sub Click(target As Control)
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(target, New Object() {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>Presses key on the main form, which sees every key first (KeyPreview).</summary>
+    Sub Press(key As Keys)
+        GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Main(), New Object() {New KeyEventArgs(key)})
+    End Sub
+
+    ''' <summary>
+    ''' Runs a step on the UI thread after ms, while the program waits in a loop of its own (an edit
+    ''' box waiting for Return, a window waiting to be closed).
+    ''' </summary>
+    Sub Later(ms As Integer, stepToRun As Action)
+        Dim timer As New System.Windows.Forms.Timer With {.Interval = ms}
+        AddHandler timer.Tick, Sub()
+                                   timer.Stop()
+                                   timer.Dispose()
+                                   stepToRun()
+                               End Sub
+        timer.Start()
+    End Sub
+
     ''' <summary>The program's main form (its default instance, as the other windows see it).</summary>
     Function Main() As frmUSB
         Return Global.My.MyProject.Forms.frmUSB
