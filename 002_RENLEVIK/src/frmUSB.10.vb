@@ -578,6 +578,123 @@ Partial Public Class frmUSB
     End Sub
 
     ''' <summary>
+    ''' Main-tab bobbin jogs: turn the bobbin by the revolutions in bobbinjogrev, as ADBobbinjogF
+    ''' and ADBobbinjogR do on the script tab, locking the main-tab controls as Button25 does.
+    ''' </summary>
+    Private Sub forwardbobbinjog_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles forwardbobbinjog.Click
+        bobbinjog(1)
+    End Sub
+
+    Private Sub reversebobbinjog_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles reversebobbinjog.Click
+        bobbinjog(0)
+    End Sub
+
+    Private Sub bobbinjog(ByVal forward As Integer)
+        Dim templocation = bit1value
+        If TextBox40.Text = "Un-Plugged" Then
+            MessageBox.Show("The Coil Winder does not seem to be connected to the USB Port", "CyvaLor Coil Winder Arm Controller Software")
+            Exit Sub
+        End If
+        If Val(Mid(Label77.Text, 49, 3)) < firmwarecheck Then
+            MessageBox.Show("Sorry you need to uprade your firmware to use this software. You should be running Ver  " & firmwarecheck, "CyvaLor Coil Winder Arm Controller Software")
+            Exit Sub
+        End If
+        ' A jog made while paused skips the hood check, as the feeder jogs do.
+        If pauseit = 0 Then checkhood()
+        Application.DoEvents()
+        If hoodon = "1" Then Exit Sub
+
+        jogit = 1
+        replytype = 1
+        okayish = 0
+        stopit = 0
+        fullrev = 0
+        homeoption = 0
+        ' whattab 7 keeps OnRead from counting the jog as winding progress and pins TabPage1.
+        whattab = 7
+        itisrunning = 1
+        homeit.Enabled = False
+        OffsetMM.Enabled = False
+        Button12.Enabled = True
+        Button21.Enabled = False
+        Button25.Enabled = False
+        Button24.Enabled = False
+        reversebobbinjog.Enabled = False
+        forwardbobbinjog.Enabled = False
+        CheckBox3.Enabled = False
+        TextBox39.Enabled = False
+        bobbinjogrev.Enabled = False
+        DisengageMotors.Enabled = False
+
+        If ReverseFeeder.Checked = True Then
+            bit0value = 0
+        Else
+            bit0value = 1
+        End If
+        ' Forward sends bit1 = 1 and back sends 0; a ticked Reversebobbin swaps them.
+        If Reversebobbin.Checked = True Then
+            bit1value = 1 - forward
+        Else
+            bit1value = forward
+        End If
+        bit2value = 0
+        If pauseit = 1 And autolayerpause = 0 Then
+            Button19.Enabled = False
+            bit3value = 1
+        Else
+            bit3value = 0
+        End If
+        bit4value = 0
+        bit5value = 0
+        bit6value = 0
+        bit7value = 0
+        ' Pulses are revolutions times steps per revolution; the feeder stays still.
+        ypulses.Text = Val(bobbinjogrev.Text) * Val(stepsrev.Text)
+        windings = Val(bobbinjogrev.Text)
+        xpulses.Text = 0
+        ' The jog runs with increments of 20 at the bobbin jog speed; both are put back after.
+        tempstep = Val(increments.Text)
+        increments.Text = "20"
+        basespeed.Text = Val(BobJogSpeed.Text) * Val(speedmultiplier.Text)
+        calcit()
+        sendit()
+        basespeed.Text = 10
+        Do Until okayish = 1 Or stopit = 1
+            Application.DoEvents()
+        Loop
+        increments.Text = tempstep
+
+        If pauseit = 1 Then
+            ' The paused run keeps its direction and its Pause/Resume and Stop buttons.
+            bit1value = templocation
+            Button19.Enabled = True
+            Button12.Enabled = True
+        Else
+            ' A finished jog adds to or takes from the winds counter when CheckBox3 is ticked.
+            If okayish = 1 And CheckBox3.Checked = True Then
+                GBwindscomplete.Text = Format(Val(GBwindscomplete.Text) + (2 * forward - 1) * Val(bobbinjogrev.Text), "00000.00")
+            End If
+            itisrunning = 0
+            Button12.Enabled = False
+            Button21.Enabled = True
+            Button24.Enabled = True
+            Button25.Enabled = True
+            If limitinstalled.Checked = True Then
+                homeit.Enabled = True
+                OffsetMM.Enabled = True
+            End If
+        End If
+        reversebobbinjog.Enabled = True
+        forwardbobbinjog.Enabled = True
+        CheckBox3.Enabled = True
+        TextBox39.Enabled = True
+        bobbinjogrev.Enabled = True
+        DisengageMotors.Enabled = True
+        whattab = 1
+        jogit = 0
+    End Sub
+
+    ''' <summary>
     ''' Pause/Resume button. It sends nothing while unplugged or on old firmware.
     ''' </summary>
     Private Sub Button19_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button19.Click

@@ -651,5 +651,24 @@ Partial Public Class frmUSB
         ComboBox1.SelectedItem = previousitem
     End Sub
 
+    ''' <summary>
+    ''' The pickup twins of the ComboBox1 handlers: a new selection loads the pickup through drop2,
+    ''' and a click re-reads the list keeping the current choice.
+    ''' </summary>
+    Private Sub ComboBox3_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox3.SelectedIndexChanged
+        drop2()
+        calcbobbinwire()
+        calculateitnow1()
+    End Sub
+
+    Private Sub ComboBox3_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboBox3.Click
+        Dim previousitem
+        previousitem = ComboBox3.SelectedItem
+        If frmShown = True Then
+            enreg3()
+        End If
+        ComboBox3.SelectedItem = previousitem
+    End Sub
+
 End Class
 End Namespace

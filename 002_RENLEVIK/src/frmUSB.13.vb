@@ -757,6 +757,14 @@ continue1:
 
     End Sub
 
+    Private Sub converttomm_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles converttomm.Click
+        ' The AWG gauge in awgin becomes a bare wire diameter in mm: 0.127 mm x 92 ^ ((36 - awg) /
+        ' 39). For example, 22 gives 0.6438. The wire size then recalculates as after Bwire_click.
+        Bwire.Text = Format(0.127 * 92 ^ ((36 - Val(awgin.Text)) / 39), "0.0000")
+        calcbobbinwire()
+        calculateitnow1()
+    End Sub
+
     Private Sub windsperlayerori_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles windsperlayerori.TextChanged
 
     End Sub

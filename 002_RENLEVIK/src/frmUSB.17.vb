@@ -276,6 +276,104 @@ Partial Public Class frmUSB
     End Sub
 
     ''' <summary>
+    ''' The click-to-edit wait of the boxes below, as in the handlers above: the box opens for
+    ''' typing with its "press return" label shown and its tab's Start button off, until
+    ''' editinginrpogress is set back to 0 elsewhere.
+    ''' </summary>
+    Private Sub editthebox(ByVal box As TextBox, ByVal note As Label, ByVal startbutton As Button)
+        box.ReadOnly = False
+        editinginrpogress = 1
+        note.Visible = True
+        startbutton.Enabled = False
+        Do Until editinginrpogress = 0
+            Application.DoEvents()
+        Loop
+        note.Visible = False
+        box.ReadOnly = True
+        startbutton.Enabled = True
+    End Sub
+
+    Private Sub SpeedGB_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SpeedGB.Click
+        editthebox(SpeedGB, editing, Button21)
+        ' The base speed is worked out from the new RPM.
+        calculateitnow1()
+    End Sub
+
+    Private Sub increments_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles increments.Click
+        ' Not written to the registry here: the preset's "steps" is saved by the Save dialogs.
+        editthebox(increments, editing, Button21)
+    End Sub
+
+    Private Sub ramppause_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ramppause.Click
+        editthebox(ramppause, editing, Button21)
+    End Sub
+
+    Private Sub OffsetMM_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OffsetMM.Click
+        ' The preset's "HomeOffset" is saved by the Save dialogs.
+        editthebox(OffsetMM, editing, Button21)
+    End Sub
+
+    Private Sub TextBox39_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox39.Click
+        editthebox(TextBox39, editing, Button21)
+        ' The main tab keeps its own travelclick under basic.
+        My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\CyvaLor\CNC Coil Winder Arm\basic", "travelclick", Val(TextBox39.Text))
+    End Sub
+
+    Private Sub bobbinjogrev_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bobbinjogrev.Click
+        editthebox(bobbinjogrev, editing, Button21)
+        My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\CyvaLor\CNC Coil Winder Arm\basic", "bobbinrev", Val(bobbinjogrev.Text))
+    End Sub
+
+    Private Sub ADOffsetMM_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ADOffsetMM.Click
+        ' The preset's "HomeOffset" is saved by SaveAD.
+        editthebox(ADOffsetMM, editing2, ADButton18)
+    End Sub
+
+    Private Sub ADincrements_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ADincrements.Click
+        editthebox(ADincrements, editing2, ADButton18)
+    End Sub
+
+    Private Sub notes_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles notes.Click
+        ' No Return wait here: Return adds lines to the notes, which the Save dialogs store.
+        notes.ReadOnly = False
+        notes.Focus()
+    End Sub
+
+    ' These values are read when they are used and are stored by the click edits above or by the
+    ' Save dialogs; code also sets some of them for a moment around jogs and homing.
+    Private Sub SpeedGB_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SpeedGB.TextChanged
+
+    End Sub
+
+    Private Sub notes_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles notes.TextChanged
+
+    End Sub
+
+    Private Sub increments_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles increments.TextChanged
+
+    End Sub
+
+    Private Sub ramppause_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ramppause.TextChanged
+
+    End Sub
+
+    Private Sub bobbinjogrev_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bobbinjogrev.TextChanged
+
+    End Sub
+
+    Private Sub ADincrements_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ADincrements.TextChanged
+
+    End Sub
+
+    Private Sub ADramppause_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ADramppause.TextChanged
+
+    End Sub
+
+    Private Sub GBBobbinHeight_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GBBobbinHeight.TextChanged
+
+    End Sub
+
+    ''' <summary>
     ''' Writes under the basic key, separate from CheckBox1's StandardScriptSettings value.
     ''' </summary>
     Private Sub CheckBox2_CheckedChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox2.CheckedChanged

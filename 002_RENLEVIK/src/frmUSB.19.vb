@@ -179,6 +179,12 @@ jumpout:
         End If
     End Sub
 
+    ' Read when winding starts and saved with the preset; pauseatendofeachlayer above turns it
+    ' on.
+    Private Sub rampeachlayer_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rampeachlayer.CheckedChanged
+
+    End Sub
+
     ''' <summary>
     ''' The advanced-tab manual mode is kept per user under StandardScriptSettings as 1 or 0. The
     ''' basic tab writes its own key, so the two values are independent.

@@ -154,6 +154,46 @@ Partial Public Class frmUSB
 
     End Sub
 
+    ' These settings are stored by the Save button (Button27) and read where they are used, so a
+    ' change has nothing to do at once.
+    Private Sub CheckPauseCommand_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles CheckPauseCommand.CheckedChanged
+
+    End Sub
+
+    Private Sub enabletimeout_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles enabletimeout.CheckedChanged
+
+    End Sub
+
+    Private Sub esinstalled_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles esinstalled.CheckedChanged
+
+    End Sub
+
+    Private Sub limitinstalled_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles limitinstalled.CheckedChanged
+
+    End Sub
+
+    Private Sub keepalive_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles keepalive.CheckedChanged
+
+    End Sub
+
+    Private Sub ReverseFeeder_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles ReverseFeeder.CheckedChanged
+
+    End Sub
+
+    Private Sub ComboBox2_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles ComboBox2.SelectedIndexChanged
+
+    End Sub
+
+    ' Read when a machine is chosen.
+    Private Sub ESkitinstalled_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles ESkitinstalled.CheckedChanged
+
+    End Sub
+
+    ' Shows the machine chosen; Choose Machine (Button26) changes it.
+    Private Sub MotorConfig_Click(sender As System.Object, e As System.EventArgs) Handles MotorConfig.Click
+
+    End Sub
+
     Private Sub Button28_Click(sender As System.Object, e As System.EventArgs) Handles Button28.Click
 
         checkF()
@@ -624,6 +664,44 @@ Partial Public Class frmUSB
 
     End Sub
 
+
+    ' The speed boxes below are stored as they are typed, under the names Form1_Load reads back.
+    Private Sub RPMtoFREQ_TextChanged(sender As System.Object, e As System.EventArgs) Handles RPMtoFREQ.TextChanged
+        ' The feeder jog speed in RPM gives the jog frequency in Jogs.
+        Jogs.Text = Val(RPMtoFREQ.Text) * Val(FEEDERspeedmultiplier.Text)
+        My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\CyvaLor\CNC Coil Winder Arm", "JOGRPM", Val(RPMtoFREQ.Text))
+    End Sub
+
+    Private Sub BobJogSpeed_TextChanged(sender As System.Object, e As System.EventArgs) Handles BobJogSpeed.TextChanged
+        ' The bobbin jog speed in RPM gives the bobbin jog frequency shown beside it.
+        BobbinJogFreq.Text = Val(BobJogSpeed.Text) * Val(speedmultiplier.Text)
+        My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\CyvaLor\CNC Coil Winder Arm", "bobbinjogspeed", Val(BobJogSpeed.Text))
+    End Sub
+
+    Private Sub BobbinJogFreq_TextChanged(sender As System.Object, e As System.EventArgs) Handles BobbinJogFreq.TextChanged
+
+    End Sub
+
+    Private Sub HomeAspeed_TextChanged(sender As System.Object, e As System.EventArgs) Handles HomeAspeed.TextChanged
+        ' The homing seek speed in RPM gives the seek frequency; it is stored as HomeSeek.
+        SeekFspeed.Text = Val(HomeAspeed.Text) * Val(FEEDERspeedmultiplier.Text)
+        My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\CyvaLor\CNC Coil Winder Arm\absolute", "HomeSeek", Val(HomeAspeed.Text))
+    End Sub
+
+    Private Sub HSfinaloffset_TextChanged(sender As System.Object, e As System.EventArgs) Handles HSfinaloffset.TextChanged
+        My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\CyvaLor\CNC Coil Winder Arm\absolute", "HSfinaloffset", Val(HSfinaloffset.Text))
+    End Sub
+
+    Private Sub WIREGUIDEspeed_TextChanged(sender As System.Object, e As System.EventArgs) Handles WIREGUIDEspeed.TextChanged
+        ' The raw text is stored, as the Save button does.
+        My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\CyvaLor\CNC Coil Winder Arm", "WIREGUIDEspeed", WIREGUIDEspeed.Text)
+    End Sub
+
+    Private Sub WireMotorPPmm_TextChanged(sender As System.Object, e As System.EventArgs) Handles WireMotorPPmm.TextChanged
+        ' The guide resolution in mm per pulse, which the guide moves divide by. For example, 80
+        ' pulses per mm gives 0.0125.
+        WireMotorResolution.Text = 1 / Val(WireMotorPPmm.Text)
+    End Sub
 
     Private Sub Button32_Click(sender As System.Object, e As System.EventArgs) Handles Button32.Click
 

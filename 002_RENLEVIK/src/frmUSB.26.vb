@@ -384,6 +384,38 @@ firmwarebye:
         TurnOutput4OFF.Checked = False
     End Sub
 
+    ''' <summary>
+    ''' The other script-command options, the two Output 4 boxes included: ticking one clears all
+    ''' the others, as the loop boxes above do, so the next add inserts only its line.
+    ''' </summary>
+    Private Sub scriptoption_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ADDpausebetweencommands.Click, AddCommentCheck.Click, AddPauseMessageCheck.Click, addresetcountercommand.Click, resetfeederpos.Click, MoreADreturnzero.Click, TurnOutput4On.Click, TurnOutput4OFF.Click
+        AddCommentCheck.Checked = False
+        AddPauseMessageCheck.Checked = False
+        ADDpausebetweencommands.Checked = False
+        addresetcountercommand.Checked = False
+        resetfeederpos.Checked = False
+        MoreAddloopCHECK.Checked = False
+        MoreADDSTOPloopCHECK.Checked = False
+        MoreADreturnzero.Checked = False
+        TurnOutput4On.Checked = False
+        TurnOutput4OFF.Checked = False
+        sender.Checked = True
+    End Sub
+
+    ' The comment, pause message and script texts are read when a command is added or the script
+    ' runs.
+    Private Sub ADcomment_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ADcomment.TextChanged
+
+    End Sub
+
+    Private Sub ADpauseMessage_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ADpauseMessage.TextChanged
+
+    End Sub
+
+    Private Sub ScriptWindow_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ScriptWindow.TextChanged
+
+    End Sub
+
     Private Sub SaveMixTPLtolist_Click(ByVal sender As Object, ByVal e As EventArgs) Handles SaveMixTPLtolist.Click
         ' Layer checks run in this order: fewer than 2, then any decimal point (so "2.0" is
         ' refused too), then odd.

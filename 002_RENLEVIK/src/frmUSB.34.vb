@@ -396,6 +396,35 @@ quitfor:
     Private Sub Machinelabel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Machinelabel.Click
 
     End Sub
+
+    ' Captions of the main-tab jog group.
+    Private Sub Label5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label5.Click
+
+    End Sub
+
+    Private Sub Label72_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label72.Click
+
+    End Sub
+
+    Private Sub Label79_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label79.Click
+
+    End Sub
+
+    Private Sub Label80_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label80.Click
+
+    End Sub
+
+    Private Sub Label81_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label81.Click
+
+    End Sub
+
+    Private Sub Label82_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label82.Click
+
+    End Sub
+
+    Private Sub Label83_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label83.Click
+
+    End Sub
     ''' <summary>
     ''' frmShown becomes true only once the form has first been displayed.
     ''' </summary>

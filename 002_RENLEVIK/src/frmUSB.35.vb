@@ -645,6 +645,132 @@ Partial Public Class frmUSB
         DisengageMotors.Enabled = True
     End Sub
     ''' <summary>
+    ''' Script-tab wire guide: Button73 jogs it forward and Button74 back by ADAxisThreeTRAVEL, and
+    ''' ADHomeAxisthree homes it, as Button22, Button23 and HomeAxisthree do on the main tab.
+    ''' </summary>
+    Private Sub Button73_Click(sender As Object, e As EventArgs) Handles Button73.Click
+        ' Cleared first so that a stop left over from an earlier run does not end this jog's wait.
+        stopit = 0
+        If guideready() Then
+            jogit = 1
+            moveguideforward()
+            jogit = 0
+        End If
+        guidebuttonsback()
+    End Sub
+
+    Private Sub Button74_Click(sender As Object, e As EventArgs) Handles Button74.Click
+        stopit = 0
+        If guideready() Then
+            homeoption = 0
+            jogit = 1
+            moveguideback()
+            jogit = 0
+        End If
+        guidebuttonsback()
+    End Sub
+
+    Private Sub ADHomeAxisthree_Click(sender As Object, e As EventArgs) Handles ADHomeAxisthree.Click
+        If guideready() Then
+            ' An empty offset is set to 10 so that homeguide has a distance to read.
+            If ADAxisThreeOFFSET.Text = "" Then
+                ADAxisThreeOFFSET.Text = "10"
+            End If
+            homeguide()
+        End If
+        guidebuttonsback()
+    End Sub
+
+    ''' <summary>
+    ''' The checks before a script-tab guide move: a third axis, the USB connection and a shut hood.
+    ''' When they pass, the script-tab motion controls are locked for the move (Stop stays on).
+    ''' </summary>
+    Private Function guideready() As Boolean
+        If AxisTHREE.Checked = False Then
+            MessageBox.Show("There is no 3rd Axis installed", "CyvaLor Coil Winder Arm Controller Software")
+            Return False
+        End If
+        If TextBox40.Text = "Un-Plugged" Then
+            MessageBox.Show("The Coil Winder does not seem to be connected to the USB Port", "CyvaLor Coil Winder Arm Controller Software")
+            Return False
+        End If
+        checkhood()
+        Application.DoEvents()
+        If hoodon = "1" Then Return False
+        ' whattab 2 makes the guide moves use the script-tab travel box and position.
+        whattab = 2
+        Button74.Enabled = False
+        Button73.Enabled = False
+        ADButton25.Enabled = False
+        ADButton24.Enabled = False
+        ADAxisThreeTRAVEL.Enabled = False
+        ADHomeAxisthree.Enabled = False
+        ADTextBox39.Enabled = False
+        ADbobbinjogrev.Enabled = False
+        ADBobbinjogR.Enabled = False
+        ADBobbinjogF.Enabled = False
+        ADDisengageMotors.Enabled = False
+        ADhomeit.Enabled = False
+        ADButton18.Enabled = False
+        GroupBox5.Enabled = False
+        GroupBox9.Enabled = False
+        GroupBox1.Enabled = False
+        Button8.Enabled = False
+        ADButton12.Enabled = True
+        Return True
+    End Function
+
+    ''' <summary>
+    ''' Runs after every script-tab guide move or refusal, so the tab always ends up usable.
+    ''' </summary>
+    Private Sub guidebuttonsback()
+        If limitinstalled.Checked = True Then
+            ADhomeit.Enabled = True
+        End If
+        ADreturntozero.Enabled = True
+        Button8.Enabled = True
+        Button14.Enabled = True
+        Button7.Enabled = True
+        ADButton7.Enabled = True
+        Button20.Enabled = True
+        ADmsover.Enabled = True
+        GroupBox5.Enabled = True
+        GroupBox9.Enabled = True
+        GroupBox1.Enabled = True
+        ADGroupBox27.Enabled = True
+        ADGroupBox30.Enabled = True
+        ADGroupBox29.Enabled = True
+        ADGroupBox31.Enabled = True
+        ADGroupBox28.Enabled = True
+        ADGroupBox26.Enabled = True
+        ADGroupBox25.Enabled = True
+        ADGroupBox24.Enabled = True
+        GroupBox11.Enabled = True
+        GroupBox18.Enabled = True
+        GroupBox14.Enabled = True
+        GroupBox17.Enabled = True
+        GroupBox16.Enabled = True
+        GroupBox15.Enabled = True
+        GroupBox12.Enabled = True
+        GroupBox10.Enabled = True
+        ADButton12.Enabled = False
+        Button74.Enabled = True
+        Button73.Enabled = True
+        ADBobbinjogR.Enabled = True
+        ADBobbinjogF.Enabled = True
+        ADButton25.Enabled = True
+        ADButton24.Enabled = True
+        ADButton18.Enabled = True
+        ADDisengageMotors.Enabled = True
+        ADTextBox39.Enabled = True
+        ADbobbinjogrev.Enabled = True
+        If AxisTHREE.Checked = True Then
+            ADHomeAxisthree.Enabled = True
+            ADAxisThreeTRAVEL.Enabled = True
+        End If
+    End Sub
+
+    ''' <summary>
     ''' Homing moves the guide back to its home position, then forward by the offset, then sets the
     ''' displayed position to zero. whattab = 1 uses the main tab's fields; any other value uses the
     ''' AD tab's fields.
@@ -750,6 +876,9 @@ Partial Public Class frmUSB
         BufferOut(8) = CByte(Int(stepDelay) \ 256)
         If forward = 0 Then BufferOut(9) = homeoption
         BufferOut(0) = 0
+        ' Byte 1 is cleared so that a command left in it, such as the all-bits firmware request
+        ' sent at the start, does not go out with the guide move.
+        BufferOut(1) = 0
         BufferOut(34) = 1
         ok3jog = 0
         HIDDLLInterface.hidWriteEx(VendorID, ProductID, BufferOut(0))
@@ -821,6 +950,20 @@ Partial Public Class frmUSB
         My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\CyvaLor\CNC Coil Winder Arm\basic", "AxisThreeTRAVEL", Val(AxisThreeTRAVEL.Text))
         AxisThreeTRAVEL.ReadOnly = True
         Button21.Enabled = True
+    End Sub
+
+    Private Sub ADAxisThreeOFFSET_Click(sender As Object, e As EventArgs) Handles ADAxisThreeOFFSET.Click
+        editthebox(ADAxisThreeOFFSET, editing2, ADButton18)
+        ' The offset is capped at 55 after editing. It has no lower bound.
+        If Val(ADAxisThreeOFFSET.Text) > 55 Then
+            ADAxisThreeOFFSET.Text = 55
+        End If
+    End Sub
+
+    Private Sub ADAxisThreeTRAVEL_Click(sender As Object, e As EventArgs) Handles ADAxisThreeTRAVEL.Click
+        editthebox(ADAxisThreeTRAVEL, editing2, ADButton18)
+        ' Saved when the edit finishes, as a number; Form1_Load reads it back.
+        My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\CyvaLor\CNC Coil Winder Arm\StandardScriptSettings", "ADAxisThreeTRAVEL", Val(ADAxisThreeTRAVEL.Text))
     End Sub
 
     Private Sub Button62_Click(sender As Object, e As EventArgs) Handles Button62.Click

@@ -20,6 +20,15 @@ Partial Public Class frmUSB
         End If
     End Sub
 
+    Private Sub CheckBox3_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox3.CheckedChanged
+        ' The main-tab twin of CheckBox4: 1 when checked and 0 when not, read back by Form1_Load.
+        If CheckBox3.Checked = True Then
+            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\CyvaLor\CNC Coil Winder Arm\basic", "incrementcounterjog", 1)
+        Else
+            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\CyvaLor\CNC Coil Winder Arm\basic", "incrementcounterjog", 0)
+        End If
+    End Sub
+
     Private Sub Button75_Click(sender As System.Object, e As System.EventArgs) Handles Button75.Click
         MessageBox.Show("This is for a machine that has a 3rd Axis installed." + vbNewLine + vbNewLine + "When this option is checked then the wire guide" + vbNewLine + "will move backwards at the start and end of each layer." + vbNewLine + vbNewLine + "The distance travelled can be set in mm", "CNC Design Coil Winder Arm Controller Software")
     End Sub
@@ -28,6 +37,37 @@ Partial Public Class frmUSB
         MessageBox.Show("This is for a machine that has a 3rd Axis installed." + vbNewLine + vbNewLine + "This will insert a command into the script to move the wire guide backwards or forward." + vbNewLine + "", "CNC Design Coil Winder Arm Controller Software")
     End Sub
 
+
+    ''' <summary>
+    ''' Adds one wire-guide line at the caret, for example "G5-GM02.5000-GD1-PA0-SP0150": the form
+    ''' that Checkformatg5 checks and startroutine reads by column.
+    ''' </summary>
+    Private Sub AddGuideCommand_Click(sender As System.Object, e As System.EventArgs) Handles AddGuideCommand.Click
+        ScriptWindow.SelectedText = ScriptWindow.SelectedText & "G5-"
+        temp1 = Format(Val(ThirdAxisMovementMM.Text), "00.0000")
+        ThirdAxisMovementMM.Text = temp1
+        ScriptWindow.SelectedText = ScriptWindow.SelectedText & "GM" & temp1 & "-"
+        ' A ticked direction box writes GD0 (back), an unticked one GD1 (forward).
+        If ThirdAxisDIRECTION.Checked Then
+            ScriptWindow.SelectedText = ScriptWindow.SelectedText & "GD0-"
+        Else
+            ScriptWindow.SelectedText = ScriptWindow.SelectedText & "GD1-"
+        End If
+        If ThirdAxisPAUSE.Checked Then
+            ScriptWindow.SelectedText = ScriptWindow.SelectedText & "PA1-"
+        Else
+            ScriptWindow.SelectedText = ScriptWindow.SelectedText & "PA0-"
+        End If
+        ' The speed is capped at 9999 so that it always fits the four digits.
+        If Val(ThirdAxisSPEED.Text) > 9999 Then
+            ThirdAxisSPEED.Text = "9999"
+        End If
+        ThirdAxisSPEED.Text = Format(Val(ThirdAxisSPEED.Text), "0000")
+        ScriptWindow.SelectedText = ScriptWindow.SelectedText & "SP" & ThirdAxisSPEED.Text
+        ScriptWindow.SelectedText = ScriptWindow.SelectedText & vbNewLine
+        ScriptWindow.Focus()
+        checkthelinesman()
+    End Sub
 
     Private Sub checkthelinesman()
         ' Adds one to the zero-based line index so it can be compared with Lines.Length, which
