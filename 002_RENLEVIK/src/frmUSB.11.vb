@@ -640,6 +640,17 @@ Partial Public Class frmUSB
 
     End Sub
 
+    ''' <summary>
+    ''' A pickup chosen on the Manual Mode tab sets the target windings from its preset. The choice
+    ''' is kept under LastSelected2, which Form1_Load restores.
+    ''' </summary>
+    Private Sub ComboBox4_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox4.SelectedIndexChanged
+        If regcount2 > 0 Then
+            ManualTargetWinds.Text = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\CyvaLor\CNC Coil Winder Arm\Guitar Pickups\" & ComboBox4.SelectedItem, "Winds", Nothing)
+            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\CyvaLor\CNC Coil Winder Arm\Guitar Pickups", "LastSelected2", ComboBox4.SelectedItem)
+        End If
+    End Sub
+
     Private Sub ComboBox1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboBox1.Click
         Dim previousitem
         ' Refreshing clears the items and with them the selection, so the current choice is kept

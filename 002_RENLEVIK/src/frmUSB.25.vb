@@ -57,7 +57,7 @@ Partial Public Class frmUSB
         End If
 
         ' While a job runs, any tab change is undone and the job's tab reselected: whattab 1 and 7
-        ' give TabPage1, 2 gives TabPage2, 3 gives TabPage6. Other values let the change stand.
+        ' give TabPage1, 2 gives TabPage2, 3 gives TabPage5. Other values let the change stand.
         If (itisrunning = 1) And Not allowtabbing.Checked Then
             If whattab = 1 Then
                 TabControl2.SelectedTab = TabPage1
@@ -72,7 +72,7 @@ Partial Public Class frmUSB
             End If
 
             If whattab = 3 Then
-                TabControl2.SelectedTab = TabPage6
+                TabControl2.SelectedTab = TabPage5
             End If
         End If
 
@@ -156,6 +156,70 @@ Partial Public Class frmUSB
         Button39.BackColor = Color.LawnGreen
         Button38.BackColor = Color.DarkGray
 
+    End Sub
+
+    ''' <summary>
+    ''' Starts manual (pedal) winding toward ManualTargetWinds. The controller runs the turns:
+    ''' OnRead counts each one and, when the run is done, returns the tab to the ready state.
+    ''' </summary>
+    Private Sub Button39_Click(sender As Object, e As EventArgs) Handles Button39.Click
+        If manconststatus.Text = "Un-Plugged" Then
+            MessageBox.Show("The Coil Winder does not seem to be connected to the USB Port", "CNC Design Coil Winder Arm Controller Software")
+            Exit Sub
+        End If
+        replytype = 1
+        homeoption = 0
+        stopit = 0
+        checkhood()
+        Application.DoEvents()
+        If hoodon = "1" Then Exit Sub
+        If Val(Mid(Label77.Text, 49, 3)) < firmwarecheck Then
+            MessageBox.Show("Sorry you need to uprade your firmware to use this software. You should be running Ver  " & firmwarecheck, "CNC Design Coil Winder Arm Controller Software")
+            Exit Sub
+        End If
+
+        ' Tab 3 with manualmode 1 makes sendit set byte 44, so the speed follows the controller's
+        ' pedal up to MaxManualRPM.
+        whattab = 3
+        manualmode = 1
+        itisrunning = 1
+        Manualwindscompleted.Text = "00000.000"
+        Ytotalpulses.Text = "0"
+        Button39.Enabled = False
+        Button38.Enabled = True
+        GroupBox30.Enabled = False
+        ComboBox4.Enabled = False
+        ManualTargetWinds.Enabled = False
+        MaxManualRPM.Enabled = False
+        Button39.BackColor = Color.DarkGray
+        Button38.BackColor = Color.LawnGreen
+
+        ' Only the bobbin turns: bit1 is 1 for Forward, and Reversebobbin inverts it as on the jogs.
+        bit0value = 0
+        bit1value = 0
+        If Manualforward.Checked <> Reversebobbin.Checked Then bit1value = 1
+        bit2value = 0
+        bit3value = 0
+        bit4value = 0
+        bit5value = 1
+        bit6value = 1
+        bit7value = 0
+        xpulses.Text = 0
+        ypulses.Text = Val(ManualTargetWinds.Text) * Val(stepsrev.Text)
+        basespeed.Text = Val(MaxManualRPM.Text) * Val(speedmultiplier.Text)
+        calcit()
+        sendit()
+    End Sub
+
+    ''' <summary>
+    ''' Stops the manual run and returns the tab to the ready state, as OnRead does when the run
+    ''' reaches its target.
+    ''' </summary>
+    Private Sub Button38_Click(sender As Object, e As EventArgs) Handles Button38.Click
+        Reset3_Click(sender, e)
+        MaxManualRPM.Enabled = True
+        ManualRPM.Text = "0000"
+        PictureBox14.Image = My.Resources.anistatic
     End Sub
 
     Private Sub TextBox7_TextChanged(sender As Object, e As EventArgs) Handles TotalWindingsIBY.TextChanged

@@ -337,16 +337,43 @@ quitfor:
     ''' must be set before calcit.
     ''' </summary>
     Private Sub Button50_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button50.Click
-        replytype = 1
-        buffermode = 0
         ReadFF = 1
         readflash = 0
+        sendrequest()
+    End Sub
+
+    ''' <summary>
+    ''' Sends the request flags already set (ReadFF, readfram, reseteeprom) in a packet of its own,
+    ''' with the upper control bits clear and buffer mode off.
+    ''' </summary>
+    Private Sub sendrequest()
+        replytype = 1
+        buffermode = 0
         bit4value = "0"
         bit5value = "0"
         bit6value = "0"
         bit7value = "0"
         calcit()
         sendit()
+    End Sub
+
+    ''' <summary>
+    ''' Hidden debug "ReadFram": asks for the FRAM count, which the OK reply puts in Framcount.
+    ''' </summary>
+    Private Sub Button36_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button36.Click
+        readfram = 1
+        sendrequest()
+        readfram = 0
+        BufferOut(58) = 0
+    End Sub
+
+    ''' <summary>
+    ''' "Reset Flash": after a Yes, sendit carries reseteeprom in byte 59 for one packet.
+    ''' </summary>
+    Private Sub ResetEE_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ResetEE.Click
+        If MessageBox.Show("Are you sure you want to reset the controller's flash memory?", "***** Warning *****", MessageBoxButtons.YesNo) = DialogResult.No Then Exit Sub
+        reseteeprom = 1
+        sendrequest()
     End Sub
     Private Sub RichTextBox2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RichTextBox2.TextChanged
 

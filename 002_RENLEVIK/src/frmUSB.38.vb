@@ -156,6 +156,20 @@ End Class
 LetsExit:
     End Sub
 
+    ''' <summary>
+    ''' Backs up the whole settings key to a .reg file, the same way ExportPTPL_Click backs up the
+    ''' Mixed TPL key. Cancelling the dialog exports nothing.
+    ''' </summary>
+    Private Sub Button34_Click(sender As Object, e As System.EventArgs) Handles Button34.Click
+        Dim dialog As New SaveFileDialog
+        dialog.Filter = "Registry files (*.reg)|*.reg|All files|*.*"
+        dialog.FileName = "Coil Winder Settings Backup"
+        If dialog.ShowDialog <> DialogResult.OK Then Exit Sub
+        ' Start does not wait for regedit, as in ExportPTPL_Click.
+        Process.Start("regedit.exe", "/E " & Chr(34) & dialog.FileName & Chr(34) & " " & Chr(34) & "HKEY_CURRENT_USER\Software\CyvaLor\CNC Coil Winder Arm" & Chr(34))
+        MessageBox.Show("Settings Backed Up.", "CNC Design Coil Winder Arm Controller Software")
+    End Sub
+
 
     Private Sub INCHSIMPLEADwiresize2_CLICK(sender As Object, e As System.EventArgs) Handles INCHSIMPLEADwiresize2.Click
 
@@ -414,6 +428,23 @@ LetsExit:
     Private Sub PictureBox20_Click(sender As Object, e As System.EventArgs) Handles PictureBox20.Click
         ' The picture forwards to the button, so both paths run the same code.
         MiniMK6Select.PerformClick()
+    End Sub
+
+    ' The other machine pictures forward to their buttons in the same way.
+    Private Sub PictureBox1_Click(sender As Object, e As System.EventArgs) Handles PictureBox1.Click
+        Choose200mmMK4.PerformClick()
+    End Sub
+
+    Private Sub PictureBox11_Click(sender As Object, e As System.EventArgs) Handles PictureBox11.Click
+        ChooseMini.PerformClick()
+    End Sub
+
+    Private Sub PictureBox16_Click(sender As Object, e As System.EventArgs) Handles PictureBox16.Click
+        Choose200mmMK5.PerformClick()
+    End Sub
+
+    Private Sub PictureBox17_Click(sender As Object, e As System.EventArgs) Handles PictureBox17.Click
+        ChooseQUAD.PerformClick()
     End Sub
 
 

@@ -17,6 +17,10 @@ static class Program
             Console.Error.WriteLine("usage: regedit /E <file.reg> <key>");
             return 1;
         }
+        // Mono keeps a program's registry changes in memory and writes them to the store on disk
+        // 3 seconds after the first change; the caller does not wait for this export either, so
+        // give its latest changes time to land before reading them.
+        System.Threading.Thread.Sleep(3500);
         string path = args[2].TrimEnd('\\');
         int cut = path.IndexOf('\\');
         string rootName = cut < 0 ? path : path.Substring(0, cut);
