@@ -102,10 +102,10 @@ Public Class SaveAD
             My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\CyvaLor\CNC Coil Winder Arm\StandardScriptSettings\" & TextBox1.Text, "ThirdAxisSPEED", Val(frmUSB.ThirdAxisSPEED.Text))
             My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\CyvaLor\CNC Coil Winder Arm\StandardScriptSettings\" & TextBox1.Text, "SCRWGHoffset", Val(frmUSB.SCRWGHoffset.Text))
             My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\CyvaLor\CNC Coil Winder Arm\StandardScriptSettings\" & TextBox1.Text, "SCRhoffset", Val(frmUSB.SCRhoffset.Text))
-            ' This has to run before the selection below. Setting SelectedItem to a name that is
-            ' not yet in the list would not select it.
+            ' This has to run before the selection below. A name that is not yet in the list could
+            ' not be selected; it is found ignoring case, as the registry may list it.
             frmUSB.enreg2()
-            frmUSB.ADComboBox1.SelectedItem = TextBox1.Text
+            frmUSB.ADComboBox1.SelectedIndex = frmUSB.ADComboBox1.FindStringExact(TextBox1.Text)
             Me.Close()
             Exit Sub
         End If
@@ -115,13 +115,14 @@ Public Class SaveAD
         Me.Close()
     End Sub
     ''' <summary>
-    ''' Goes through the existing setup names and prompts once for each match with the box text.
+    ''' Goes through the existing setup names and prompts once for each match with the box text,
+    ''' ignoring case as the registry does.
     ''' </summary>
     Private Sub PrintKeys(ByVal rkey As RegistryKey)
         Dim keyNames() As String
         keyNames = rkey.GetSubKeyNames()
         For Each subKey As String In keyNames
-            If subKey = TextBox1.Text Then
+            If LCase(subKey) = LCase(TextBox1.Text) Then
                 Dim res
                 res = MessageBox.Show(TextBox1.Text & " already exists, do you want to overwrite?", "***** Warning *****", MessageBoxButtons.YesNo)
                 If res = Windows.Forms.DialogResult.No Then

@@ -53,10 +53,10 @@ Public Class SaveBobbin
             If frmUSB.rampeachlayer.Checked = True Then My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\CyvaLor\CNC Coil Winder Arm\basic\" + TextBox1.Text, "RampEachLayer", 1) Else My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\CyvaLor\CNC Coil Winder Arm\basic\" + TextBox1.Text, "RampEachLayer", 0)
             If frmUSB.pauseatendofeachlayer.Checked = True Then My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\CyvaLor\CNC Coil Winder Arm\basic\" + TextBox1.Text, "PauseEachLayer", 1) Else My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\CyvaLor\CNC Coil Winder Arm\basic\" + TextBox1.Text, "PauseEachLayer", 0)
             If frmUSB.CheckMoveWireGuide.Checked = True Then My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\CyvaLor\CNC Coil Winder Arm\basic\" + TextBox1.Text, "CheckMoveWireGuide", 1) Else My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\CyvaLor\CNC Coil Winder Arm\basic\" + TextBox1.Text, "CheckMoveWireGuide", 0)
-            ' Refresh the list first; SelectedItem only takes a name already among the combo's
-            ' items.
+            ' Refresh the list first; only a name already among the combo's items can be selected,
+            ' found ignoring case as the registry may list it.
             frmUSB.enreg()
-            frmUSB.ComboBox1.SelectedItem = TextBox1.Text
+            frmUSB.ComboBox1.SelectedIndex = frmUSB.ComboBox1.FindStringExact(TextBox1.Text)
 
             ' Closing only on a write leaves the dialog open after a No, so another name can be
             ' typed.
@@ -79,14 +79,15 @@ Public Class SaveBobbin
         End If
     End Sub
     ''' <summary>
-    ''' Matches subkey names exactly against the typed name; answering Yes leaves passit as it was.
+    ''' Matches subkey names against the typed name, ignoring case as the registry does; answering
+    ''' Yes leaves passit as it was.
     ''' </summary>
     Sub PrintKeys(ByVal rkey As RegistryKey)
         Dim skeynames() As String = rkey.GetSubKeyNames()
         Dim x As String
         For Each x In skeynames
-            Select Case x
-                Case TextBox1.Text
+            Select Case LCase(x)
+                Case LCase(TextBox1.Text)
                     Dim result As Object = MessageBox.Show(TextBox1.Text + " already exists, do you want to overwrite?", "***** Warning *****", MessageBoxButtons.YesNo)
                     If result = DialogResult.No Then
                         passit = 1

@@ -72,8 +72,9 @@ Public Class SavePickup
             End If
             'read back values to populate the pickups combobox
             frmUSB.enreg3()
-            ' The selection is set after the list is reloaded, so the new name can be found in it.
-            frmUSB.ComboBox3.SelectedItem = TextBox1.Text
+            ' The selection is set after the list is reloaded, so the new name can be found in it,
+            ' ignoring case as the registry may list it.
+            frmUSB.ComboBox3.SelectedIndex = frmUSB.ComboBox3.FindStringExact(TextBox1.Text)
             ' The dialog closes only after a save; after a declined overwrite it stays open for
             ' another name.
             Close()
@@ -95,15 +96,15 @@ Public Class SavePickup
         End If
     End Sub
     ''' <summary>
-    ''' Compares every subkey name of the Guitar Pickups key with the typed name and asks before
-    ''' overwriting a match.
+    ''' Compares every subkey name of the Guitar Pickups key with the typed name, ignoring case as
+    ''' the registry does, and asks before overwriting a match.
     ''' </summary>
     Private Sub PrintKeys(ByVal rkey As RegistryKey)
         Dim keynames() As String = rkey.GetSubKeyNames
         Dim keyname As String
         Dim userresponse
         For Each keyname In keynames
-            If keyname = TextBox1.Text Then
+            If LCase(keyname) = LCase(TextBox1.Text) Then
                 userresponse = MessageBox.Show(TextBox1.Text + " already exists, do you want to overwrite?", "***** Warning *****", MessageBoxButtons.YesNo)
                 ' Only a No answer blocks the save; Yes leaves passit at 0, so the existing entry
                 ' is overwritten value by value.

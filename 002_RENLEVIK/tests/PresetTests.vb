@@ -1,0 +1,82 @@
+Imports Microsoft.Win32
+
+Namespace RENLEVIK.Tests
+Public Class PresetTests
+    ''' <summary>Types name into the save window's box and presses its Save.</summary>
+    Private Sub SaveAs(window As Form, name As String)
+        window.Controls.Find("TextBox1", True)(0).Text = name
+        CType(window.Controls.Find("Button1", True)(0), Button).PerformClick()
+    End Sub
+
+    ''' <summary>
+    ''' Saves 55 in box as "name A"; then 6 under the same name, refused at the overwrite question,
+    ''' and as "name B".
+    ''' </summary>
+    Private Sub SaveTwo(open As Button, window As Func(Of Form), box As TextBox, name As String)
+        box.Text = "55"
+        open.PerformClick()
+        SaveAs(window(), name & " A")
+        box.Text = "6"
+        Answer(DialogResult.No)
+        open.PerformClick()
+        SaveAs(window(), name & " A")
+        Assert.Contains("already exists", Boxes.Last())
+        SaveAs(window(), name & " B")
+    End Sub
+
+    ''' <summary>Deletes the chosen preset, at path, with the list's delete button; one stays.</summary>
+    Private Sub DeleteOne(delete As Button, list As ComboBox, path As String, value As String)
+        Answer(DialogResult.Yes)
+        delete.PerformClick()
+        Assert.Null(Registry.GetValue(Key & path, value, Nothing))
+        Assert.Equal(1, list.Items.Count)
+    End Sub
+
+    <Fact>
+    Sub BobbinSavedLoadedOverwrittenDeleted()
+        Run(Sub()
+                Dim form = Start()
+                SaveTwo(form.Button9, Function() Global.My.MyProject.Forms.SaveBobbin, form.GBTotalWinds, "Coil")
+                Assert.Equal("55", CStr(Registry.GetValue(Key & "\basic\Coil A", "Winds", Nothing)))
+                form.ComboBox1.SelectedIndex = form.ComboBox1.FindStringExact("Coil A")
+                Assert.Equal("55", form.GBTotalWinds.Text)
+                form.GBTotalWinds.Text = "9"
+                form.Button9.PerformClick()
+                Answer(DialogResult.Yes)
+                SaveAs(Global.My.MyProject.Forms.SaveBobbin, "Coil A")
+                Assert.Equal("9", CStr(Registry.GetValue(Key & "\basic\Coil A", "Winds", Nothing)))
+                DeleteOne(form.Button11, form.ComboBox1, "\basic\Coil A", "Winds")
+                Assert.Equal("6", form.GBTotalWinds.Text)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Sub PickupSavedLoadedDeleted()
+        Run(Sub()
+                Dim form = Start()
+                form.Button32.PerformClick()
+                SaveTwo(form.Button9, Function() Global.My.MyProject.Forms.SavePickup, form.GBTotalWinds, "Pick")
+                Assert.Equal("55", CStr(Registry.GetValue(Key & "\Guitar Pickups\Pick A", "Winds", Nothing)))
+                ' The pickup list loads its choice when the mode is switched back to pickups.
+                form.ComboBox3.SelectedIndex = form.ComboBox3.FindStringExact("Pick A")
+                form.Button32.PerformClick()
+                form.Button32.PerformClick()
+                Assert.Equal("55", form.GBTotalWinds.Text)
+                DeleteOne(form.Button11, form.ComboBox3, "\Guitar Pickups\Pick A", "Winds")
+            End Sub)
+    End Sub
+
+    <Fact>
+    Sub ScriptSettingsSavedLoadedDeleted()
+        Run(Sub()
+                Dim form = Start()
+                form.TabControl2.SelectedIndex = 1
+                SaveTwo(form.ADButton9, Function() Global.My.MyProject.Forms.SaveAD, form.ADWinds2, "Set")
+                Assert.Equal("55", CStr(Registry.GetValue(Key & "\StandardScriptSettings\Set A", "ADWinds2", Nothing)))
+                form.ADComboBox1.SelectedIndex = form.ADComboBox1.FindStringExact("Set A")
+                Assert.Equal("55", form.ADWinds2.Text)
+                DeleteOne(form.ADButton11, form.ADComboBox1, "\StandardScriptSettings\Set A", "ADWinds2")
+            End Sub)
+    End Sub
+End Class
+End Namespace
