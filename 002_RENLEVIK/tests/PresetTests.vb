@@ -78,5 +78,36 @@ Public Class PresetTests
                 DeleteOne(form.ADButton11, form.ADComboBox1, "\StandardScriptSettings\Set A", "ADWinds2")
             End Sub)
     End Sub
+    <Fact>
+    Sub EachMachineModelSetsItsMotors()
+        Run(Sub()
+                Dim form = Start()
+                form.TabControl2.SelectedIndex = 4
+                ' Button, stored model, motor configuration, bobbin and feeder steps/rev, mm per step.
+                For Each model In {({form.ChooseMini, "Mini", "Mini Coil Winder", "800", "80", "0.0125"}),
+                                   ({form.MiniMK6Select, "Mini2", "Mini Coil Winder MK6", "1600", "1600", "0.0025"}),
+                                   ({form.Choose200mmMK4, "200mmMK4", "200mm Coil Winder", "1600", "1600", "0.0025"}),
+                                   ({form.Choose200mmMK5, "200mmMK5", "200mm Coil Winder MK5/MK6", "1000", "12800", "0.0003125"}),
+                                   ({form.Choose200mmMK6, "200mmMK5", "200mm Coil Winder MK5/MK6", "1000", "12800", "0.0003125"}),
+                                   ({form.ChooseQUAD, "Quad", "Quad Winder MK1", "1000", "10000", "0.0005"}),
+                                   ({form.ChooseQuadmk2, "Quad2", "Quad Winder MK2", "1000", "10000", "0.0005"}),
+                                   ({form.ChooseCustom, "Custom", "Custom", "1000", "12800", "0.00078125"})}
+                    form.Button26.PerformClick()
+                    Assert.True(form.ChooseMachine.Visible)
+                    CType(model(0), Button).PerformClick()
+                    Assert.False(form.ChooseMachine.Visible)
+                    Assert.Equal(model(1), Registry.GetValue(Key, "MachineModel", Nothing))
+                    Assert.Equal({model(2), model(3), model(4), model(5)}, {form.MotorConfig.Text, form.stepsrev.Text, form.FeederStepsPerRev.Text, form.stepmm.Text})
+                    Assert.Equal(model(2), Registry.GetValue(Key, "Motorconfig", Nothing))
+                Next
+                ' A model stored with the chooser turned off is set up at the next start.
+                form = Start(Sub()
+                                 Registry.SetValue(Key, "MachineModel", "Mini")
+                                 Registry.SetValue(Key, "MachineChoose", 1)
+                             End Sub)
+                Assert.False(form.ChooseMachine.Visible)
+                Assert.Equal("Mini Coil Winder", form.MotorConfig.Text)
+            End Sub)
+    End Sub
 End Class
 End Namespace
