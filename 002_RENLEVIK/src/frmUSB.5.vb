@@ -167,14 +167,14 @@ Partial Public Class frmUSB
         ' pickup comes from defaultbobbintype and is used only to tell stored tabs 0 and 1 apart.
         regresult = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\CyvaLor\CNC Coil Winder Arm", "defaultbobbintype", Nothing)
         pickup = regresult
-        Dim checkedbasictab As Object = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\CyvaLor\CNC Coil Winder Arm", "Tab", Nothing)
+        Dim checkedbasictab As Object = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\CyvaLor\CNC Coil Winder Arm", "tab", Nothing)
         If (checkedbasictab Is Nothing) Then
             TabControl2.SelectedIndex = 0
             ComboBox2.SelectedIndex = 0
         Else
 
-            ' Registry value names are not case-sensitive, so "tab" reads the same value as "Tab"
-            ' above.
+            ' Both reads spell "tab" as Button27 writes it: the registry under Mono matches value names
+            ' by case.
             checkedbasictab = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\CyvaLor\CNC Coil Winder Arm", "tab", Nothing)
             ' Stored tabs 0 and 1 both open page 0 and differ only in the mode entry, and each
             ' also requires pickup to match. With any other pairing, such as tab 1 with pickup 0,
@@ -752,13 +752,13 @@ Partial Public Class frmUSB
         End If
 
 
-        ' The value is tested as "Keepalive" and then read as "keepalive". Registry names are not
-        ' case-sensitive, so both refer to the same value.
+        ' Both reads spell "Keepalive" as Button27 writes it: the registry under Mono matches value
+        ' names by case.
         regresult = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\CyvaLor\CNC Coil Winder Arm", "Keepalive", Nothing)
         If (regresult Is Nothing) Then
             keepalive.Checked = False
         Else
-            regresult = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\CyvaLor\CNC Coil Winder Arm", "keepalive", Nothing)
+            regresult = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\CyvaLor\CNC Coil Winder Arm", "Keepalive", Nothing)
             If regresult = 1 Then
                 keepalive.Checked = True
             Else
