@@ -454,7 +454,8 @@ Partial Public Class frmUSB
             COMpickuplist.SelectedIndex = 0
             ComboBox4.Items.Add("Nothing Saved Yet")
 
-            ComboBox2.SelectedIndex = 0
+            ' The second pickup list, as in PrintKeys3; the start-up mode list keeps its setting.
+            ComboBox4.SelectedIndex = 0
             Exit Sub
         End If
 

@@ -74,7 +74,7 @@ Public Class SettingsTests
                 form = Restart()
                 Assert.Equal({"2000", "6400", "2", "0.0003125", "45"}, {form.stepsrev.Text, form.FeederStepsPerRev.Text, form.ballscrewpitch.Text, form.stepmm.Text, form.CDtimeout.Text})
                 Assert.Equal({True, True, False}, {form.keepalive.Checked, form.enabletimeout.Checked, form.CheckPauseCommand.Checked})
-                Assert.Equal(1, form.TabControl2.SelectedIndex)
+                Assert.Equal({1, 2}, {form.TabControl2.SelectedIndex, form.ComboBox2.SelectedIndex})
             End Sub)
     End Sub
     <Fact>
