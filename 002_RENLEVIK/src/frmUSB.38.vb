@@ -377,6 +377,18 @@ LetsExit:
         HomeAuxMap.Enabled = True
     End Sub
 
+    ''' <summary>
+    ''' Sees every key first (KeyPreview). Return ends the click-to-edit in progress, so its wait
+    ''' loop goes on to relock and store the box.
+    ''' </summary>
+    Private Sub frmUSB_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+        If e.KeyCode = Keys.Return AndAlso editinginrpogress = 1 Then
+            editinginrpogress = 0
+            e.SuppressKeyPress = True
+            Exit Sub
+        End If
+    End Sub
+
     Private Sub ChooseQuadmk2_Click(sender As Object, e As System.EventArgs) Handles ChooseQuadmk2.Click
         My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\CyvaLor\CNC Coil Winder Arm", "MachineModel", "Quad2")
         QuadDetect2()
