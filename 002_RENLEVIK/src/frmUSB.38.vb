@@ -377,9 +377,61 @@ LetsExit:
         HomeAuxMap.Enabled = True
     End Sub
 
+    Private Sub DISablekeymappings_Click(sender As Object, e As System.EventArgs) Handles DISablekeymappings.Click
+        ' A Disablebuttons value of 1 turns remote key mapping off; every mapping goes back to
+        ' "Not Used", as Form1_Load does when it reads the 1.
+        My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\CyvaLor\CNC Coil Winder Arm\basic", "Disablebuttons", 1)
+        For Each map In keymaps()
+            map.SelectedIndex = 0
+        Next
+        StartAuxMap.SelectedIndex = 0
+        StopAuxMap.SelectedIndex = 0
+        PauseAuxMap.SelectedIndex = 0
+        HomeAuxMap.SelectedIndex = 0
+        Enablekeymappings.Enabled = True
+        DISablekeymappings.Enabled = False
+        StartAuxMap.Enabled = False
+        StopAuxMap.Enabled = False
+        PauseAuxMap.Enabled = False
+        HomeAuxMap.Enabled = False
+    End Sub
+
+    ''' <summary>
+    ''' The eight key-mapping lists in setkeypress order: start, stop, pause, home, reverse,
+    ''' forward, left, right. Each item index is the key code it maps.
+    ''' </summary>
+    Private Function keymaps() As ComboBox()
+        Return {StartKeyMap, StopKeyMap, PauseKeyMap, HomeKeyMap, ReverseKeyMap, ForwardKeyMap, LeftKeyMap, RightKeyMap}
+    End Function
+
+    ' A key mapping is stored under the name Form1_Load reads it back from (StartKeyMap as
+    ' startkeymapping), in the main key.
+    Private Sub KeyMap_SelectedIndexChanged(sender As Object, e As System.EventArgs) Handles StartKeyMap.SelectedIndexChanged, StopKeyMap.SelectedIndexChanged, PauseKeyMap.SelectedIndexChanged, HomeKeyMap.SelectedIndexChanged, ReverseKeyMap.SelectedIndexChanged, ForwardKeyMap.SelectedIndexChanged, LeftKeyMap.SelectedIndexChanged, RightKeyMap.SelectedIndexChanged
+        My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\CyvaLor\CNC Coil Winder Arm", LCase(sender.Name) & "ping", sender.SelectedIndex)
+    End Sub
+
+    ' The aux input mappings are stored only on a Custom machine, the one customdetected reads
+    ' them back for (StartAuxMap as startauxmapping); other machines have them fixed.
+    Private Sub AuxMap_SelectedIndexChanged(sender As Object, e As System.EventArgs) Handles StartAuxMap.SelectedIndexChanged, StopAuxMap.SelectedIndexChanged, PauseAuxMap.SelectedIndexChanged, HomeAuxMap.SelectedIndexChanged
+        If MotorConfig.Text = "Custom" Then
+            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\CyvaLor\CNC Coil Winder Arm", LCase(sender.Name) & "ping", sender.SelectedIndex)
+        End If
+    End Sub
+
+    ' A click on a key picture shows "PRESS A KEY NOW TO SET"; frmUSB_KeyDown puts the next key
+    ' into the picture's list.
+    Private Sub keypic_Click(sender As Object, e As System.EventArgs) Handles startpic.Click, stoppic.Click, pausepic.Click, homepic.Click, reversepic.Click, forwardpic.Click, leftpic.Click, rightpic.Click
+        setkeypress = Array.IndexOf(New Object() {startpic, stoppic, pausepic, homepic, reversepic, forwardpic, leftpic, rightpic}, sender) + 1
+        presskeytoset.Visible = True
+        presskeytoset.BringToFront()
+    End Sub
+
     ''' <summary>
     ''' Sees every key first (KeyPreview). Return ends the click-to-edit in progress, so its wait
-    ''' loop goes on to relock and store the box.
+    ''' loop goes on to relock and store the box. After a key picture was clicked, the key goes
+    ''' into that picture's list. Otherwise a mapped key presses its button on the Automated
+    ''' Winding, Standard Scripting or Absolute Scripting tab, as the aux inputs do through
+    ''' Timer4_Tick; a disabled button ignores it.
     ''' </summary>
     Private Sub frmUSB_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         If e.KeyCode = Keys.Return AndAlso editinginrpogress = 1 Then
@@ -387,6 +439,31 @@ LetsExit:
             e.SuppressKeyPress = True
             Exit Sub
         End If
+        Dim maps = keymaps()
+        If setkeypress <> 0 Then
+            ' A key past the end of the list has no item and cannot be mapped.
+            If e.KeyCode < maps(setkeypress - 1).Items.Count Then maps(setkeypress - 1).SelectedIndex = e.KeyCode
+            presskeytoset.Visible = False
+            setkeypress = 0
+            e.SuppressKeyPress = True
+            Exit Sub
+        End If
+        ' Mapped keys rest while mappings are disabled, while the LVDT panel holds the keys and
+        ' while a box is being typed into.
+        If disableALLKEYS = 1 OrElse DISablekeymappings.Enabled = False OrElse editinginrpogress = 1 Then Exit Sub
+        If TypeOf ActiveControl Is TextBoxBase AndAlso Not CType(ActiveControl, TextBoxBase).ReadOnly Then Exit Sub
+        If TabControl2.SelectedIndex > 2 Then Exit Sub
+        ' One row per list in keymaps(), one column per tab.
+        Dim buttons = {{Button21, ADButton18, SinmADSTART}, {Button12, ADButton12, SinmButton10}, {Button19, ADButton19, SinmButton15}, {homeit, ADhomeit, SinBEThome}, {reversebobbinjog, ADBobbinjogR, SinButton35}, {forwardbobbinjog, ADBobbinjogF, SinButton34}, {Button24, ADButton24, SinmButton1}, {Button25, ADButton25, SinmButton2}}
+        ' The first list holding this key whose button is enabled acts, so one key can both start
+        ' and stop.
+        For i = 0 To 7
+            If maps(i).SelectedIndex = e.KeyCode AndAlso buttons(i, TabControl2.SelectedIndex).Enabled Then
+                e.SuppressKeyPress = True
+                buttons(i, TabControl2.SelectedIndex).PerformClick()
+                Exit Sub
+            End If
+        Next
     End Sub
 
     Private Sub ChooseQuadmk2_Click(sender As Object, e As System.EventArgs) Handles ChooseQuadmk2.Click
@@ -595,6 +672,23 @@ LetsExit:
 
     Private Sub SinBETjogpitchfeeder_TextChanged(sender As System.Object, e As System.EventArgs) Handles SinBETjogpitchfeeder.TextChanged
 
+    End Sub
+
+    ' The absolute tab's jog amounts unlock on a click; the Enter key relocks and stores them.
+    Private Sub SinBETjog_Click(sender As Object, e As System.EventArgs) Handles SinBETjogdgreebobbin.Click, SinBETjogpitchfeeder.Click
+        sender.ReadOnly = False
+        SinLabel82.Visible = True
+        sender.Focus()
+    End Sub
+
+    ' Stored as DegreePitch (bobbin degrees) or FeederPitch (feeder mm), which Form1_Load reads.
+    Private Sub SinBETjog_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles SinBETjogdgreebobbin.KeyDown, SinBETjogpitchfeeder.KeyDown
+        If e.KeyCode = Keys.Enter Then
+            sender.ReadOnly = True
+            SinLabel82.Visible = False
+            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\CyvaLor\CNC Coil Winder Arm\absolute", If(sender Is SinBETjogdgreebobbin, "DegreePitch", "FeederPitch"), Val(sender.Text))
+            e.SuppressKeyPress = True
+        End If
     End Sub
 
 
