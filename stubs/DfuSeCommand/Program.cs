@@ -38,7 +38,8 @@ static class Program
     }
 
     // Walks the image in 2 KB blocks (one DFU transfer each) and prints "(n)" for every
-    // n = 0..100 as the walk passes n percent of the bytes.
+    // n = 0..100 as the walk passes n percent of the bytes, a few milliseconds apart as a
+    // device's transfers would be, so the bar is seen moving.
     static void Walk(string phase, long total)
     {
         const int Block = 2048;
@@ -46,7 +47,11 @@ static class Program
         for (long done = 0; ; done = Math.Min(total, done + Block))
         {
             int n = total == 0 ? 100 : (int)(done * 100 / total);
-            while (shown < n) Say("Target 00: Upgrading - " + phase + " Phase (" + ++shown + ")");
+            while (shown < n)
+            {
+                Say("Target 00: Upgrading - " + phase + " Phase (" + ++shown + ")");
+                System.Threading.Thread.Sleep(5);
+            }
             if (done == total) break;
         }
     }
