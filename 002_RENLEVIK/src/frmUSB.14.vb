@@ -441,10 +441,11 @@ Reselectit:
         ADButton19.BackColor = Color.DeepSkyBlue
         bobbininscriptrunning = 0
 
-        ' An unplugged port only gives a warning. The run still continues to the hood and firmware
-        ' checks.
+        ' An unplugged port ends the run here: the hood check below would wait for an answer that
+        ' cannot come.
         If TextBox40.Text = "Un-Plugged" Then
             MessageBox.Show("The Coil Winder does not seem to be connected to the USB Port", "CNC Design Coil Winder Arm Controller Software")
+            GoTo nogointextarea
         End If
         checkhood()
         Application.DoEvents()

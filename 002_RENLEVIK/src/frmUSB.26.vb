@@ -293,13 +293,16 @@ firmwarebye:
     End Sub
 
     ''' <summary>
-    ''' Has the same body as ADDisengageMotors_Click, except that it checks the hood state first.
+    ''' Has the same body as ADDisengageMotors_Click, except that it checks the hood state first
+    ''' (after the plug check).
     ''' </summary>
     Private Sub Button54_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DisengageMotors.Click
-        Call checkhood()
         If TextBox40.Text = "Un-Plugged" Then
             MessageBox.Show("The Coil Winder does not seem to be connected to the USB Port", "CNC Design Coil Winder Arm Controller Software")
         Else
+            ' The hood check waits for the controller's answer, so it is only asked once the
+            ' controller is known to be plugged in.
+            Call checkhood()
             Dim result
             If (Val(Mid(Label77.Text, 49, 3)) >= firmwarecheck) Then
             Else

@@ -46,8 +46,11 @@ namespace RENLEVIK
         static long lastX, lastY;
         static int lastLine, lastDir;
 
-        /// <summary>For tests: every packet the device received, 65 bytes each, index 0 the report ID.</summary>
-        public static List<byte[]> Received { get; } = new List<byte[]>();
+        /// <summary>
+        /// For tests: every packet the program handed to hidWriteEx, 65 bytes each, index 0 the
+        /// report ID, including those refused while unplugged or for another VID/PID.
+        /// </summary>
+        public static List<byte[]> Written { get; } = new List<byte[]>();
 
         public static bool ConnectToHID(ref Form targetForm)
         {
@@ -101,10 +104,10 @@ namespace RENLEVIK
 
         public static unsafe bool hidWriteEx(int vendorID, int productID, ref byte pData)
         {
-            if (!plugged || vendorID != VID || Array.IndexOf(PIDs, productID) < 0) return false;
             var p = new byte[65];
             fixed (byte* b = &pData) for (int i = 0; i < 65; i++) p[i] = b[i];
-            Received.Add(p);
+            Written.Add(p);
+            if (!plugged || vendorID != VID || Array.IndexOf(PIDs, productID) < 0) return false;
             Answer(p);
             return true;
         }
@@ -172,10 +175,17 @@ namespace RENLEVIK
                 {
                     var s = job.Segs[job.Seg];
                     double f = Math.Min(1.0, job.Done / (double)Dur(s, job.Buffered));
+                    // A move that reports its turns stops at the last turn it reported, so the
+                    // pause agrees with the counters on screen; the rest is run after the resume.
+                    if (job.Yc > 0)
+                    {
+                        f = (double)job.Yc * TurnStep(s) * (s[42] | s[43] << 8) / U32(s, 6);
+                        job.Done = (long)(f * Dur(s, false));
+                    }
                     x = job.CumX + (long)(U32(s, 2) * f);
                     y = job.CumY + (long)(U32(s, 6) * f);
                     line = job.Buffered ? job.Seg + 1 : 0;
-                    dir = s[1] & 1;
+                    dir = Right(s, x - job.CumX);
                 }
                 Put32(r, 7, x); Put32(r, 11, y); Put32(r, 15, line * 64L);
                 r[19] = (byte)dir;
@@ -195,26 +205,46 @@ namespace RENLEVIK
             }
         }
 
-        // Move time: the slower axis at its frequency (Hz x 100 in bytes 14-17 / 18-21).
+        // Byte 19 of a reply: 1 while the feeder runs right. The program sends bit 0 = 0 for right
+        // (ReverseFeeder swaps both ends alike), and the controller turns the feeder round at the
+        // end of each layer (pulses per layer in bytes 50-53; 80000000 means no layers).
+        static int Right(byte[] s, long x)
+        {
+            long lay = U32(s, 50);
+            long layers = lay > 0 && lay < 80000000 ? x / lay : 0;
+            return ((s[1] & 1) ^ (int)(layers & 1)) == 0 ? 1 : 0;
+        }
+
+        // Move time: the slower axis at its frequency (bytes 14-17 feeder, 18-21 bobbin).
         static long Dur(byte[] s, bool line)
         {
-            double ms = Math.Max(AxisMs(U32(s, 2), U32(s, 14)), AxisMs(U32(s, 6), U32(s, 18)));
+            double ms = Math.Max(AxisMs(U32(s, 2), Hz(s, 14)), AxisMs(U32(s, 6), Hz(s, 18)));
             return (long)Math.Max(line ? 20 : 50, Math.Min(1000, ms));
         }
 
-        static double AxisMs(long pulses, long freq)
+        // A frequency as the program sends it: a DDS tuning word, Hz x 2^28 / 10^6 (its hidden
+        // RawDDS option, checked by default; frmUSB.8.vb calcit).
+        static double Hz(byte[] s, int i) { return U32(s, i) / 268.435456; }
+
+        static double AxisMs(long pulses, double hz)
         {
-            return pulses == 0 ? 0 : freq == 0 ? 1000 : pulses * 100000.0 / freq;
+            return pulses == 0 ? 0 : hz == 0 ? 1000 : pulses * 1000.0 / hz;
         }
 
         // A single move reports a YC at each whole bobbin turn before the last (at most 500, then
         // every few turns); the CD ends it. Returns the turn of the next YC, or 0 when none is left.
         static long NextTurn(byte[] s)
         {
+            long step = TurnStep(s), t = (job.Yc + 1) * step;
+            return step > 0 && t < U32(s, 6) / (s[42] | s[43] << 8) ? t : 0;
+        }
+
+        // Turns between two YC replies of a single move; 0 when it sends none.
+        static long TurnStep(byte[] s)
+        {
             long spr = s[42] | s[43] << 8, y = U32(s, 6);
             if (job.Buffered || spr == 0 || y < 2 * spr) return 0;
-            long n = y / spr, step = (n - 1 + 499) / 500, t = (job.Yc + 1) * step;
-            return t < n ? t : 0;
+            return (y / spr - 1 + 499) / 500;
         }
 
         // Clock time of the job's next reply, or long.MaxValue when nothing is running.
@@ -242,15 +272,15 @@ namespace RENLEVIK
             var s = job.Segs[job.Seg];
             long x = U32(s, 2), y = U32(s, 6), turn = NextTurn(s);
             var r = Reply(turn > 0 ? "YC" : "CD");
-            r[19] = (byte)(s[1] & 1);
+            r[19] = (byte)Right(s, turn > 0 ? x * turn * (s[42] | s[43] << 8) / y : x);
             if (turn > 0)
             {
                 // Speed as OnRead turns it back into RPM: raw x 12000 / steps-per-turn for speed
                 // band 0, x 3000 for band 1, x 60000 for band 3 (byte 38).
                 long spr = s[42] | s[43] << 8;
-                double hz = U32(s, 18) / 100.0;
+                double hz = Hz(s, 18);
                 int band = s[38];
-                long raw = Math.Min(65535, (long)Math.Ceiling(hz / (band == 1 ? 50 : band == 3 ? 1000 : 200)));
+                long raw = Math.Min(65535, (long)Math.Round(hz / (band == 1 ? 50 : band == 3 ? 1000 : 200)));
                 r[5] = (byte)(raw >> 8); r[6] = (byte)raw;
                 Put32(r, 7, x * turn * spr / y); Put32(r, 11, turn * spr);
                 job.Yc++;
