@@ -36,11 +36,11 @@ Public Class KeyTests
                 Assert.Equal(CInt(Keys.F6), Registry.GetValue(Key, "stopkeymapping", Nothing))
                 form.TabControl2.SelectedTab = form.TabPage1
                 form.GBTotalWinds.Text = "40"
-                Dim from = HIDDLLInterface.Received.Count
+                Dim from = HIDDLLInterface.Written.Count
                 Later(300, Sub() Press(Keys.F6))
                 Press(Keys.F5)
                 ' The wind's move (all 40 turns), then the stop.
-                Dim got = HIDDLLInterface.Received.Skip(from).ToList()
+                Dim got = HIDDLLInterface.Written.Skip(from).ToList()
                 Assert.Contains(got, Function(p) BitConverter.ToInt32(p, 6) = 40 * Val(form.stepsrev.Text) And (p(1) And 128) = 0)
                 Assert.Equal(128, got.Last()(1) And 128)
                 Assert.True(form.Button21.Enabled)
@@ -74,10 +74,10 @@ Public Class KeyTests
                 ' A key chosen again stays idle until mappings are enabled.
                 form.StartKeyMap.SelectedIndex = Keys.F5
                 form.TabControl2.SelectedTab = form.TabPage1
-                Dim from = HIDDLLInterface.Received.Count
+                Dim from = HIDDLLInterface.Written.Count
                 Press(Keys.F5)
                 Wait(200)
-                Assert.Equal(from, HIDDLLInterface.Received.Count)
+                Assert.Equal(from, HIDDLLInterface.Written.Count)
                 Assert.True(form.Button21.Enabled)
             End Sub)
     End Sub
