@@ -3,7 +3,7 @@ Namespace RENLEVIK.Tests
 Public Class ManualTests
     ''' <summary>The last packet the controller got.</summary>
     Private Shared Function Last() As Byte()
-        Return HIDDLLInterface.Received(HIDDLLInterface.Received.Count - 1)
+        Return HIDDLLInterface.Written(HIDDLLInterface.Written.Count - 1)
     End Function
 
     <Fact>
@@ -71,24 +71,24 @@ Public Class ManualTests
                 Dim form = Start()
                 form.msover.Checked = True
                 form.GBTotalWinds.Text = "10"
-                Dim before = HIDDLLInterface.Received.Count
+                Dim before = HIDDLLInterface.Written.Count
                 Dim sentBefore = -1
                 Later(300, Sub()
                                Dim notice = Global.My.MyProject.Forms.Manualwinding
-                               If notice.Visible Then sentBefore = HIDDLLInterface.Received.Count
+                               If notice.Visible Then sentBefore = HIDDLLInterface.Written.Count
                                notice.CheckBox1.Checked = True
                                notice.Button1.PerformClick()
                            End Sub)
                 form.Button21.PerformClick()
                 Assert.True(sentBefore > 0, "the wind did not wait for the notice")
-                Assert.DoesNotContain(HIDDLLInterface.Received.Skip(before).Take(sentBefore - before), Function(p) p(44) = 1)
-                Assert.Contains(HIDDLLInterface.Received.Skip(sentBefore), Function(p) p(44) = 1)
+                Assert.DoesNotContain(HIDDLLInterface.Written.Skip(before).Take(sentBefore - before), Function(p) p(44) = 1)
+                Assert.Contains(HIDDLLInterface.Written.Skip(sentBefore), Function(p) p(44) = 1)
                 Assert.Equal(1, CInt(Microsoft.Win32.Registry.GetValue(Key & "\basic", "showmanual", Nothing)))
                 ' Stored "don't show again": the next wind goes on without the notice.
-                Dim count = HIDDLLInterface.Received.Count
+                Dim count = HIDDLLInterface.Written.Count
                 form.Button21.PerformClick()
                 Assert.False(Global.My.MyProject.Forms.Manualwinding.Visible)
-                Assert.Contains(HIDDLLInterface.Received.Skip(count), Function(p) p(44) = 1)
+                Assert.Contains(HIDDLLInterface.Written.Skip(count), Function(p) p(44) = 1)
             End Sub)
     End Sub
 
@@ -113,10 +113,10 @@ Public Class ManualTests
         Run(Sub()
                 Dim form = Start()
                 form.TabControl2.SelectedTab = form.Settings
-                Dim count = HIDDLLInterface.Received.Count
+                Dim count = HIDDLLInterface.Written.Count
                 Answer(DialogResult.No)
                 form.ResetEE.PerformClick()
-                Assert.Equal(count, HIDDLLInterface.Received.Count)
+                Assert.Equal(count, HIDDLLInterface.Written.Count)
                 Answer(DialogResult.Yes)
                 form.ResetEE.PerformClick()
                 Assert.Equal(1, CInt(Last()(59)))
