@@ -1,5 +1,5 @@
 Namespace RENLEVIK.Tests
-''' <summary>Manual Mode tab, the notice, analysis and help windows, and the Settings extras.</summary>
+''' <summary>Manual Mode tab, the override notice, the script analysis window, Settings Backup and Reset Flash.</summary>
 Public Class ManualTests
     ''' <summary>The last packet the controller got.</summary>
     Private Shared Function Last() As Byte()
