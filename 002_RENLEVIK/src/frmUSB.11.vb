@@ -454,7 +454,8 @@ Partial Public Class frmUSB
             COMpickuplist.SelectedIndex = 0
             ComboBox4.Items.Add("Nothing Saved Yet")
 
-            ComboBox2.SelectedIndex = 0
+            ' The second pickup list, as in PrintKeys3; the start-up mode list keeps its setting.
+            ComboBox4.SelectedIndex = 0
             Exit Sub
         End If
 
@@ -638,6 +639,17 @@ Partial Public Class frmUSB
         calcbobbinwire()
         calculateitnow1()
 
+    End Sub
+
+    ''' <summary>
+    ''' A pickup chosen on the Manual Mode tab sets the target windings from its preset. The choice
+    ''' is kept under LastSelected2, which Form1_Load restores.
+    ''' </summary>
+    Private Sub ComboBox4_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox4.SelectedIndexChanged
+        If regcount2 > 0 Then
+            ManualTargetWinds.Text = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\CyvaLor\CNC Coil Winder Arm\Guitar Pickups\" & ComboBox4.SelectedItem, "Winds", Nothing)
+            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\CyvaLor\CNC Coil Winder Arm\Guitar Pickups", "LastSelected2", ComboBox4.SelectedItem)
+        End If
     End Sub
 
     Private Sub ComboBox1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboBox1.Click
