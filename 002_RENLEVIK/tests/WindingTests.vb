@@ -13,14 +13,21 @@ Public Class WindingTests
 
     ''' <summary>The last packet the device got.</summary>
     Private Shared Function LastSent() As Byte()
-        Return HIDDLLInterface.Received(HIDDLLInterface.Received.Count - 1)
+        Return HIDDLLInterface.Written(HIDDLLInterface.Written.Count - 1)
     End Function
 
     <Fact>
     Sub BobbinJogsForwardAndBack()
         Run(Sub()
                 Dim form = Start()
-                form.bobbinjogrev.Text = "2"
+                ' The revolutions are typed into their click-to-edit box, which Return closes.
+                Later(50, Sub()
+                              form.bobbinjogrev.Text = "2"
+                              Press(Keys.Return)
+                          End Sub)
+                Click(form.bobbinjogrev)
+                Assert.True(form.bobbinjogrev.ReadOnly And form.Button21.Enabled)
+                Assert.Equal("2", Registry.GetValue(Key & "\basic", "bobbinrev", Nothing))
                 form.CheckBox3.Checked = True
                 form.forwardbobbinjog.PerformClick()
                 Dim packet = LastSent()
@@ -40,10 +47,10 @@ Public Class WindingTests
                 ' Unplugged, the jog is refused with nothing sent and nothing locked.
                 HIDDLLInterface.Unplug()
                 Assert.True(Pump(Function() form.TextBox40.Text = "Un-Plugged"))
-                Dim count = HIDDLLInterface.Received.Count
+                Dim count = HIDDLLInterface.Written.Count
                 form.forwardbobbinjog.PerformClick()
                 Assert.Contains("connected to the USB Port", Boxes.Last())
-                Assert.Equal(count, HIDDLLInterface.Received.Count)
+                Assert.Equal(count, HIDDLLInterface.Written.Count)
                 Assert.True(form.forwardbobbinjog.Enabled And form.Button21.Enabled)
             End Sub)
     End Sub
@@ -99,7 +106,7 @@ Public Class WindingTests
                 ' The script runner accepts the line and moves the guide forward 2.5 mm at 150.
                 form.ADButton18.PerformClick()
                 Assert.True(Pump(Function() form.ADButton18.Enabled))
-                Dim guide = HIDDLLInterface.Received.Last(Function(p) p(34) = 1)
+                Dim guide = HIDDLLInterface.Written.Last(Function(p) p(34) = 1)
                 Assert.Equal(CLng(2.5 / Val(form.WireMotorResolution.Text)), U32(guide, 2))
                 Assert.Equal(1, CInt(guide(6)))
                 Assert.Equal(200, CInt(guide(7)))
@@ -129,9 +136,9 @@ Public Class WindingTests
 
                 ' Homing: back 80 mm onto the switch, then forward by the offset.
                 form.ADAxisThreeOFFSET.Text = "4"
-                Dim count = HIDDLLInterface.Received.Count
+                Dim count = HIDDLLInterface.Written.Count
                 form.ADHomeAxisthree.PerformClick()
-                Dim moves = HIDDLLInterface.Received.Skip(count).Where(Function(p) p(34) = 1).ToList()
+                Dim moves = HIDDLLInterface.Written.Skip(count).Where(Function(p) p(34) = 1).ToList()
                 Assert.Equal(2, moves.Count)
                 Assert.Equal({16000L, 0, 1}, {U32(moves(0), 2), CLng(moves(0)(6)), CLng(moves(0)(9))})
                 Assert.Equal({800L, 1}, {U32(moves(1), 2), CLng(moves(1)(6))})
@@ -140,10 +147,10 @@ Public Class WindingTests
 
                 ' Without a third axis nothing is sent.
                 form.AxisTHREE.Checked = False
-                count = HIDDLLInterface.Received.Count
+                count = HIDDLLInterface.Written.Count
                 form.Button73.PerformClick()
                 Assert.Equal("There is no 3rd Axis installed", Boxes.Last())
-                Assert.Equal(count, HIDDLLInterface.Received.Count)
+                Assert.Equal(count, HIDDLLInterface.Written.Count)
             End Sub)
     End Sub
 
