@@ -1,6 +1,3 @@
-Imports System.Collections.Generic
-Imports System.Windows.Forms
-
 Namespace RENLEVIK
 ''' <summary>
 ''' The calculation behind the "BETA Insert Ramping" panel (Anapanel). It reads an absolute script,

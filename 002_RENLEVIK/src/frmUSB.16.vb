@@ -57,6 +57,33 @@ Partial Public Class frmUSB
     End Sub
 
     ''' <summary>
+    ''' Stop on the absolute tab. stopbutton sets stopit, which ends whatever job the tab is
+    ''' running (the adorig3 run, homing, a jog), and that job hands the tab back.
+    ''' </summary>
+    Private Sub SinmButton10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SinmButton10.Click
+        ' A homing run borrowed the step fields.
+        If homeoption = 1 Then
+            increments.Text = tempstep
+            ADincrements.Text = adtempstep
+        End If
+        homeoption = 0
+        stopbutton()
+    End Sub
+
+    ''' <summary>
+    ''' Pause and Resume on the absolute tab, for the run adorig3 drives (whattab 4). The PP reply
+    ''' turns the caption to Resume; once resumed it reads Pause again.
+    ''' </summary>
+    Private Sub SinmButton15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SinmButton15.Click
+        If layerpauserunning = 0 Then
+            pausethething()
+        Else
+            pausethething2()
+        End If
+        If pauseit = 0 Then SinmButton15.Text = "Pause"
+    End Sub
+
+    ''' <summary>
     ''' Pause button. While ScriptPaused is 1, a press only clears it and returns, skipping the
     ''' connection and firmware checks.
     ''' </summary>
@@ -108,6 +135,21 @@ Partial Public Class frmUSB
 
     Private Sub ToolStripMenuItem3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem3.Click
         ScriptWindow.Paste()
+    End Sub
+
+    ''' <summary>
+    ''' The same menu for the absolute script editor.
+    ''' </summary>
+    Private Sub CutToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CutToolStripMenuItem.Click
+        Sinmrichtextbox4.Cut()
+    End Sub
+
+    Private Sub CopyToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CopyToolStripMenuItem.Click
+        Sinmrichtextbox4.Copy()
+    End Sub
+
+    Private Sub PasteToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PasteToolStripMenuItem.Click
+        Sinmrichtextbox4.Paste()
     End Sub
 
     ''' <summary>

@@ -163,6 +163,14 @@ jumpout:
         Exit Sub
     End Sub
 
+    ''' <summary>
+    ''' Goto Zero on the absolute tab: the feeder goes back from SinSinBETfeederpos to 0 as a
+    ''' feeder jog of minus that distance, which leaves the position box at zero.
+    ''' </summary>
+    Private Sub Button44_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button44.Click
+        Sinjog(-Val(SinSinBETfeederpos.Text), 0)
+    End Sub
+
   
     ''' <summary>
     ''' Pause at end of layer is forced back off while msover is checked. Otherwise any change turns
@@ -637,6 +645,44 @@ jumpone:
 
         Exit Sub
 
+    End Sub
+
+    ''' <summary>
+    ''' Home Feeder on the absolute tab (Timer4 clicks it for an aux Home), as homeit_Click: seek
+    ''' the switch, move off it by SinBethomingoffset (Seekitnow reads it for whattab 4) and call
+    ''' that point zero. Stop ends the seek.
+    ''' </summary>
+    Private Sub SinBEThome_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SinBEThome.Click
+        If limitinstalled.Checked = False Then
+            MessageBox.Show("Sorry there are no Limit switches installed so homing cannot be used.", "Windcraft Coil Winder Arm Controller Software")
+            Exit Sub
+        End If
+        If Val(Mid(Label77.Text, 49, 3)) >= firmwarecheck Then
+        Else
+            MessageBox.Show("Sorry you need to uprade your firmware to use this software. You should be running Ver  " & firmwarecheck, "Windcraft Coil Winder Arm Controller Software")
+            Exit Sub
+        End If
+        If Not Sinready() Then Exit Sub
+        readone = 0
+        itisrunning = 1
+        replytype = 1
+        stopit = 0
+        homechosen = 1
+        Seek = 0
+        jogit = 1
+        homeitnow()
+        If stopit = 0 Then
+            homechosen = 0
+            Seek = 1
+            checkhood()
+            Application.DoEvents()
+            Seekitnow()
+            SinSinBETfeederpos.Text = "0000.0000000"
+            Seek = 0
+        End If
+        homechosen = 0
+        itisrunning = 0
+        Sinenable(True)
     End Sub
 
     ''' <summary>

@@ -106,6 +106,10 @@ Partial Public Class frmUSB
         showhelpfile()
     End Sub
 
+    Private Sub Button35_Click(sender As Object, e As EventArgs) Handles Button35.Click
+        showhelpfile()
+    End Sub
+
     ''' <summary>
     ''' Reader counts as installed if its key exists under the current user. Otherwise the user is
     ''' asked, with No as the default, and only Yes opens the help.

@@ -354,6 +354,13 @@ firmwarebye:
     End Sub
 
     ''' <summary>
+    ''' Disengage Motors on the absolute tab does what the script tab's button does.
+    ''' </summary>
+    Private Sub Button42_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button42.Click
+        ADDisengageMotors_Click(sender, e)
+    End Sub
+
+    ''' <summary>
     ''' Ticking start loop clears every other option, so the next add inserts only the loop start.
     ''' </summary>
     Private Sub MoreAddloopCHECK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MoreAddloopCHECK.Click

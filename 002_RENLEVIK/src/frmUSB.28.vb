@@ -603,5 +603,86 @@ Botherwise:
         SinButton35.Focus()
 
     End Sub
+
+    ''' <summary>
+    ''' Down arrow: the bobbin forward by SinBETjogdgreebobbin turns, the twin of SinButton35.
+    ''' </summary>
+    Private Sub SinButton34_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SinButton34.Click
+        Sinjog(0, Val(SinBETjogdgreebobbin.Text))
+    End Sub
+
+    ''' <summary>
+    ''' Left and right arrows: the feeder by SinBETjogpitchfeeder mm.
+    ''' </summary>
+    Private Sub SinmButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SinmButton1.Click
+        Sinjog(-Val(SinBETjogpitchfeeder.Text), 0)
+    End Sub
+
+    Private Sub SinmButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SinmButton2.Click
+        Sinjog(Val(SinBETjogpitchfeeder.Text), 0)
+    End Sub
+
+    ''' <summary>
+    ''' The checks before a move of the absolute tab: plugged in (Ascriptplugged) and the hood
+    ''' shut. When they pass, the tab is locked for the move (whattab 4) and True comes back.
+    ''' </summary>
+    Private Function Sinready() As Boolean
+        If Ascriptplugged.Text = "Un-Plugged" Then
+            MsgBox("The Coil Winder does not seem to be connected to the USB Port")
+            Return False
+        End If
+        whattab = 4
+        checkhood()
+        Application.DoEvents()
+        If hoodon = "1" Then Return False
+        Sinenable(False)
+        Return True
+    End Function
+
+    ''' <summary>
+    ''' One jog on the absolute tab, built as SinButton35_Click builds its own: feedermm moves the
+    ''' feeder (below 0 to the left, as Button24) and bobbinturns the bobbin (above 0 forwards).
+    ''' The position boxes follow the move; Stop ends the wait and leaves them.
+    ''' </summary>
+    Private Sub Sinjog(ByVal feedermm As Double, ByVal bobbinturns As Double)
+        If Not Sinready() Then Exit Sub
+        homeoption = 0
+        limitsenable = 1
+        itisrunning = 1
+        fullrev = 0
+        stopit = 0
+        okayish = 0
+
+        ' Left and forward set their bit; the Reverse boxes turn the motor round.
+        If (feedermm < 0) Xor ReverseFeeder.Checked Then bit0value = 1 Else bit0value = 0
+        If (bobbinturns > 0) Xor Reversebobbin.Checked Then bit1value = 1 Else bit1value = 0
+        bit2value = "0"
+        bit3value = "0"
+        bit4value = "0"
+        bit5value = "0"
+        bit6value = "0"
+        bit7value = "0"
+        xpulses.Text = Format(Math.Abs(feedermm) / Val(stepmm.Text), "00000")
+        ypulses.Text = Math.Abs(bobbinturns) * Val(stepsrev.Text)
+        ' The feeder goes at the jog speed, the bobbin at SinButton35's 1000.
+        If bobbinturns = 0 Then basespeed.Text = Val(Jogs.Text) Else basespeed.Text = "1000"
+        tempstep = Val(increments.Text)
+        increments.Text = "20"
+        calcit()
+        sendit()
+        basespeed.Text = 10
+        Do Until okayish = 1 Or stopit = 1
+            Application.DoEvents()
+        Loop
+        increments.Text = tempstep
+
+        If stopit = 0 Then
+            SinSinBETfeederpos.Text = Format(Val(SinSinBETfeederpos.Text) + feedermm, "0000.0000000")
+            BETbobbinpos.Text = Format(Val(BETbobbinpos.Text) + bobbinturns, "0000000.000000")
+        End If
+        fullrev = 1
+        itisrunning = 0
+        Sinenable(True)
+    End Sub
 End Class
 End Namespace

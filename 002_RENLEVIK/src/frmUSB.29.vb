@@ -14,6 +14,39 @@ Partial Public Class frmUSB
     Inherits Form
 
     ''' <summary>
+    ''' Start on the absolute tab (Timer4 clicks it for an aux Start). The tab stays locked, but
+    ''' for Stop and Pause, while adorig3 buffers and runs the script.
+    ''' </summary>
+    Private Sub SinmADSTART_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SinmADSTART.Click
+        Sinenable(False)
+        adorig3()
+        ' Pause goes back to how the next run finds it.
+        SinmButton15.Enabled = False
+        SinmButton15.Text = "Pause"
+        SinmButton15.BackColor = Color.DeepSkyBlue
+        Sinenable(True)
+    End Sub
+
+    ''' <summary>
+    ''' Frees (True) or locks (False) the absolute tab around a job of its own: the set adorig3
+    ''' hands back on its error paths. Stop is the other way round, so a running job can be stopped.
+    ''' </summary>
+    Private Sub Sinenable(ByVal onoff As Boolean)
+        SinmADSTART.Enabled = onoff
+        SinmButton10.Enabled = Not onoff
+        SinGroupBox30.Enabled = onoff
+        SinBETWINDPITCH.Enabled = onoff
+        SinGroupBox27.Enabled = onoff
+        SpeedoverCheck.Enabled = onoff
+        Speedover.Enabled = onoff
+        ReplyFreq.Enabled = onoff
+        Button41.Enabled = onoff
+        Button42.Enabled = onoff
+        Sinmrichtextbox4.Enabled = onoff
+        SinBEThome.Enabled = onoff
+    End Sub
+
+    ''' <summary>
     ''' Checks the machine and the script. Unless the script is already loaded, it loads every line
     ''' into controller memory as a 64-byte command. It then starts the run and polls flags that
     ''' change elsewhere, tracking progress, pauses and repeats until the run stops or finishes.
@@ -1187,7 +1220,8 @@ n2:
 
         Else
 
-            SinmButton15.Enabled = False
+            ' Pause stays open while the run goes on.
+            SinmButton15.Enabled = True
 
         End If
 

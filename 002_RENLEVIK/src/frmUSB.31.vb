@@ -3,7 +3,8 @@ Partial Public Class frmUSB
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Declared without a type, so it holds an Object; the handlers shown only ever reset it to 0.
+    ''' Declared without a type, so it holds an Object. LVDTclick sets it to 1 while the LVDT panel
+    ''' is open, and the panels' exits set it back to 0.
     ''' </summary>
     Dim disableALLKEYS
 
@@ -280,6 +281,120 @@ Partial Public Class frmUSB
 "HKEY_CURRENT_USER\Software\CyvaLor\CNC Coil Winder Arm\LVDT", "LVDTCALC", 1) 'calc1
         End If
 
+    End Sub
+
+    ''' <summary>
+    ''' Opens the LVDT calculator over the absolute tab, with the machine resolutions copied in and
+    ''' the last results cleared. NEXT is grey until Calculate has filled the table.
+    ''' </summary>
+    Private Sub LVDTclick_Click(sender As Object, e As EventArgs) Handles LVDTclick.Click
+        LVDTPanel.Visible = True
+        GroupBox38.Visible = True
+        Label226.Visible = True
+        GroupBox37.Visible = True
+        abramp = 0
+        LVDTPanel.BringToFront()
+
+        LVDTTraversemotorresolution.Text = stepmm.Text
+        ANATraversemotorresolution.Text = stepmm.Text
+        LVDTSpindleMotorResolution.Text = 1 / Val(stepsrev.Text)
+        ANASpindleMotorResolution.Text = 1 / Val(stepsrev.Text)
+        DataGridView1.Rows.Clear()
+        LVDTRichTextBox1.Text = ""
+        FRRichTextBox5.Text = ""
+        finaloutput.Text = ""
+        firstconvert.Text = ""
+        LVDTcalcit()
+        disableALLKEYS = 1
+        Button46.Enabled = False
+        Button46.BackColor = Color.Gray
+        NEXTButton.Enabled = True
+        NEXTButton.BackColor = Color.Gray
+    End Sub
+
+    ''' <summary>
+    ''' Calculate: one table row and one "distance,position,rpm," line per segment, in the LVDT
+    ''' text and in the ramping panel's input (ANARichTextBox1). MCcalc works from turns per inch
+    ''' and the slope; the other mode from the wire size, the density rising along the width.
+    ''' </summary>
+    Private Sub LVDTCalculate3_Click(sender As Object, e As EventArgs) Handles LVDTCalculate3.Click
+        DataGridView1.Rows.Clear()
+        LVDTRichTextBox1.Text = ""
+        ANARichTextBox1.Text = ""
+
+        Dim newpos11 As Object
+        Dim newpos12 As Decimal
+        Dim newpos13 As Double = 0
+        Dim density As Double
+        Dim feedangle, angforce, difference, distance, passed, angphi As Object
+        Dim anglevelocity, angledist, anglestepsrev, startdensity, newout, angfeedmmpersec As Object
+        Dim turner As Object = Val(LVDTTurnPerInch.Text)
+        Dim segment As Object
+        If MCcalc.Checked Then
+            distance = 0
+            passed = Val(LVDTWindingWidth.Text) / Val(LVDTSegments.Text)
+            angphi = 0
+            angledist = turner
+            For segment = 1 To Val(LVDTSegments.Text)
+                ' Each segment winds at the pitch the slope gives at its start.
+                feedangle = Format(1 / angledist, "0000.000000")
+                angforce = Format(feedangle * 25.4, "0000.0000")
+                difference = Format(passed / feedangle, "0000.000")
+                distance = distance + difference
+                newpos13 = Format(newpos13 + difference * feedangle, "0000.0000")
+                DataGridView1.Rows.Add(CStr(segment), CStr(difference), CStr(distance), CStr(feedangle), CStr(angforce), CStr(newpos13), CStr(newpos13 * 25.4), CStr(Val(LVDTRPMout.Text)))
+                LVDTline(distance, newpos13 * 25.4)
+                angphi = angphi + passed
+                angledist = turner + Val(LVDTSlope.Text) * angphi
+            Next
+        Else
+            RichTextBox1.Text = ""
+            angledist = Val(LVDTWindingWidth.Text)
+            difference = Val(LVDTWireSize.Text)
+            anglestepsrev = Val(LVDTSegments.Text)
+            anglevelocity = angledist / anglestepsrev
+            newpos12 = 0
+            ' Turns per unit width run from 1 / wire size at the start to 4 at the end.
+            startdensity = 1 / difference
+            newpos11 = (4 - startdensity) / angledist
+            slopeout.Text = Val(newpos11)
+            For segment = 1 To anglestepsrev
+                newpos13 = segment * anglevelocity
+                density = startdensity + newpos11 * newpos13
+                newout = density * anglevelocity
+                newpos12 = newpos12 + newout
+                angforce = Format(newout, "0000.000")
+                distance = Format(newpos12, "0000.000")
+                feedangle = Format(1 / density, "0000.000000")
+                angfeedmmpersec = Format(25.4 / density, "0000.0000")
+                DataGridView1.Rows.Add(CStr(segment), CStr(angforce), CStr(distance), CStr(feedangle), CStr(angfeedmmpersec), CStr(newpos13), CStr(newpos13 * 25.4), CStr(Val(LVDTRPMout.Text)))
+                LVDTline(distance, newpos13 * 25.4)
+            Next
+        End If
+        NEXTButton.Enabled = True
+        NEXTButton.BackColor = Color.LawnGreen
+    End Sub
+
+    ''' <summary>
+    ''' One "turns,position mm,rpm," line, to the LVDT text and to the ramping panel's input
+    ''' alike. LVRighttoLEFT writes the position negative.
+    ''' </summary>
+    Private Sub LVDTline(ByVal distance As Object, ByVal positionmm As Double)
+        Dim sign As String = ""
+        If LVRighttoLEFT.Checked Then sign = "-"
+        Dim line As String = distance & "," & sign & positionmm & "," & Val(LVDTRPMout.Text) & "," & vbCrLf
+        LVDTRichTextBox1.Text = LVDTRichTextBox1.Text & line
+        ANARichTextBox1.Text = ANARichTextBox1.Text & line
+    End Sub
+
+    ''' <summary>
+    ''' Cancel on the LVDT panel.
+    ''' </summary>
+    Private Sub Button40_Click(sender As Object, e As EventArgs) Handles Button40.Click
+        LVDTPanel.Visible = False
+        LVDTPanel.SendToBack()
+        disableALLKEYS = 0
+        NEXTButton.Enabled = False
     End Sub
 
     Private Sub NEXTButton_Click(sender As Object, e As EventArgs) Handles NEXTButton.Click

@@ -466,6 +466,35 @@ Partial Public Class frmUSB
         End If
     End Sub
 
+    Private Sub LVDTSegments_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LVDTSegments.TextChanged
+        LVDTcalcit()
+        If RadioButton2.Checked = True Then
+            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\CyvaLor\CNC Coil Winder Arm\LVDT\Calc2", "LVDTSegments", Val(LVDTSegments.Text))
+        Else
+            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\CyvaLor\CNC Coil Winder Arm\LVDT\Calc1", "LVDTSegments", Val(LVDTSegments.Text))
+        End If
+    End Sub
+
+    Private Sub LVDTWindingWidth_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LVDTWindingWidth.TextChanged
+        LVDTcalcit()
+        If RadioButton2.Checked = True Then
+            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\CyvaLor\CNC Coil Winder Arm\LVDT\Calc2", "LVDTWindingWidth", Val(LVDTWindingWidth.Text))
+        Else
+            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\CyvaLor\CNC Coil Winder Arm\LVDT\Calc1", "LVDTWindingWidth", Val(LVDTWindingWidth.Text))
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' The winding width and the segment width, each cut down to whole traverse steps.
+    ''' </summary>
+    Private Sub LVDTcalcit()
+        Dim number3 As Object = Int(Val(LVDTWindingWidth.Text) / Val(LVDTTraversemotorresolution.Text))
+        LVDTwindingwidthcalculated.Text = number3 * Val(LVDTTraversemotorresolution.Text)
+        LVDTSegmentWidth.Text = Format(Val(LVDTwindingwidthcalculated.Text) / Val(LVDTSegments.Text), "0000.0000")
+        number3 = Int(Val(LVDTSegmentWidth.Text) / Val(LVDTTraversemotorresolution.Text))
+        LVDTSegmentWidth.Text = number3 * Val(LVDTTraversemotorresolution.Text)
+    End Sub
+
     Private Sub LVDTWireSize_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LVDTWireSize.TextChanged
         If RadioButton2.Checked = True Then
             My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\CyvaLor\CNC Coil Winder Arm\LVDT\Calc2", "LVDTWireSize", Val(LVDTWireSize.Text))

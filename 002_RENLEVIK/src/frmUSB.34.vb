@@ -368,6 +368,35 @@ quitfor:
         My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\CyvaLor\CNC Coil Winder Arm\absolute", "BufDelay2", Val(BufDelay.Text))
     End Sub
     ''' <summary>
+    ''' The script and the speed override are read only while a script is buffered, so any change
+    ''' to them has the next Start buffer it again.
+    ''' </summary>
+    Private Sub Sinmrichtextbox4_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Sinmrichtextbox4.TextChanged
+        bufferloaded = 0
+    End Sub
+    Private Sub Speedover_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Speedover.TextChanged
+        bufferloaded = 0
+    End Sub
+    Private Sub SpeedoverCheck_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SpeedoverCheck.CheckedChanged
+        bufferloaded = 0
+    End Sub
+    ''' <summary>
+    ''' Exact stop and constant velocity are radio partners stored as one value, ExactStop 1 or 0.
+    ''' The choice goes out with every buffered line, so the script is buffered again.
+    ''' </summary>
+    Private Sub ExactStop_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExactStop.CheckedChanged
+        If ExactStop.Checked Then
+            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\CyvaLor\CNC Coil Winder Arm\absolute", "ExactStop", 1)
+        End If
+        bufferloaded = 0
+    End Sub
+    Private Sub constantvelocity_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles constantvelocity.CheckedChanged
+        bufferloaded = 0
+        If constantvelocity.Checked Then
+            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\CyvaLor\CNC Coil Winder Arm\absolute", "ExactStop", 0)
+        End If
+    End Sub
+    ''' <summary>
     ''' Stored as 1 or 0 rather than as a boolean.
     ''' </summary>
     Private Sub Directiondelay_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Directiondelay.CheckedChanged
@@ -389,6 +418,17 @@ quitfor:
     Private Sub closeextraoptions_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles closeextraoptions.Click
         ExactINFO2.Visible = False
         ExactINFO2.SendToBack()
+    End Sub
+    ''' <summary>
+    ''' ABOUT on the absolute tab opens Panel1; its CLOSE button (Button43) puts it away.
+    ''' </summary>
+    Private Sub Button41_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button41.Click
+        Panel1.Visible = True
+        Panel1.BringToFront()
+    End Sub
+    Private Sub Button43_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button43.Click
+        Panel1.Visible = False
+        Panel1.SendToBack()
     End Sub
     Private Sub Machinelabel_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Machinelabel.TextChanged
 

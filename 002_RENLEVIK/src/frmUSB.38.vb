@@ -488,6 +488,14 @@ LetsExit:
         My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\CyvaLor\CNC Coil Winder Arm\absolute", "Countofloop", Val(Countofloop.Text))
     End Sub
 
+    Private Sub ReplyFreq_TextChanged(sender As Object, e As System.EventArgs) Handles ReplyFreq.TextChanged
+        My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\CyvaLor\CNC Coil Winder Arm\absolute", "ReplyFreq", Val(ReplyFreq.Text))
+    End Sub
+
+    Private Sub SinBethomingoffset_TextChanged(sender As Object, e As System.EventArgs) Handles SinBethomingoffset.TextChanged
+        My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\CyvaLor\CNC Coil Winder Arm\absolute", "SinBethomingoffset", Val(SinBethomingoffset.Text))
+    End Sub
+
 
 
     Private Sub TabControl1_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles TabControl1.SelectedIndexChanged
