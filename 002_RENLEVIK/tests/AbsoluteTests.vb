@@ -66,6 +66,9 @@ Public Class AbsoluteTests
                 Assert.False(form.SinmButton10.Enabled)
                 Assert.True(form.Sinmrichtextbox4.Enabled)
                 Assert.Empty(Boxes)
+                ' An edited script is buffered afresh by the next Start.
+                form.Sinmrichtextbox4.Text &= vbLf & "6,1,300,"
+                Assert.Equal(0, CInt(Field("bufferloaded")))
             End Sub)
     End Sub
 
@@ -198,6 +201,9 @@ Public Class AbsoluteTests
                 Assert.True(form.Panel1.Visible)
                 form.Button43.PerformClick()
                 Assert.False(form.Panel1.Visible)
+                Answer(DialogResult.No)
+                form.Button35.PerformClick()
+                Assert.Equal("Is Adobe Reader Installed?", Boxes.Last())
                 form.ReplyFreq.Text = "5"
                 form.SinBethomingoffset.Text = "7"
                 form.ExactStop.Checked = True
@@ -206,6 +212,19 @@ Public Class AbsoluteTests
                 Assert.Equal(1, Microsoft.Win32.Registry.GetValue(Key & "\absolute", "ExactStop", Nothing))
                 form.constantvelocity.Checked = True
                 Assert.Equal(0, Microsoft.Win32.Registry.GetValue(Key & "\absolute", "ExactStop", Nothing))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Sub EditorMenuCutsAndPastesTheScript()
+        Run(Sub()
+                Dim form = StartWith("1,0,300,a" & vbLf & "2,0,300,b")
+                form.Sinmrichtextbox4.Select(0, 10)
+                form.CutToolStripMenuItem.PerformClick()
+                Assert.Equal("2,0,300,b", form.Sinmrichtextbox4.Text)
+                form.Sinmrichtextbox4.Select(form.Sinmrichtextbox4.TextLength, 0)
+                form.PasteToolStripMenuItem.PerformClick()
+                Assert.Equal("2,0,300,b1,0,300,a" & vbLf, form.Sinmrichtextbox4.Text)
             End Sub)
     End Sub
 
