@@ -20,7 +20,7 @@ Public Class AbsoluteTests
 
     ''' <summary>Packets the controller got since count n.</summary>
     Private Function Since(n As Integer) As List(Of Byte())
-        Return HIDDLLInterface.Received.Skip(n).ToList()
+        Return HIDDLLInterface.Written.Skip(n).ToList()
     End Function
 
     Private Const ThreeLines = "10,1,300,a" & vbLf & "20,0,300,b" & vbLf & "30,1,300,c"
@@ -30,7 +30,7 @@ Public Class AbsoluteTests
     ''' the packets sent from Start to the run's end.
     ''' </summary>
     Private Function RunDoing(form As frmUSB, during As Action) As List(Of Byte())
-        Dim n = HIDDLLInterface.Received.Count
+        Dim n = HIDDLLInterface.Written.Count
         Once(Function() Val(form.CommandNumber.Text) >= 1, during)
         form.SinmADSTART.PerformClick()
         Return Since(n)
@@ -44,7 +44,7 @@ Public Class AbsoluteTests
     Sub StartBuffersTypedScriptAndRunsItToTheEnd()
         Run(Sub()
                 Dim form = StartWith("2,1,300,first" & vbLf & "4,0,300,back")
-                Dim n = HIDDLLInterface.Received.Count
+                Dim n = HIDDLLInterface.Written.Count
                 form.SinmADSTART.PerformClick()
                 Dim sent = Since(n)
                 ' Memory reset and init, then the two lines and the added end line, then the run.
@@ -76,7 +76,7 @@ Public Class AbsoluteTests
     Sub StartRefusesAnEmptyScriptAndAFeederPositionOffTheResolution()
         Run(Sub()
                 Dim form = StartWith("")
-                Dim n = HIDDLLInterface.Received.Count
+                Dim n = HIDDLLInterface.Written.Count
                 form.SinmADSTART.PerformClick()
                 Assert.Equal("Please load script or add command first", Boxes.Single())
                 Assert.Empty(Since(n))
@@ -138,17 +138,17 @@ Public Class AbsoluteTests
                 form.SinBETjogpitchfeeder.Text = "2"
                 form.SinBETjogdgreebobbin.Text = "3"
                 form.SinmButton2.PerformClick()
-                Dim p = HIDDLLInterface.Received.Last()
+                Dim p = HIDDLLInterface.Written.Last()
                 Assert.Equal(0, p(1) And 1)
                 Assert.Equal(CLng(2 / Val(form.stepmm.Text)), U32(p, 2))
                 Assert.Equal(0L, U32(p, 6))
                 Assert.Equal("0002.0000000", form.SinSinBETfeederpos.Text)
                 form.SinmButton1.PerformClick()
                 form.SinmButton1.PerformClick()
-                Assert.Equal(1, HIDDLLInterface.Received.Last()(1) And 1)
+                Assert.Equal(1, HIDDLLInterface.Written.Last()(1) And 1)
                 Assert.Equal("-0002.0000000", form.SinSinBETfeederpos.Text)
                 form.SinButton34.PerformClick()
-                p = HIDDLLInterface.Received.Last()
+                p = HIDDLLInterface.Written.Last()
                 Assert.Equal(2, p(1) And 2)
                 Assert.Equal(0L, U32(p, 2))
                 Assert.Equal(CLng(3 * Val(form.stepsrev.Text)), U32(p, 6))
@@ -165,7 +165,7 @@ Public Class AbsoluteTests
                 form.SinBETjogpitchfeeder.Text = "1.5"
                 form.SinmButton1.PerformClick()
                 form.Button44.PerformClick()
-                Dim p = HIDDLLInterface.Received.Last()
+                Dim p = HIDDLLInterface.Written.Last()
                 Assert.Equal(0, p(1) And 1)
                 Assert.Equal(CLng(1.5 / Val(form.stepmm.Text)), U32(p, 2))
                 Assert.Equal("0000.0000000", form.SinSinBETfeederpos.Text)
@@ -179,7 +179,7 @@ Public Class AbsoluteTests
                 Dim form = StartWith("")
                 form.SinBethomingoffset.Text = "2"
                 form.SinmButton2.PerformClick()
-                Dim n = HIDDLLInterface.Received.Count
+                Dim n = HIDDLLInterface.Written.Count
                 form.SinBEThome.PerformClick()
                 Dim sent = Since(n)
                 Assert.Contains(sent, Function(p) p(46) = 1)
@@ -196,7 +196,7 @@ Public Class AbsoluteTests
                 Dim form = StartWith("")
                 Answer(DialogResult.Yes)
                 form.Button42.PerformClick()
-                Assert.Equal(1, HIDDLLInterface.Received.Last()(55))
+                Assert.Equal(1, HIDDLLInterface.Written.Last()(55))
                 form.Button41.PerformClick()
                 Assert.True(form.Panel1.Visible)
                 form.Button43.PerformClick()
