@@ -228,7 +228,9 @@ startingover:
                     If answerback.Text = "start" Then
                         TabControl2.SelectedIndex = 1
 
-                        ADButton18.PerformClick()
+                        ' posted, so this tick ends and later ticks can take "stop" or "pause"
+                        ' while the script runs: Mono fires no timer again inside its own Tick
+                        BeginInvoke(New MethodInvoker(AddressOf ADButton18.PerformClick))
 
                     End If
 

@@ -502,9 +502,8 @@ firmwarebye:
             TPLCombo.SelectedItem = mixtplname.Text
             TPLComboSelect.SelectedItem = mixtplname.Text
 
-
+            MsgBox(" Combination Saved")
         End If
-        MsgBox(" Combination Saved")
 
 
 

@@ -237,10 +237,11 @@ Partial Public Class frmUSB
             maxlines = Sinmrichtextbox4.Lines.Length
             If checkinvalidchrs.Checked = True Then SinProgressBar1.Value = maxlines - 1
 
-            ' Lines emptied by the invalid-character pass are removed here by the same split.
+            ' Lines emptied by the invalid-character pass are removed here by the same split,
+            ' which runs after that pass even when the last line is not blank.
             trouble = Sinmrichtextbox4.Lines(maxlines - 1)
 
-            If trouble = "" Then
+            If trouble = "" Or checkinvalidchrs.Checked Then
 
                 Sinmrichtextbox4.Lines = Sinmrichtextbox4.Text.Split(vbLf.ToCharArray(), StringSplitOptions.RemoveEmptyEntries)
 

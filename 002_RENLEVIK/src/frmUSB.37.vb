@@ -434,9 +434,10 @@ Partial Public Class frmUSB
     Public Function ReceiveSerialData() As String
         Dim Incoming As String
         Try
-            ' ReadExisting returns whatever is buffered without waiting, an empty string if
-            ' nothing has arrived. On a timeout the error text is returned as if it were data.
-            Incoming = SerialPort1.ReadExisting()
+            ' ReadExisting returns whatever is buffered; with nothing buffered Mono's waits
+            ' ReadTimeout and times out, so it is read only when bytes have arrived. On a timeout
+            ' the error text is returned as if it were data.
+            Incoming = If(SerialPort1.BytesToRead > 0, SerialPort1.ReadExisting(), "")
             If Incoming Is Nothing Then
                 Return vbNullString
             Else

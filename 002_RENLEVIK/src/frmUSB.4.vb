@@ -541,7 +541,7 @@ Partial Public Class frmUSB
             If e.Control Then
                 Select Case e.KeyCode
                     Case Keys.C
-                        Clipboard.SetText(LV_LVDT_Table.GetClipboardContent().ToString())
+                        Clipboard.SetText(LV_LVDT_Table.GetClipboardContent().GetText())
 
                     Case Keys.V
                         ' Clipboard text is split into rows on line breaks and into cells on tabs,
