@@ -497,10 +497,11 @@ firmwarebye:
             End If
 
 
-            ' The lists are rebuilt before selecting, so that the new name is one of their items.
+            ' The lists are rebuilt before selecting, so that the new name is one of their items,
+            ' found ignoring case as the registry may list it.
             Call enreg4()
-            TPLCombo.SelectedItem = mixtplname.Text
-            TPLComboSelect.SelectedItem = mixtplname.Text
+            TPLCombo.SelectedIndex = TPLCombo.FindStringExact(mixtplname.Text)
+            TPLComboSelect.SelectedIndex = TPLComboSelect.FindStringExact(mixtplname.Text)
 
             MsgBox(" Combination Saved")
         End If
@@ -510,15 +511,15 @@ firmwarebye:
 
     End Sub
     ''' <summary>
-    ''' Asks once for each subkey whose name matches the entered name. Only a No answer blocks the
-    ''' save.
+    ''' Asks once for each subkey whose name matches the entered name, ignoring case as the
+    ''' registry does. Only a No answer blocks the save.
     ''' </summary>
     Private Sub PrintKeysmtpl(ByVal rkey As Microsoft.Win32.RegistryKey)
         Dim subKeyNames() As String = rkey.GetSubKeyNames
         Dim sname As String
         Dim oops
         For Each sname In subKeyNames
-            If sname = mixtplname.Text Then
+            If LCase(sname) = LCase(mixtplname.Text) Then
                 oops = MessageBox.Show(mixtplname.Text + " already exists, do you want to overwrite?", "***** Warning *****", MessageBoxButtons.YesNo)
                 If oops = DialogResult.No Then
                     passit = 1

@@ -2,7 +2,10 @@ Imports System.IO
 
 Namespace RENLEVIK.Tests
 Public Class LvdtTests
-    ''' <summary>Presses key on the data table.</summary>
+    ''' <summary>
+    ''' Presses key on the data table, raising its KeyDown as Windows does for Ctrl+C, Ctrl+V and
+    ''' Delete (Mono's grid hands those keys to its cell editor instead).
+    ''' </summary>
     Private Sub KeyOnTable(form As frmUSB, key As Keys)
         GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(form.LV_LVDT_Table, New Object() {New KeyEventArgs(key)})
     End Sub

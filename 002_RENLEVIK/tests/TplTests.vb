@@ -19,12 +19,12 @@ Public Class TplTests
         form.SaveMixTPLtolist.PerformClick()
     End Sub
 
-    ''' <summary>Starts in pickup mode with two recipes of 40 and 80 turns.</summary>
+    ''' <summary>Starts in pickup mode with two recipes of 40 and 80 turns (the registry lists the names in lower case).</summary>
     Private Function StartWithRecipes() As frmUSB
         Dim form = Start()
         form.Button32.PerformClick()
         SaveRecipe(form, "tpl1", "40")
-        SaveRecipe(form, "tpl2", "80")
+        SaveRecipe(form, "TPL2", "80")
         Return form
     End Function
 
@@ -34,10 +34,11 @@ Public Class TplTests
                 Dim form = StartWithRecipes()
                 Assert.Equal("40", Registry.GetValue(Recipes & "tpl1", "Winds", Nothing))
                 Assert.Equal({" Combination Saved", " Combination Saved"}, Boxes)
-                ' An existing name asks first; No keeps the saved recipe.
+                Assert.Equal("tpl2", form.TPLCombo.Text)
+                ' An existing name, in any case, asks first; No keeps the saved recipe.
                 Answer(DialogResult.No)
-                SaveRecipe(form, "tpl1", "120")
-                Assert.Equal("tpl1 already exists, do you want to overwrite?", Boxes.Last())
+                SaveRecipe(form, "TPL1", "120")
+                Assert.Equal("TPL1 already exists, do you want to overwrite?", Boxes.Last())
                 Assert.Equal("40", Registry.GetValue(Recipes & "tpl1", "Winds", Nothing))
                 ' 60 turns of 20 a layer make 3 layers: odd layers are refused.
                 SaveRecipe(form, "tpl3", "60")
