@@ -54,24 +54,9 @@ Public Class FirmwareTests
         Dim file = IO.Path.Combine(IO.Path.GetTempPath(), "firmware.dfu")
         IO.File.WriteAllBytes(file, New Byte(10239) {})
         form.TabControl2.SelectedTab = form.FirmwareUpdate
-        PickInDialog(file)
+        AnswerFile(file)
         form.DFUloadBut.PerformClick()
         Return file
     End Function
-
-    ''' <summary>Types file into the open dialog's name box and presses its Open button once the dialog shows.</summary>
-    Private Sub PickInDialog(file As String)
-        Later(100, Sub()
-                       Dim shown = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.GetType().Name = "DialogForm")
-                       If shown Is Nothing Then
-                           PickInDialog(file)
-                           Return
-                       End If
-                       Dim dialog = shown.GetType().GetField("owner", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(shown)
-                       Dim part = Function(name As String) CType(GetType(FileDialog).GetField(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(dialog), Control)
-                       part("fileNameComboBox").Text = file
-                       CType(part("openSaveButton"), Button).PerformClick()
-                   End Sub)
-    End Sub
 End Class
 End Namespace

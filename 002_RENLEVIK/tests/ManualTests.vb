@@ -130,7 +130,7 @@ Public Class ManualTests
                 form.TabControl2.SelectedTab = form.Settings
                 Environment.CurrentDirectory = AppDomain.CurrentDomain.BaseDirectory
                 Dim file = IO.Path.Combine(IO.Path.GetTempPath(), "backup-" & Guid.NewGuid().ToString("N") & ".reg")
-                Later(300, Sub() AnswerSaveDialog(file))
+                AnswerFile(file)
                 form.Button34.PerformClick()
                 Assert.True(Pump(Function() IO.File.Exists(file) AndAlso IO.File.ReadAllText(file).EndsWith(vbCrLf & vbCrLf)))
                 Dim text = IO.File.ReadAllText(file)
@@ -140,22 +140,5 @@ Public Class ManualTests
                 IO.File.Delete(file)
             End Sub)
     End Sub
-
-    ''' <summary>Types fileName into the open save dialog and presses its Save button.</summary>
-    Private Shared Sub AnswerSaveDialog(fileName As String)
-        Dim dialog = Application.OpenForms.Cast(Of Form)().Last(Function(f) f.Visible AndAlso f.Modal)
-        Dim all = Descendants(dialog).ToList()
-        all.OfType(Of ComboBox)().First(Function(c) c.Text = "Coil Winder Settings Backup").Text = fileName
-        all.OfType(Of Button)().First(Function(b) b.Text = "Save").PerformClick()
-    End Sub
-
-    Private Shared Iterator Function Descendants(parent As Control) As IEnumerable(Of Control)
-        For Each child As Control In parent.Controls
-            Yield child
-            For Each grand In Descendants(child)
-                Yield grand
-            Next
-        Next
-    End Function
 End Class
 End Namespace

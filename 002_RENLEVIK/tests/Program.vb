@@ -84,6 +84,26 @@ Friend Module Program
         timer.Start()
     End Sub
 
+    ''' <summary>Answers the next file dialog with path; call before the click that opens it.</summary>
+    Sub AnswerFile(path As String)
+        Later(50, Sub()
+                      Dim open = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.GetType().Name = "DialogForm" AndAlso f.Visible)
+                      If open Is Nothing Then
+                          AnswerFile(path)
+                          Return
+                      End If
+                      Dim flags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+                      Dim dialog = open.GetType().GetField("owner", flags).GetValue(open)
+                      CType(GetType(FileDialog).GetField("fileNameComboBox", flags).GetValue(dialog), ComboBox).Text = path
+                      CType(GetType(FileDialog).GetField("openSaveButton", flags).GetValue(dialog), Button).PerformClick()
+                  End Sub)
+    End Sub
+
+    ''' <summary>A new file name in the temporary folder.</summary>
+    Function TempFile(extension As String) As String
+        Return IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N") & extension)
+    End Function
+
     ''' <summary>The program's main form (its default instance, as the other windows see it).</summary>
     Function Main() As frmUSB
         Return Global.My.MyProject.Forms.frmUSB

@@ -3,29 +3,6 @@ Imports System.Reflection
 Imports Microsoft.Win32
 
 Namespace RENLEVIK.Tests
-''' <summary>File dialogs of the program, answered as a user types a name and presses OK.</summary>
-Friend Module FileDialogs
-    ''' <summary>Answers the next file dialog with path; call before the click that opens it.</summary>
-    Sub AnswerFile(path As String)
-        Later(50, Sub()
-                      Dim open = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.GetType().Name = "DialogForm" AndAlso f.Visible)
-                      If open Is Nothing Then
-                          AnswerFile(path)
-                          Return
-                      End If
-                      Dim flags = BindingFlags.NonPublic Or BindingFlags.Instance
-                      Dim dialog = open.GetType().GetField("owner", flags).GetValue(open)
-                      CType(GetType(FileDialog).GetField("fileNameComboBox", flags).GetValue(dialog), ComboBox).Text = path
-                      CType(GetType(FileDialog).GetField("openSaveButton", flags).GetValue(dialog), Button).PerformClick()
-                  End Sub)
-    End Sub
-
-    ''' <summary>A new file name in the temporary folder.</summary>
-    Function TempFile(extension As String) As String
-        Return Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & extension)
-    End Function
-End Module
-
 Public Class ScriptTests
     Const Header = "CNC 200mm Coil Winder Script Configuration File"
 
