@@ -179,9 +179,9 @@ Partial Public Class frmUSB
             Dim trouble As Object = Sinmrichtextbox4.Lines(maxlines - 1)
             If trouble = "" Then
 
-                ' Splitting on LF with RemoveEmptyEntries removes every blank line, not only the
-                ' trailing one.
-                Sinmrichtextbox4.Lines = Sinmrichtextbox4.Text.Split(vbLf.ToCharArray(), StringSplitOptions.RemoveEmptyEntries)
+                ' Splitting on CR and LF with RemoveEmptyEntries removes every blank line, not only
+                ' the trailing one.
+                Sinmrichtextbox4.Lines = Sinmrichtextbox4.Text.Split(vbCrLf.ToCharArray(), StringSplitOptions.RemoveEmptyEntries)
 
             End If
 
@@ -243,7 +243,7 @@ Partial Public Class frmUSB
 
             If trouble = "" Or checkinvalidchrs.Checked Then
 
-                Sinmrichtextbox4.Lines = Sinmrichtextbox4.Text.Split(vbLf.ToCharArray(), StringSplitOptions.RemoveEmptyEntries)
+                Sinmrichtextbox4.Lines = Sinmrichtextbox4.Text.Split(vbCrLf.ToCharArray(), StringSplitOptions.RemoveEmptyEntries)
 
             End If
             maxlines = Sinmrichtextbox4.Lines.Length

@@ -104,8 +104,8 @@ Public Class ScriptTests
                 Dim form = Start()
                 form.TabControl2.SelectedIndex = 2
                 Dim loaded = TempFile(".csv"), saved = TempFile(".csv")
-                File.WriteAllText(loaded, "10,1,100,first" & vbLf & "oops" & vbLf & "20,2,100," & vbLf)
-                ' The invalid line is taken out, not left blank.
+                File.WriteAllText(loaded, "10,1,100,first" & vbCrLf & "oops" & vbCrLf & "20,2,100," & vbCrLf & "end" & vbCrLf)
+                ' The invalid lines are taken out, not left blank, from a file with CR LF line ends.
                 form.checkinvalidchrs.Checked = True
                 Answer(DialogResult.Yes)
                 AnswerFile(loaded)
