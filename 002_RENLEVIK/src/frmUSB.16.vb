@@ -72,15 +72,35 @@ Partial Public Class frmUSB
 
     ''' <summary>
     ''' Pause and Resume on the absolute tab, for the run adorig3 drives (whattab 4). The PP reply
-    ''' turns the caption to Resume; once resumed it reads Pause again.
+    ''' turns the caption to Resume; once resumed it reads Pause again. With Repeatloop ticked, a
+    ''' Resume at the end of any pass but the last (adorig3 clicks it there) counts the pass and,
+    ''' once the controller has finished the stored lines, has it play them again from the first.
     ''' </summary>
     Private Sub SinmButton15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SinmButton15.Click
+        Dim passdone = Repeatloop.Checked And countloopcounter < Val(Countofloop.Text) - 1 And Val(Sinlinesdone.Text) = Val(Sinlinesloaded.Text)
         If layerpauserunning = 0 Then
             pausethething()
         Else
             pausethething2()
         End If
         If pauseit = 0 Then SinmButton15.Text = "Pause"
+        If Not passdone Then Exit Sub
+
+        Do Until bufferfinish = 1 Or stopit = 1
+            Application.DoEvents()
+        Loop
+        If stopit = 1 Then Exit Sub
+        countloopcounter = countloopcounter + 1
+        loopdonecount.Text = Format(countloopcounter + 1, "000000")
+        ' The start request adorig3 sends, and the end of the pass cleared, so adorig3's loop
+        ' follows the new pass from its first line.
+        startbufferrunning = 1
+        Call calcit()
+        Call sendit()
+        commanddone = 0
+        bufferfinish = 0
+        CommandNumber.Text = "0"
+        Sinlinesdone.Text = "0000000"
     End Sub
 
     ''' <summary>

@@ -19,6 +19,9 @@ Partial Public Class frmUSB
     ''' </summary>
     Private Sub SinmADSTART_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SinmADSTART.Click
         Sinenable(False)
+        ' Each Start begins at pass 1 of a repeat loop.
+        countloopcounter = 0
+        loopdonecount.Text = "000001"
         adorig3()
         ' Pause goes back to how the next run finds it.
         SinmButton15.Enabled = False
@@ -322,7 +325,8 @@ Partial Public Class frmUSB
 
             TextBox8.Text = 0
 
-            stopit = 0
+            ' A Stop pressed while memory was read and reset ends the run before any line is sent.
+            If stopit = 1 Then GoTo bufferloaderend
 
             Sinlinesdone.Text = "0000001"
 
@@ -1220,8 +1224,7 @@ n2:
 
         Else
 
-            ' Pause stays open while the run goes on.
-            SinmButton15.Enabled = True
+            SinmButton15.Enabled = False
 
         End If
 

@@ -36,31 +36,57 @@ Public Class AbsoluteTests
         Return Since(n)
     End Function
 
+    ''' <summary>
+    ''' Starts the run and, as a user does, presses Resume each time the program shows the comment
+    ''' of the line the controller holds at (yellow); gives back the packets sent from Start to the
+    ''' run's end and, in held, each such line's number, comment and the feeder position shown.
+    ''' </summary>
+    Private Function RunResuming(form As frmUSB, held As List(Of String)) As List(Of Byte())
+        Dim n = HIDDLLInterface.Written.Count
+        Dim user As New Timer With {.Interval = 20}
+        AddHandler user.Tick, Sub()
+                                  If form.SinmButton15.Enabled AndAlso form.SinmButton15.Text = "Resume" AndAlso form.comments.BackColor = Drawing.Color.Yellow Then
+                                      held.Add(form.CommandNumber.Text & " " & form.comments.Text.Trim() & " " & form.SinSinBETfeederpos.Text)
+                                      form.SinmButton15.PerformClick()
+                                  End If
+                              End Sub
+        user.Start()
+        form.SinmADSTART.PerformClick()
+        user.Dispose()
+        Return Since(n)
+    End Function
+
     Private Function U32(p As Byte(), i As Integer) As Long
         Return BitConverter.ToUInt32(p, i)
     End Function
 
     <Fact>
-    Sub StartBuffersTypedScriptAndRunsItToTheEnd()
+    Sub StartBuffersTypedScriptAndRunsItHoldingAtZeroSpeedLines()
         Run(Sub()
-                Dim form = StartWith("2,1,300,first" & vbLf & "4,0,300,back")
-                Dim n = HIDDLLInterface.Written.Count
-                form.SinmADSTART.PerformClick()
-                Dim sent = Since(n)
-                ' Memory reset and init, then the two lines and the added end line, then the run.
+                Dim form = StartWith("2,1,300,first" & vbLf & "0,0,0, Pause end of layer 1" & vbLf & "4,0,300,back")
+                Dim held As New List(Of String)
+                Dim sent = RunResuming(form, held)
+                ' Memory reset and init, then the three lines and the added end line, then the run.
                 Assert.Single(sent, Function(p) p(59) = 1)
                 Dim lines = sent.Where(Function(p) p(60) = 1).ToList()
-                Assert.Equal(3, lines.Count)
+                Assert.Equal(4, lines.Count)
                 Assert.Equal(CLng(1 / Val(form.stepmm.Text)), U32(lines(0), 2))
                 Assert.Equal(CLng(2 * Val(form.stepsrev.Text)), U32(lines(0), 6))
-                Assert.Equal(0L, U32(lines(2), 6))
-                Dim go = sent.Last()
-                Assert.Equal(1, go(62))
-                Assert.Equal(CLng(2 / Val(form.stepmm.Text)), U32(go, 2))
-                Assert.Equal(CLng(4 * Val(form.stepsrev.Text)), U32(go, 6))
-                Assert.StartsWith("0,0,0,End Of Script", form.Sinmrichtextbox4.Lines(2))
-                Assert.Equal("0000003", form.Sinlinesloaded.Text)
-                Assert.Equal("0000003", form.Sinlinesdone.Text)
+                Assert.Equal(0L, U32(lines(1), 6))
+                Assert.Equal(0L, U32(lines(3), 6))
+                Dim go = sent.FindIndex(Function(p) p(62) = 1)
+                Assert.Equal(CLng(2 / Val(form.stepmm.Text)), U32(sent(go), 2))
+                Assert.Equal(CLng(4 * Val(form.stepsrev.Text)), U32(sent(go), 6))
+                Assert.StartsWith("0,0,0,End Of Script", form.Sinmrichtextbox4.Lines(3))
+                ' The controller held the run at both zero-speed lines, where the feeder stood still;
+                ' after the start the program sent only the two resumes (bit 3 clear, no pulses).
+                Assert.Equal({"2 Pause end of layer 1 0001.0000000", "4 End Of Script Press Resume 0000.0000000"}, held)
+                Assert.Equal(go + 3, sent.Count)
+                Assert.All(sent.Skip(go + 1), Sub(p) Assert.Equal({0L, 0L}, {p(1) And 8, U32(p, 2)}))
+                Assert.Equal("Pause", form.SinmButton15.Text)
+                Assert.False(form.SinmButton15.Enabled)
+                Assert.Equal("0000004", form.Sinlinesloaded.Text)
+                Assert.Equal("0000004", form.Sinlinesdone.Text)
                 Assert.Equal(1, CInt(Field("bufferloaded")))
                 Assert.True(form.SinmADSTART.Enabled)
                 Assert.False(form.SinmButton10.Enabled)
@@ -92,37 +118,38 @@ Public Class AbsoluteTests
     End Sub
 
     <Fact>
-    Sub PauseAndResumeDuringTheRun()
+    Sub RepeatLoopRunsTheScriptCountofloopTimes()
         Run(Sub()
                 Dim form = StartWith(ThreeLines)
-                Dim paused = "", resumed = "", lineAtPause = ""
-                Dim sent = RunDoing(form, Sub()
-                                              form.SinmButton15.PerformClick()
-                                              paused = form.SinmButton15.Text
-                                              lineAtPause = form.CommandNumber.Text
-                                              Later(300, Sub()
-                                                             form.SinmButton15.PerformClick()
-                                                             resumed = form.SinmButton15.Text
-                                                         End Sub)
-                                          End Sub)
-                Assert.Equal("Resume", paused)
-                Assert.Equal("2", lineAtPause)
-                Assert.Equal("Pause", resumed)
-                ' After the run's start: the pause (bit 3, no feeder pulses), then the resume.
-                Dim go = sent.FindIndex(Function(p) p(62) = 1)
-                Assert.Equal(go + 3, sent.Count)
-                Assert.Equal(8, sent(go + 1)(1) And 8)
-                Assert.Equal(0L, U32(sent(go + 1), 2))
-                Assert.Equal(0, sent(go + 2)(1) And 8)
+                form.Repeatloop.Checked = True
+                form.Countofloop.Text = "2"
+                Dim held As New List(Of String)
+                Dim sent = RunResuming(form, held)
+                ' Two start requests (the feeder moves, so bytes 2-5 are not 0 as in a resume); the
+                ' program resumed the first pass's end itself, the user only the last.
+                Assert.Equal(2, sent.Where(Function(p) p(62) = 1 AndAlso U32(p, 2) > 0).Count())
+                Assert.Equal("000002", form.loopdonecount.Text)
+                Assert.Equal({"4 End Of Script Press Resume 0001.0000000"}, held)
                 Assert.Equal("0000004", form.Sinlinesdone.Text)
-                Assert.Equal(1, CInt(Field("bufferloaded")))
+                Assert.True(form.SinmADSTART.Enabled)
+                Assert.False(form.SinmButton10.Enabled)
             End Sub)
     End Sub
 
     <Fact>
-    Sub StopDuringTheRun()
+    Sub StopDuringTheUploadAndDuringTheRun()
         Run(Sub()
                 Dim form = StartWith(ThreeLines)
+                ' Stop while the controller memory is read: no line is sent, nothing starts.
+                Dim n = HIDDLLInterface.Written.Count
+                Once(Function() Since(n).Any(Function(p) p(58) = 1), Sub() form.SinmButton10.PerformClick())
+                form.SinmADSTART.PerformClick()
+                Dim sent = Since(n)
+                Dim stopAt = sent.FindIndex(Function(p) (p(1) And &H80) <> 0)
+                Assert.InRange(stopAt, 1, sent.Count)
+                Assert.DoesNotContain(sent, Function(p) p(60) = 1 OrElse p(62) = 1)
+                Assert.True(form.SinmADSTART.Enabled)
+
                 Assert.Equal(&H80, RunDoing(form, Sub() form.SinmButton10.PerformClick()).Last()(1) And &H80)
                 Assert.True(Val(form.Sinlinesdone.Text) < 4)
                 Assert.Equal(0, CInt(Field("bufferloaded")))

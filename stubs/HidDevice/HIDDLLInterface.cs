@@ -32,6 +32,7 @@ namespace RENLEVIK
             public int Seg, Yc;          // current segment; YC replies sent in it
             public long Start, Done;     // clock when it last (re)started; ms run before that
             public long CumX, CumY;      // buffered run: pulses of the finished lines
+            public int Held = -1;        // buffered run: the line it last held at
         }
 
         static Form form;
@@ -168,28 +169,7 @@ namespace RENLEVIK
             {
                 if (job != null && !paused) job.Done += now - job.Start;
                 paused = true;
-                var r = Reply("PP");
-                long x = lastX, y = lastY;
-                int line = lastLine, dir = lastDir;
-                if (job != null && job.Seg < job.Segs.Count)
-                {
-                    var s = job.Segs[job.Seg];
-                    double f = Math.Min(1.0, job.Done / (double)Dur(s, job.Buffered));
-                    // A move that reports its turns stops at the last turn it reported, so the
-                    // pause agrees with the counters on screen; the rest is run after the resume.
-                    if (job.Yc > 0)
-                    {
-                        f = (double)job.Yc * TurnStep(s) * (s[42] | s[43] << 8) / U32(s, 6);
-                        job.Done = (long)(f * Dur(s, false));
-                    }
-                    x = job.CumX + (long)(U32(s, 2) * f);
-                    y = job.CumY + (long)(U32(s, 6) * f);
-                    line = job.Buffered ? job.Seg + 1 : 0;
-                    dir = Right(s, x - job.CumX);
-                }
-                Put32(r, 7, x); Put32(r, 11, y); Put32(r, 15, line * 64L);
-                r[19] = (byte)dir;
-                Send(r, 20);
+                Send(PauseReply(), 20);
             }
             else if (paused && U32(p, 2) == 0)             // resume: no reply now
             {
@@ -203,6 +183,34 @@ namespace RENLEVIK
                 job = new Job { Start = now };
                 job.Segs.Add(p);
             }
+        }
+
+        // The PP reply: how far the job has run, the line a buffered run is on (x 64) and the
+        // feeder's direction.
+        static byte[] PauseReply()
+        {
+            var r = Reply("PP");
+            long x = lastX, y = lastY;
+            int line = lastLine, dir = lastDir;
+            if (job != null && job.Seg < job.Segs.Count)
+            {
+                var s = job.Segs[job.Seg];
+                double f = Math.Min(1.0, job.Done / (double)Dur(s, job.Buffered));
+                // A move that reports its turns stops at the last turn it reported, so the
+                // pause agrees with the counters on screen; the rest is run after the resume.
+                if (job.Yc > 0)
+                {
+                    f = (double)job.Yc * TurnStep(s) * (s[42] | s[43] << 8) / U32(s, 6);
+                    job.Done = (long)(f * Dur(s, false));
+                }
+                x = job.CumX + (long)(U32(s, 2) * f);
+                y = job.CumY + (long)(U32(s, 6) * f);
+                line = job.Buffered ? job.Seg + 1 : 0;
+                dir = Right(s, x - job.CumX);
+            }
+            Put32(r, 7, x); Put32(r, 11, y); Put32(r, 15, line * 64L);
+            r[19] = (byte)dir;
+            return r;
         }
 
         // Byte 19 of a reply: 1 while the feeder runs right. The program sends bit 0 = 0 for right
@@ -270,6 +278,14 @@ namespace RENLEVIK
                 return new Ev { Name = "OnRead", Data = e };
             }
             var s = job.Segs[job.Seg];
+            // A buffered line with no pulses and zero speed holds the run there, as a pause, until
+            // it is resumed.
+            if (job.Buffered && job.Held != job.Seg && U32(s, 2) == 0 && U32(s, 6) == 0 && U32(s, 14) == 0 && U32(s, 18) == 0)
+            {
+                job.Held = job.Seg;
+                paused = true;
+                return new Ev { Name = "OnRead", Data = PauseReply() };
+            }
             long x = U32(s, 2), y = U32(s, 6), turn = NextTurn(s);
             var r = Reply(turn > 0 ? "YC" : "CD");
             r[19] = (byte)Right(s, turn > 0 ? x * turn * (s[42] | s[43] << 8) / y : x);
