@@ -71,7 +71,11 @@ Public Class DeviceTests
     Sub StartWindsTheBobbinToItsTurns()
         Run(Sub()
                 Dim form = Start()
-                TypeBobbin(form)
+                ' A long wind, each turn reported: 3000 turns of 0.1 mm on 20 mm.
+                form.TabControl2.SelectedTab = form.TabPage1
+                form.GBBobbinHeight.Text = "20"
+                form.Bwire.Text = "0.1"
+                form.GBTotalWinds.Text = "3000"
                 Dim rpm = 0.0
                 AddHandler form.GBRPM.TextChanged, Sub() rpm = Math.Max(rpm, Val(form.GBRPM.Text))
                 Dim first = HIDDLLInterface.Written.Count
@@ -88,21 +92,21 @@ Public Class DeviceTests
                 ' per turn are the wire size in whole machine steps, CInt(wire / stepmm); a layer
                 ' is CInt(width / that pitch) turns.
                 Dim stepmm = Val(form.stepmm.Text), stepsrev = Val(form.stepsrev.Text)
-                Dim perTurn = CInt(0.25 / stepmm)
-                Dim perLayer = CInt(10 / (perTurn * stepmm))
+                Dim perTurn = CInt(0.1 / stepmm)
+                Dim perLayer = CInt(20 / (perTurn * stepmm))
                 Assert.Equal(0.0003125, stepmm)                  ' the 200mm MK6 chosen at the start
                 Assert.Equal(1000.0, stepsrev)
-                Assert.Equal(800, perTurn)
-                Assert.Equal(40, perLayer)
-                Assert.Equal(perTurn * 100L, U32(p, 2))           ' feeder: 80000
-                Assert.Equal(CLng(100 * stepsrev), U32(p, 6))     ' bobbin: 100000
-                Assert.Equal(CLng(perTurn) * perLayer, U32(p, 50)) ' pulses per layer: 32000
+                Assert.Equal(320, perTurn)
+                Assert.Equal(200, perLayer)
+                Assert.Equal(perTurn * 3000L, U32(p, 2))          ' feeder: 960000
+                Assert.Equal(CLng(3000 * stepsrev), U32(p, 6))    ' bobbin: 3000000
+                Assert.Equal(CLng(perTurn) * perLayer, U32(p, 50)) ' pulses per layer: 64000
                 Assert.Equal(0, p(1) And 1)                       ' feeder starts to the right
                 Assert.Equal(0, p(1) And &H88)                    ' neither pause nor stop
 
-                ' 100 turns at 40 a layer: right 10 mm, back left to 0, then 20 turns right.
-                Assert.Equal("00100.00", form.GBwindscomplete.Text)
-                Assert.Equal("005.0000000", form.Fpos.Text)
+                ' 3000 turns at 200 a layer: fifteen layers, the last ending at the right.
+                Assert.Equal("03000.00", form.GBwindscomplete.Text)
+                Assert.Equal("020.0000000", form.Fpos.Text)
                 Assert.Equal("0000", form.GBRPM.Text)
                 Assert.Equal(0, CInt(Field("itisrunning")))
                 Assert.True(form.Button21.Enabled)

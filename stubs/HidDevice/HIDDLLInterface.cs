@@ -44,7 +44,7 @@ namespace RENLEVIK
         static byte[] current;
         static Job job;
         static long lastX, lastY;
-        static int lastLine, lastDir;
+        static int lastLine, lastDir, turnDir = -1;   // turnDir: byte 19 of the last YC handed over
 
         /// <summary>
         /// For tests: every packet the program handed to hidWriteEx, 65 bytes each, index 0 the
@@ -231,20 +231,19 @@ namespace RENLEVIK
             return pulses == 0 ? 0 : hz == 0 ? 1000 : pulses * 1000.0 / hz;
         }
 
-        // A single move reports a YC at each whole bobbin turn before the last (at most 500, then
-        // every few turns); the CD ends it. Returns the turn of the next YC, or 0 when none is left.
+        // A single move reports a YC at each whole bobbin turn before the last; the CD ends it.
+        // Returns the turn of the next YC, or 0 when none is left.
         static long NextTurn(byte[] s)
         {
             long step = TurnStep(s), t = (job.Yc + 1) * step;
             return step > 0 && t < U32(s, 6) / (s[42] | s[43] << 8) ? t : 0;
         }
 
-        // Turns between two YC replies of a single move; 0 when it sends none.
+        // Turns between two YC replies of a single move: one; 0 when it sends none.
         static long TurnStep(byte[] s)
         {
             long spr = s[42] | s[43] << 8, y = U32(s, 6);
-            if (job.Buffered || spr == 0 || y < 2 * spr) return 0;
-            return (y / spr - 1 + 499) / 500;
+            return job.Buffered || spr == 0 || y < 2 * spr ? 0 : 1;
         }
 
         // Clock time of the job's next reply, or long.MaxValue when nothing is running.
@@ -301,32 +300,46 @@ namespace RENLEVIK
             return new Ev { Name = "OnRead", Data = r };
         }
 
-        // One event per tick. While OnRead runs the timer stays stopped, because OnRead pumps
-        // DoEvents and reads BufferIn again afterwards. The plug handlers may wait in DoEvents for
-        // replies (a firmware read), so they are posted with BeginInvoke and run after this tick
-        // has returned: Mono does not fire a timer again while its Tick handler is running.
+        // Each tick hands over every event that is due, one after another, so that a long move
+        // keeps to its time. It stops after any reply but a turn report, and after a move's first
+        // turn and the turn at which the feeder turns round at a layer's end, so that the
+        // program's loops see each of those before the next reply (the winding loop turns its own
+        // feeder count round between two turns, frmUSB.13.vb startcoilwinding). OnRead pumps
+        // DoEvents and reads BufferIn again afterwards. Mono does not fire a timer again while its
+        // Tick handler is running, so the timer is left running: were it stopped, each of those
+        // DoEvents that found nothing to do would sleep until another timer fell due (15 ms or
+        // more). The plug handlers may wait in DoEvents for replies (a firmware read), so they are
+        // posted with BeginInvoke and run after this tick has returned.
         static void Tick(object sender, EventArgs e)
         {
-            timer.Stop();
-            long now = clock.ElapsedMilliseconds;
-            Ev ev = null;
-            if (queue.Count > 0 && queue[0].Due <= now) { ev = queue[0]; queue.RemoveAt(0); }
-            else if (now >= JobDue()) ev = Step();
-            if (ev == null || ev.Name != "OnRead") Arm();
-            if (ev == null) return;
-            if (ev.Name != "OnRead")
-            {
-                string name = ev.Name;
-                if (form != null && form.IsHandleCreated) form.BeginInvoke((Action)(() => Call(name)));
-                else Call(name);
-                return;
-            }
             try
             {
-                current = ev.Data;
-                if (notify) Call("OnRead");
+                for (bool more = true; more && timer != null; )
+                {
+                    long now = clock.ElapsedMilliseconds;
+                    Ev ev = null;
+                    if (queue.Count > 0 && queue[0].Due <= now) { ev = queue[0]; queue.RemoveAt(0); }
+                    else if (now >= JobDue()) ev = Step();
+                    if (ev == null) return;
+                    if (ev.Name != "OnRead")
+                    {
+                        string name = ev.Name;
+                        if (form != null && form.IsHandleCreated) form.BeginInvoke((Action)(() => Call(name)));
+                        else Call(name);
+                        continue;
+                    }
+                    bool turn = ev.Data[1] == 'Y' && ev.Data[2] == 'C';
+                    more = turn && ev.Data[19] == turnDir;
+                    turnDir = turn ? ev.Data[19] : -1;
+                    try
+                    {
+                        current = ev.Data;
+                        if (notify) Call("OnRead");
+                    }
+                    finally { current = null; }
+                }
             }
-            finally { current = null; Arm(); }
+            finally { Arm(); }
         }
 
         static void Arm()
