@@ -20,7 +20,7 @@ Partial Public Class frmUSB
             callab.Text = "Calculated Bobbin Width"
             ' GetValue returns Nothing when the key or the LastSelected value does not exist.
             Dim selected As Object = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\CyvaLor\CNC Coil Winder Arm\basic", "LastSelected", Nothing)
-            ComboBox1.SelectedItem = selected
+            SelectStored(ComboBox1, selected)
             Button33.Visible = False
             ' Resistance and length inputs apply to pickups only, so they are hidden for bobbins.
             reslabel.Visible = False

@@ -1383,31 +1383,31 @@ Partial Public Class frmUSB
         End If
         If (My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\CyvaLor\CNC Coil Winder Arm\basic", "LastSelected", Nothing)) Is Nothing Then
             My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\CyvaLor\CNC Coil Winder Arm\basic", "LastSelected", 0)
-            ComboBox1.SelectedItem = 0
-            COMbobbinlist.SelectedItem = 0
+            SelectStored(ComboBox1, 0)
+            SelectStored(COMbobbinlist, 0)
         End If
         regresult = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\CyvaLor\CNC Coil Winder Arm\basic", "LastSelected", Nothing)
         ' SelectedItem picks the list entry equal to the stored object. LastSelected is therefore
         ' kept as an item value, not as an index, and the two combos in each pair share one stored
         ' value.
-        ComboBox1.SelectedItem = regresult
-        COMbobbinlist.SelectedItem = regresult
+        SelectStored(ComboBox1, regresult)
+        SelectStored(COMbobbinlist, regresult)
         regresult = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\CyvaLor\CNC Coil Winder Arm\StandardScriptSettings", "LastSelected", Nothing)
         ' The script-engine list keeps its own LastSelected under StandardScriptSettings, separate
         ' from the basic one.
-        ADComboBox1.SelectedItem = regresult
+        SelectStored(ADComboBox1, regresult)
 
         If (My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\CyvaLor\CNC Coil Winder Arm\Guitar Pickups", "LastSelected", Nothing)) Is Nothing Then
             My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\CyvaLor\CNC Coil Winder Arm\Guitar Pickups", "LastSelected", 0)
-            ComboBox3.SelectedItem = 0
-            COMpickuplist.SelectedItem = 0
+            SelectStored(ComboBox3, 0)
+            SelectStored(COMpickuplist, 0)
         End If
         regresult = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\CyvaLor\CNC Coil Winder Arm\Guitar Pickups", "LastSelected", Nothing)
-        ComboBox3.SelectedItem = regresult
-        COMpickuplist.SelectedItem = regresult
+        SelectStored(ComboBox3, regresult)
+        SelectStored(COMpickuplist, regresult)
         ' The second pickup list is restored from LastSelected2. No default is written for it.
         regresult = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\CyvaLor\CNC Coil Winder Arm\Guitar Pickups", "LastSelected2", Nothing)
-        ComboBox4.SelectedItem = regresult
+        SelectStored(ComboBox4, regresult)
 
         switchthem()
         regresult = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\CyvaLor\CNC Coil Winder Arm", "startkeymapping", Nothing)
@@ -1454,6 +1454,15 @@ Partial Public Class frmUSB
         ' must see every restored setting has to come before this line.
         loaded = 1
 
+    End Sub
+
+    ''' <summary>
+    ''' Chooses a stored value in a list as SelectedItem does on Windows: a value the list does not
+    ''' hold (a name since deleted, or the 0 written on a first start) leaves the selection as it
+    ''' was, where Mono would clear it.
+    ''' </summary>
+    Private Sub SelectStored(ByVal list As ComboBox, ByVal value As Object)
+        If value Is Nothing OrElse list.Items.Contains(value) Then list.SelectedItem = value
     End Sub
 
 End Class

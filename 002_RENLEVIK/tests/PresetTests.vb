@@ -15,6 +15,7 @@ Public Class PresetTests
     Private Sub SaveTwo(open As Button, window As Func(Of Form), box As TextBox, name As String)
         box.Text = "55"
         open.PerformClick()
+        Assert.StartsWith("Please Enter new name.", window().Controls.Find("TextBox1", True)(0).Text)
         SaveAs(window(), name & " A")
         box.Text = "6"
         Answer(DialogResult.No)
@@ -36,6 +37,9 @@ Public Class PresetTests
     Sub BobbinSavedLoadedOverwrittenDeleted()
         Run(Sub()
                 Dim form = Start()
+                ' Nothing is saved yet: there is nothing to remove.
+                form.Button11.PerformClick()
+                Assert.Equal({"There are no saved items to remove"}, Boxes)
                 SaveTwo(form.Button9, Function() Global.My.MyProject.Forms.SaveBobbin, form.GBTotalWinds, "Coil")
                 Assert.Equal("55", CStr(Registry.GetValue(Key & "\basic\Coil A", "Winds", Nothing)))
                 form.ComboBox1.SelectedIndex = form.ComboBox1.FindStringExact("Coil A")
@@ -55,6 +59,9 @@ Public Class PresetTests
         Run(Sub()
                 Dim form = Start()
                 form.Button32.PerformClick()
+                ' Nothing is saved yet: there is nothing to remove.
+                form.Button11.PerformClick()
+                Assert.Equal({"There are no saved items to remove"}, Boxes)
                 SaveTwo(form.Button9, Function() Global.My.MyProject.Forms.SavePickup, form.GBTotalWinds, "Pick")
                 Assert.Equal("55", CStr(Registry.GetValue(Key & "\Guitar Pickups\Pick A", "Winds", Nothing)))
                 ' The pickup list loads its choice when the mode is switched back to pickups.

@@ -52,7 +52,6 @@ Public Class ScriptTests
                 form.Button7.PerformClick()
                 form.Button62.PerformClick()
                 form.Button72.PerformClick()
-                form.COMbobbinlist.SelectedItem = "Click for list"
                 form.Button51.PerformClick()
                 Assert.Equal("There is nothing in the list to add", Boxes.Single())
                 form.COMpickuplist.SelectedItem = "pick1"

@@ -160,6 +160,10 @@ Public Class WindingTests
                 Dim form = Start()
                 form.TabControl2.SelectedTab = form.TabPage2
                 form.Button72.PerformClick()
+                ' No pickup is saved yet: there is none to add.
+                form.Button52.PerformClick()
+                Assert.Equal({"There is nothing in the list to add"}, Boxes)
+                Assert.Equal("", form.ScriptWindow.Text)
                 form.ADcomment.Text = "next coil"
                 form.ADpauseMessage.Text = "fit tape"
                 Dim options = {form.AddCommentCheck, form.AddPauseMessageCheck, form.ADDpausebetweencommands, form.addresetcountercommand, form.resetfeederpos, form.MoreAddloopCHECK, form.MoreADDSTOPloopCHECK, form.MoreADreturnzero, form.TurnOutput4On, form.TurnOutput4OFF}
