@@ -98,7 +98,8 @@ Partial Public Class frmUSB
                 Pickupwidth1.Text = staffsearch
                 staffsearch = My.Computer.Registry.GetValue(pickupkey, "BobbinLength", Nothing)
                 Blength.Text = staffsearch
-                staffsearch = My.Computer.Registry.GetValue(pickupkey, "resistance", Nothing)
+                ' Button33 writes Resistance and homeoffset; Mono's registry, unlike Windows', minds the case.
+                staffsearch = My.Computer.Registry.GetValue(pickupkey, "resistance", My.Computer.Registry.GetValue(pickupkey, "Resistance", Nothing))
                 Resistance.Text = staffsearch
                 staffsearch = My.Computer.Registry.GetValue(pickupkey, "ramppause", Nothing)
                 ramppause.Text = staffsearch
@@ -126,7 +127,7 @@ Partial Public Class frmUSB
                 rampeachlayer.Checked = (staffsearch = 1)
                 staffsearch = My.Computer.Registry.GetValue(pickupkey, "PauseEachLayer", Nothing)
                 pauseatendofeachlayer.Checked = (staffsearch = 1)
-                staffsearch = My.Computer.Registry.GetValue(pickupkey, "HomeOffset", Nothing)
+                staffsearch = My.Computer.Registry.GetValue(pickupkey, "HomeOffset", My.Computer.Registry.GetValue(pickupkey, "homeoffset", Nothing))
                 OffsetMM.Text = staffsearch
                 staffsearch = My.Computer.Registry.GetValue(pickupkey, "AxisThreeOFFSET", Nothing)
                 AxisThreeOFFSET.Text = staffsearch

@@ -70,6 +70,10 @@ Public Class PresetTests
                 form.Button32.PerformClick()
                 Assert.Equal("55", form.GBTotalWinds.Text)
                 DeleteOne(form.Button11, form.ComboBox3, "\Guitar Pickups\Pick A", "Winds")
+                ' A factory pickup loads with its resistance and homing offset.
+                form.Button33.PerformClick()
+                form.ComboBox3.SelectedItem = "1954 strat"
+                Assert.Equal({"0.0635", "7956", "5.76K", "10"}, {form.Bwire.Text, form.GBTotalWinds.Text, form.Resistance.Text, form.OffsetMM.Text})
             End Sub)
     End Sub
 
