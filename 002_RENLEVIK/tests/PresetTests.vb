@@ -62,13 +62,18 @@ Public Class PresetTests
                 ' Nothing is saved yet: there is nothing to remove.
                 form.Button11.PerformClick()
                 Assert.Equal({"There are no saved items to remove"}, Boxes)
+                form.Resistance.Text = "7.9"
                 SaveTwo(form.Button9, Function() Global.My.MyProject.Forms.SavePickup, form.GBTotalWinds, "Pick")
                 Assert.Equal("55", CStr(Registry.GetValue(Key & "\Guitar Pickups\Pick A", "Winds", Nothing)))
-                ' The pickup list loads its choice when the mode is switched back to pickups.
+                ' The list shows the last saved (Mono's registry keeps key names in lower case), and
+                ' loads its choice when the mode is switched back to pickups.
+                Assert.Equal("pick b", form.ComboBox3.SelectedItem)
+                form.Resistance.Text = ""
                 form.ComboBox3.SelectedIndex = form.ComboBox3.FindStringExact("Pick A")
                 form.Button32.PerformClick()
                 form.Button32.PerformClick()
-                Assert.Equal("55", form.GBTotalWinds.Text)
+                Assert.Equal({"55", "7.9", "pick a"}, {form.GBTotalWinds.Text, form.Resistance.Text, form.ptype.Text})
+                Assert.Equal("pick a", Registry.GetValue(Key & "\Guitar Pickups", "LastSelected", Nothing))
                 DeleteOne(form.Button11, form.ComboBox3, "\Guitar Pickups\Pick A", "Winds")
                 ' A factory pickup loads with its resistance and homing offset.
                 form.Button33.PerformClick()

@@ -2,8 +2,8 @@ Imports Microsoft.Win32
 
 Namespace RENLEVIK.Tests
 ''' <summary>
-''' Automated Winding and Standard Scripting: the bobbin jogs, pickup presets, AWG conversion, the
-''' wire guide, the script command options and the stored speeds.
+''' Automated Winding and Standard Scripting: the bobbin jogs, AWG conversion, the wire guide, the
+''' script command options and the stored speeds.
 ''' </summary>
 Public Class WindingTests
     ''' <summary>The 32-bit little-endian number at bytes at..at+3 of a packet.</summary>
@@ -52,33 +52,6 @@ Public Class WindingTests
                 Assert.Contains("connected to the USB Port", Boxes.Last())
                 Assert.Equal(count, HIDDLLInterface.Written.Count)
                 Assert.True(form.forwardbobbinjog.Enabled And form.Button21.Enabled)
-            End Sub)
-    End Sub
-
-    <Fact>
-    Sub SavedPickupLoadsIntoMainTab()
-        Run(Sub()
-                Dim form = Start()
-                form.Button32.PerformClick()
-                ' Two pickups saved through the program's own Save window (Mono's registry keeps key
-                ' names in lower case).
-                For Each saved In {New String() {"p90", "0.0635", "10000", "7.9"}, New String() {"single", "0.0711", "8000", "5.6"}}
-                    form.Bwire.Text = saved(1)
-                    form.GBTotalWinds.Text = saved(2)
-                    form.Resistance.Text = saved(3)
-                    form.Button9.PerformClick()
-                    Dim window = Global.My.MyProject.Forms.SavePickup
-                    window.TextBox1.Text = saved(0)
-                    window.Button1.PerformClick()
-                Next
-                Assert.Equal("single", form.ComboBox3.SelectedItem)
-
-                form.ComboBox3.SelectedItem = "p90"
-                Assert.Equal("0.0635", form.Bwire.Text)
-                Assert.Equal("10000", form.GBTotalWinds.Text)
-                Assert.Equal("7.9", form.Resistance.Text)
-                Assert.Equal("p90", form.ptype.Text)
-                Assert.Equal("p90", Registry.GetValue(Key & "\Guitar Pickups", "LastSelected", Nothing))
             End Sub)
     End Sub
 
