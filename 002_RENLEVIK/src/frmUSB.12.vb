@@ -368,6 +368,7 @@ Partial Public Class frmUSB
                     itisrunning = 1
                     Application.DoEvents()
                 Next
+                itisrunning = 0
             Else
                 startcoilwinding()
             End If

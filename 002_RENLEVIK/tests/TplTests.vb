@@ -100,6 +100,9 @@ Public Class TplTests
                 Assert.Equal({40.0, 80.0}, turns.Where(Function(t) t > 0))
                 form.backtopickups.PerformClick()
                 Assert.Equal(0, CInt(Field("tplmode")))
+                ' The run is over: another tab can be picked.
+                form.TabControl2.SelectedTab = form.Settings
+                Assert.Same(form.Settings, form.TabControl2.SelectedTab)
                 File.Delete(list)
             End Sub)
     End Sub
