@@ -121,6 +121,7 @@ Partial Public Class frmUSB
                     counterwind = 0
                     startwinding = 0
                     maxstepscount = 0
+                    Ytotalpulses.Text = 0
                     ADwindingsscript.Text = "00000.000"
                     ADLabel8.Text = Format(Val(ADLabel8.Text) + 1, "000000")
                 ElseIf Mid(Line, 1, 2) = "M5" Then 'ok

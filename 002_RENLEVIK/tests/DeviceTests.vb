@@ -316,17 +316,25 @@ Public Class DeviceTests
                 form.TabControl2.SelectedTab = form.TabPage2
                 form.morecommands.PerformClick()
                 ' Two winding commands added with ADButton7 as a user does: 50 turns to the right,
-                ' then 30 turns back to the left, 0.2 mm wire at 300 RPM.
+                ' then, with the windings counter zeroed between them (M4), 30 turns back to the
+                ' left, 0.2 mm wire at 300 RPM.
                 form.ADwiresize2.Text = "0.2"
                 form.ADSpeedco.Text = "300"
                 form.ADWinds2.Text = "50"
                 form.ADWireRight.Checked = True
                 form.ADButton7.PerformClick()
+                form.Button62.PerformClick()
+                form.Button72.PerformClick()
+                Click(form.addresetcountercommand)
+                form.MoreAddcommand.PerformClick()
+                form.CloseBobbinscript.PerformClick()
+                form.morecommands.PerformClick()
                 form.ADWinds2.Text = "30"
                 form.ADRadioButton5.Checked = True          ' feeder to the left
                 form.ADButton7.PerformClick()
                 Dim lines = form.ScriptWindow.Lines.Where(Function(l) l <> "").ToArray()
                 Assert.Equal({"G1-SR1-WS000.2000000-WI000050.000-BD1-WD1-PA0-SP0300-FR1",
+                              "M4-Zero Windings Counter",
                               "G1-SR1-WS000.2000000-WI000030.000-BD1-WD0-PA0-SP0300-FR1"}, lines)
 
                 Dim first = HIDDLLInterface.Written.Count
@@ -342,8 +350,8 @@ Public Class DeviceTests
                 Assert.Equal(CLng(0.2 / stepmm * 30), U32(moves(1), 2))
                 Assert.Equal(CLng(30 * stepsrev), U32(moves(1), 6))
                 Assert.Equal(1, moves(1)(1) And 1)
-                Assert.Equal("000002", form.ADLabel8.Text)      ' lines run
-                Assert.Equal("00080.000", form.ADwindingsscript.Text)
+                Assert.Equal("000003", form.ADLabel8.Text)      ' lines run
+                Assert.Equal("00030.000", form.ADwindingsscript.Text) ' counted since the M4
                 Assert.Equal("004.0000000", form.ADFpos.Text)   ' 10 mm right, 6 mm back
                 Assert.True(form.ADButton18.Enabled)
                 Assert.Equal(0, CInt(Field("itisrunning")))
