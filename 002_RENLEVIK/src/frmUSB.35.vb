@@ -869,11 +869,11 @@ Partial Public Class frmUSB
         BufferOut(4) = btByte(2)
         BufferOut(5) = btByte(3)
         BufferOut(6) = forward
-        ' Speed per minute / 60 gives speed per second; 1000 / that / 2 is the delay, low byte
-        ' then high byte. For example, 600 gives 50, 0.
+        ' Speed per minute / 60 gives speed per second; 1000 / that / 2 is the delay, rounded,
+        ' low byte then high byte. For example, 600 gives 50, 0, and 700 (42.857) gives 43, 0.
         Dim stepDelay = 1000 / (Val(WIREGUIDEspeed.Text) / 60.0) / 2
-        BufferOut(7) = CByte(Int(stepDelay) Mod 256)
-        BufferOut(8) = CByte(Int(stepDelay) \ 256)
+        BufferOut(7) = CByte(Math.Round(stepDelay) Mod 256)
+        BufferOut(8) = CByte(Math.Round(stepDelay) \ 256)
         If forward = 0 Then BufferOut(9) = homeoption
         BufferOut(0) = 0
         ' Byte 1 is cleared so that a command left in it, such as the all-bits firmware request

@@ -72,17 +72,18 @@ Public Class WindingTests
                 form.TabControl2.SelectedTab = form.TabPage2
                 form.morecommands.PerformClick()
                 form.ThirdAxisMovementMM.Text = "2.5"
-                form.ThirdAxisSPEED.Text = "150"
+                form.ThirdAxisSPEED.Text = "700"
                 form.AddGuideCommand.PerformClick()
-                Assert.Equal("G5-GM02.5000-GD1-PA0-SP0150", form.ScriptWindow.Lines(0))
+                Assert.Equal("G5-GM02.5000-GD1-PA0-SP0700", form.ScriptWindow.Lines(0))
 
-                ' The script runner accepts the line and moves the guide forward 2.5 mm at 150.
+                ' The script runner accepts the line and moves the guide forward 2.5 mm at 700, a
+                ' step delay of 30000 / 700 = 42.857, rounded.
                 form.ADButton18.PerformClick()
                 Assert.True(Pump(Function() form.ADButton18.Enabled))
                 Dim guide = HIDDLLInterface.Written.Last(Function(p) p(34) = 1)
                 Assert.Equal(CLng(2.5 / Val(form.WireMotorResolution.Text)), U32(guide, 2))
                 Assert.Equal(1, CInt(guide(6)))
-                Assert.Equal(200, CInt(guide(7)))
+                Assert.Equal(43, CInt(guide(7)))
                 Assert.Equal("", form.RichTextBox5.Text.Trim())
             End Sub)
     End Sub
