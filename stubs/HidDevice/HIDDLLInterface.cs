@@ -151,7 +151,13 @@ namespace RENLEVIK
                 if (a < lines.Count) Array.Copy(lines[(int)a], 1, r, 1, 64);
                 Send(r, 20);
             }
-            else if (p[58] == 1) Send(Reply("OK"), 20);    // memory count and sector: 0, 0
+            else if (p[58] == 1)                           // memory count: the bytes stored, and the
+            {                                              // start of the 4096-byte sector they end in
+                var r = Reply("OK");
+                long n = lines.Count * 64L;
+                Put32(r, 27, n); Put32(r, 31, n - n % 4096);
+                Send(r, 20);
+            }
             else if (p[57] == 1 && b1 == 0)                // processor ID
             {
                 var r = Reply("ID");
