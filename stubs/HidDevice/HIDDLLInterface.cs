@@ -1,10 +1,9 @@
 // Stand-in for the USB HID winding controller and the Windows HID DLL that the program talked to
 // it through; neither can be had here. It answers each 65-byte packet the way the controller does
-// as the program reads the replies (../../../shared/notes/device.md sections 1, 2 and 2d, checked
-// against frmUSB.6.vb OnRead and the loops that wait on it). Replies are never given inside
-// hidWriteEx: they are queued with a due time and a WinForms Timer hands them over on the UI thread
-// by calling the form's Public OnPlugged / OnUnplugged / OnChanged / OnRead, as the DLL's window
-// messages did.
+// as the program builds the packets (frmUSB.9.vb sendit) and reads the replies (frmUSB.6.vb OnRead
+// and the loops that wait on it). Replies are never given inside hidWriteEx: they are queued with
+// a due time and a WinForms Timer hands them over on the UI thread by calling the form's Public
+// OnPlugged / OnUnplugged / OnChanged / OnRead, as the DLL's window messages did.
 using System;
 using System.Collections.Generic;
 using System.Diagnostics;
@@ -112,8 +111,8 @@ namespace RENLEVIK
             return true;
         }
 
-        // First matching rule wins. Many packets carry bytes left over from earlier ones, so the
-        // order matters; see device.md 2d.
+        // First matching rule wins. Many packets carry bytes left over from earlier ones (BufferOut
+        // is reused from packet to packet, frmUSB.9.vb sendit), so the order matters.
         static void Answer(byte[] p)
         {
             int b1 = p[1];
