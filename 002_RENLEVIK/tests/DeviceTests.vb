@@ -71,7 +71,11 @@ Public Class DeviceTests
     Sub StartWindsTheBobbinToItsTurns()
         Run(Sub()
                 Dim form = Start()
-                TypeBobbin(form)
+                ' A long wind, each turn reported: 3000 turns of 0.1 mm on 20 mm.
+                form.TabControl2.SelectedTab = form.TabPage1
+                form.GBBobbinHeight.Text = "20"
+                form.Bwire.Text = "0.1"
+                form.GBTotalWinds.Text = "3000"
                 Dim rpm = 0.0
                 AddHandler form.GBRPM.TextChanged, Sub() rpm = Math.Max(rpm, Val(form.GBRPM.Text))
                 Dim first = HIDDLLInterface.Written.Count
@@ -88,21 +92,21 @@ Public Class DeviceTests
                 ' per turn are the wire size in whole machine steps, CInt(wire / stepmm); a layer
                 ' is CInt(width / that pitch) turns.
                 Dim stepmm = Val(form.stepmm.Text), stepsrev = Val(form.stepsrev.Text)
-                Dim perTurn = CInt(0.25 / stepmm)
-                Dim perLayer = CInt(10 / (perTurn * stepmm))
+                Dim perTurn = CInt(0.1 / stepmm)
+                Dim perLayer = CInt(20 / (perTurn * stepmm))
                 Assert.Equal(0.0003125, stepmm)                  ' the 200mm MK6 chosen at the start
                 Assert.Equal(1000.0, stepsrev)
-                Assert.Equal(800, perTurn)
-                Assert.Equal(40, perLayer)
-                Assert.Equal(perTurn * 100L, U32(p, 2))           ' feeder: 80000
-                Assert.Equal(CLng(100 * stepsrev), U32(p, 6))     ' bobbin: 100000
-                Assert.Equal(CLng(perTurn) * perLayer, U32(p, 50)) ' pulses per layer: 32000
+                Assert.Equal(320, perTurn)
+                Assert.Equal(200, perLayer)
+                Assert.Equal(perTurn * 3000L, U32(p, 2))          ' feeder: 960000
+                Assert.Equal(CLng(3000 * stepsrev), U32(p, 6))    ' bobbin: 3000000
+                Assert.Equal(CLng(perTurn) * perLayer, U32(p, 50)) ' pulses per layer: 64000
                 Assert.Equal(0, p(1) And 1)                       ' feeder starts to the right
                 Assert.Equal(0, p(1) And &H88)                    ' neither pause nor stop
 
-                ' 100 turns at 40 a layer: right 10 mm, back left to 0, then 20 turns right.
-                Assert.Equal("00100.00", form.GBwindscomplete.Text)
-                Assert.Equal("005.0000000", form.Fpos.Text)
+                ' 3000 turns at 200 a layer: fifteen layers, the last ending at the right.
+                Assert.Equal("03000.00", form.GBwindscomplete.Text)
+                Assert.Equal("020.0000000", form.Fpos.Text)
                 Assert.Equal("0000", form.GBRPM.Text)
                 Assert.Equal(0, CInt(Field("itisrunning")))
                 Assert.True(form.Button21.Enabled)
@@ -312,17 +316,25 @@ Public Class DeviceTests
                 form.TabControl2.SelectedTab = form.TabPage2
                 form.morecommands.PerformClick()
                 ' Two winding commands added with ADButton7 as a user does: 50 turns to the right,
-                ' then 30 turns back to the left, 0.2 mm wire at 300 RPM.
+                ' then, with the windings counter zeroed between them (M4), 30 turns back to the
+                ' left, 0.2 mm wire at 300 RPM.
                 form.ADwiresize2.Text = "0.2"
                 form.ADSpeedco.Text = "300"
                 form.ADWinds2.Text = "50"
                 form.ADWireRight.Checked = True
                 form.ADButton7.PerformClick()
+                form.Button62.PerformClick()
+                form.Button72.PerformClick()
+                Click(form.addresetcountercommand)
+                form.MoreAddcommand.PerformClick()
+                form.CloseBobbinscript.PerformClick()
+                form.morecommands.PerformClick()
                 form.ADWinds2.Text = "30"
                 form.ADRadioButton5.Checked = True          ' feeder to the left
                 form.ADButton7.PerformClick()
                 Dim lines = form.ScriptWindow.Lines.Where(Function(l) l <> "").ToArray()
                 Assert.Equal({"G1-SR1-WS000.2000000-WI000050.000-BD1-WD1-PA0-SP0300-FR1",
+                              "M4-Zero Windings Counter",
                               "G1-SR1-WS000.2000000-WI000030.000-BD1-WD0-PA0-SP0300-FR1"}, lines)
 
                 Dim first = HIDDLLInterface.Written.Count
@@ -338,8 +350,8 @@ Public Class DeviceTests
                 Assert.Equal(CLng(0.2 / stepmm * 30), U32(moves(1), 2))
                 Assert.Equal(CLng(30 * stepsrev), U32(moves(1), 6))
                 Assert.Equal(1, moves(1)(1) And 1)
-                Assert.Equal("000002", form.ADLabel8.Text)      ' lines run
-                Assert.Equal("00080.000", form.ADwindingsscript.Text)
+                Assert.Equal("000003", form.ADLabel8.Text)      ' lines run
+                Assert.Equal("00030.000", form.ADwindingsscript.Text) ' counted since the M4
                 Assert.Equal("004.0000000", form.ADFpos.Text)   ' 10 mm right, 6 mm back
                 Assert.True(form.ADButton18.Enabled)
                 Assert.Equal(0, CInt(Field("itisrunning")))

@@ -15,6 +15,7 @@ Public Class PresetTests
     Private Sub SaveTwo(open As Button, window As Func(Of Form), box As TextBox, name As String)
         box.Text = "55"
         open.PerformClick()
+        Assert.StartsWith("Please Enter new name.", window().Controls.Find("TextBox1", True)(0).Text)
         SaveAs(window(), name & " A")
         box.Text = "6"
         Answer(DialogResult.No)
@@ -36,6 +37,9 @@ Public Class PresetTests
     Sub BobbinSavedLoadedOverwrittenDeleted()
         Run(Sub()
                 Dim form = Start()
+                ' Nothing is saved yet: there is nothing to remove.
+                form.Button11.PerformClick()
+                Assert.Equal({"There are no saved items to remove"}, Boxes)
                 SaveTwo(form.Button9, Function() Global.My.MyProject.Forms.SaveBobbin, form.GBTotalWinds, "Coil")
                 Assert.Equal("55", CStr(Registry.GetValue(Key & "\basic\Coil A", "Winds", Nothing)))
                 form.ComboBox1.SelectedIndex = form.ComboBox1.FindStringExact("Coil A")
@@ -55,14 +59,26 @@ Public Class PresetTests
         Run(Sub()
                 Dim form = Start()
                 form.Button32.PerformClick()
+                ' Nothing is saved yet: there is nothing to remove.
+                form.Button11.PerformClick()
+                Assert.Equal({"There are no saved items to remove"}, Boxes)
+                form.Resistance.Text = "7.9"
                 SaveTwo(form.Button9, Function() Global.My.MyProject.Forms.SavePickup, form.GBTotalWinds, "Pick")
                 Assert.Equal("55", CStr(Registry.GetValue(Key & "\Guitar Pickups\Pick A", "Winds", Nothing)))
-                ' The pickup list loads its choice when the mode is switched back to pickups.
+                ' The list shows the last saved (Mono's registry keeps key names in lower case), and
+                ' loads its choice when the mode is switched back to pickups.
+                Assert.Equal("pick b", form.ComboBox3.SelectedItem)
+                form.Resistance.Text = ""
                 form.ComboBox3.SelectedIndex = form.ComboBox3.FindStringExact("Pick A")
                 form.Button32.PerformClick()
                 form.Button32.PerformClick()
-                Assert.Equal("55", form.GBTotalWinds.Text)
+                Assert.Equal({"55", "7.9", "pick a"}, {form.GBTotalWinds.Text, form.Resistance.Text, form.ptype.Text})
+                Assert.Equal("pick a", Registry.GetValue(Key & "\Guitar Pickups", "LastSelected", Nothing))
                 DeleteOne(form.Button11, form.ComboBox3, "\Guitar Pickups\Pick A", "Winds")
+                ' A factory pickup loads with its resistance and homing offset.
+                form.Button33.PerformClick()
+                form.ComboBox3.SelectedItem = "1954 strat"
+                Assert.Equal({"0.0635", "7956", "5.76K", "10"}, {form.Bwire.Text, form.GBTotalWinds.Text, form.Resistance.Text, form.OffsetMM.Text})
             End Sub)
     End Sub
 

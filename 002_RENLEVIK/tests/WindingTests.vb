@@ -2,8 +2,8 @@ Imports Microsoft.Win32
 
 Namespace RENLEVIK.Tests
 ''' <summary>
-''' Automated Winding and Standard Scripting: the bobbin jogs, pickup presets, AWG conversion, the
-''' wire guide, the script command options and the stored speeds.
+''' Automated Winding and Standard Scripting: the bobbin jogs, AWG conversion, the wire guide, the
+''' script command options and the stored speeds.
 ''' </summary>
 Public Class WindingTests
     ''' <summary>The 32-bit little-endian number at bytes at..at+3 of a packet.</summary>
@@ -56,33 +56,6 @@ Public Class WindingTests
     End Sub
 
     <Fact>
-    Sub SavedPickupLoadsIntoMainTab()
-        Run(Sub()
-                Dim form = Start()
-                form.Button32.PerformClick()
-                ' Two pickups saved through the program's own Save window (Mono's registry keeps key
-                ' names in lower case).
-                For Each saved In {New String() {"p90", "0.0635", "10000", "7.9"}, New String() {"single", "0.0711", "8000", "5.6"}}
-                    form.Bwire.Text = saved(1)
-                    form.GBTotalWinds.Text = saved(2)
-                    form.Resistance.Text = saved(3)
-                    form.Button9.PerformClick()
-                    Dim window = Global.My.MyProject.Forms.SavePickup
-                    window.TextBox1.Text = saved(0)
-                    window.Button1.PerformClick()
-                Next
-                Assert.Equal("single", form.ComboBox3.SelectedItem)
-
-                form.ComboBox3.SelectedItem = "p90"
-                Assert.Equal("0.0635", form.Bwire.Text)
-                Assert.Equal("10000", form.GBTotalWinds.Text)
-                Assert.Equal("7.9", form.Resistance.Text)
-                Assert.Equal("p90", form.ptype.Text)
-                Assert.Equal("p90", Registry.GetValue(Key & "\Guitar Pickups", "LastSelected", Nothing))
-            End Sub)
-    End Sub
-
-    <Fact>
     Sub AwgConvertsToWireDiameter()
         Run(Sub()
                 Dim form = Start()
@@ -99,17 +72,18 @@ Public Class WindingTests
                 form.TabControl2.SelectedTab = form.TabPage2
                 form.morecommands.PerformClick()
                 form.ThirdAxisMovementMM.Text = "2.5"
-                form.ThirdAxisSPEED.Text = "150"
+                form.ThirdAxisSPEED.Text = "700"
                 form.AddGuideCommand.PerformClick()
-                Assert.Equal("G5-GM02.5000-GD1-PA0-SP0150", form.ScriptWindow.Lines(0))
+                Assert.Equal("G5-GM02.5000-GD1-PA0-SP0700", form.ScriptWindow.Lines(0))
 
-                ' The script runner accepts the line and moves the guide forward 2.5 mm at 150.
+                ' The script runner accepts the line and moves the guide forward 2.5 mm at 700, a
+                ' step delay of 30000 / 700 = 42.857, rounded.
                 form.ADButton18.PerformClick()
                 Assert.True(Pump(Function() form.ADButton18.Enabled))
                 Dim guide = HIDDLLInterface.Written.Last(Function(p) p(34) = 1)
                 Assert.Equal(CLng(2.5 / Val(form.WireMotorResolution.Text)), U32(guide, 2))
                 Assert.Equal(1, CInt(guide(6)))
-                Assert.Equal(200, CInt(guide(7)))
+                Assert.Equal(43, CInt(guide(7)))
                 Assert.Equal("", form.RichTextBox5.Text.Trim())
             End Sub)
     End Sub
@@ -160,6 +134,10 @@ Public Class WindingTests
                 Dim form = Start()
                 form.TabControl2.SelectedTab = form.TabPage2
                 form.Button72.PerformClick()
+                ' No pickup is saved yet: there is none to add.
+                form.Button52.PerformClick()
+                Assert.Equal({"There is nothing in the list to add"}, Boxes)
+                Assert.Equal("", form.ScriptWindow.Text)
                 form.ADcomment.Text = "next coil"
                 form.ADpauseMessage.Text = "fit tape"
                 Dim options = {form.AddCommentCheck, form.AddPauseMessageCheck, form.ADDpausebetweencommands, form.addresetcountercommand, form.resetfeederpos, form.MoreAddloopCHECK, form.MoreADDSTOPloopCHECK, form.MoreADreturnzero, form.TurnOutput4On, form.TurnOutput4OFF}
