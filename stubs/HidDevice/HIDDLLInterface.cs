@@ -45,6 +45,7 @@ namespace RENLEVIK
         static Job job;
         static long lastX, lastY;
         static int lastLine, lastDir, turnDir = -1;   // turnDir: byte 19 of the last YC handed over
+        static long heldUntil;                        // no turn report before this clock time
 
         /// <summary>
         /// For tests: every packet the program handed to hidWriteEx, 65 bytes each, index 0 the
@@ -267,7 +268,7 @@ namespace RENLEVIK
             var s = job.Segs[job.Seg];
             long d = Dur(s, job.Buffered), t = NextTurn(s);
             if (t > 0) d = d * t * (s[42] | s[43] << 8) / U32(s, 6);
-            return job.Start - job.Done + d;
+            return Math.Max(heldUntil, job.Start - job.Done + d);
         }
 
         static Ev Step()
@@ -323,14 +324,16 @@ namespace RENLEVIK
 
         // Each tick hands over every event that is due, one after another, so that a long move
         // keeps to its time. It stops after any reply but a turn report, and after a move's first
-        // turn and the turn at which the feeder turns round at a layer's end, so that the
-        // program's loops see each of those before the next reply (the winding loop turns its own
-        // feeder count round between two turns, frmUSB.13.vb startcoilwinding). OnRead pumps
-        // DoEvents and reads BufferIn again afterwards. Mono does not fire a timer again while its
-        // Tick handler is running, so the timer is left running: were it stopped, each of those
-        // DoEvents that found nothing to do would sleep until another timer fell due (15 ms or
-        // more). The plug handlers may wait in DoEvents for replies (a firmware read), so they are
-        // posted with BeginInvoke and run after this tick has returned.
+        // turn and the turn at which the feeder turns round at a layer's end; the next turn report
+        // is then held back 50 ms (heldUntil), so that the program's loops see each of those
+        // before the next reply (the winding loop turns its own feeder count round between two
+        // turns, frmUSB.13.vb startcoilwinding; a timer due at once would fire again within the
+        // same DoEvents). OnRead pumps DoEvents and reads BufferIn again afterwards. Mono does not
+        // fire a timer again while its Tick handler is running, so the timer is left running: were
+        // it stopped, each of those DoEvents that found nothing to do would sleep until another
+        // timer fell due (15 ms or more). Arm restarts it, counting from the tick's end. The plug
+        // handlers may wait in DoEvents for replies (a firmware read), so they are posted with
+        // BeginInvoke and run after this tick has returned.
         static void Tick(object sender, EventArgs e)
         {
             try
@@ -358,6 +361,7 @@ namespace RENLEVIK
                         if (notify) Call("OnRead");
                     }
                     finally { current = null; }
+                    if (turn && !more) heldUntil = clock.ElapsedMilliseconds + 50;
                 }
             }
             finally { Arm(); }
@@ -368,7 +372,8 @@ namespace RENLEVIK
             if (timer == null) return;
             long next = Math.Min(queue.Count > 0 ? queue[0].Due : long.MaxValue, JobDue());
             long wait = next - clock.ElapsedMilliseconds;
-            timer.Interval = (int)Math.Max(1, Math.Min(20, wait));
+            timer.Stop();
+            timer.Interval = (int)Math.Max(1, Math.Min(50, wait));
             timer.Start();
         }
 
