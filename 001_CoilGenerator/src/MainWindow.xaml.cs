@@ -269,6 +269,7 @@ namespace CoilGenerator
         }
         private void ExportModel(string fileName)
         {
+            Directory.CreateDirectory(@"C:\tmp\");
             this.plot.Export(@"C:\tmp\" + fileName + ".obj");
         }
 
@@ -691,10 +692,10 @@ namespace CoilGenerator
             this.LayerPoints = new List<Layers>();
             this.Bwidth = (Override_Settings.IsChecked.Value) ? Convert.ToDouble(CSV_B_Width_tb.Text) : this.Actual_Bobbin_Width;
             this.BDiameter = (Override_Settings.IsChecked.Value) ? Convert.ToDouble(CSV_B_Diameter_tb.Text) : BDiameter;
-            this.WireRes = Convert.ToInt32(WireRes_tb.Text);
-            // Res_tb and WireRes_tb must hold whole numbers, since Convert.ToInt32 rejects decimal
-            // text.
-            this.Res = Convert.ToInt32(Res_tb.Text);
+            // The validation accepts any number above zero, so a decimal is rounded up to the
+            // next whole division (Convert.ToInt32 rejects decimal text).
+            this.WireRes = Convert.ToInt32(Math.Ceiling(Convert.ToDouble(WireRes_tb.Text)));
+            this.Res = Convert.ToInt32(Math.Ceiling(Convert.ToDouble(Res_tb.Text)));
             this.LineThickness = Convert.ToDouble(LineThick_tb.Text);
             this.Wirecolor = Colors.Black;
             this.Wiresize = (Override_Settings.IsChecked.Value) ? Convert.ToDouble(CSV_WireSize_tb.Text) : this.Wiresize;
@@ -830,8 +831,10 @@ namespace CoilGenerator
             {
                 this.FinalCom = 1;
             }
-            // Spins until the worker has set FinalCom to 2, either after closing the last segment
-            // or on cancel.
+            if (this.CSVlinecount <= 0)
+                this.FinalCom = 2;
+            // Spins until FinalCom is 2: set by the worker after closing the last segment or on
+            // cancel, or above when there are no rows.
             while (FinalCom != 2)
             {
 
