@@ -113,10 +113,10 @@ namespace RENLEVIK
 		private void PrintKeys(RegistryKey rkey)
 		{
 			string[] subKeyNames = rkey.GetSubKeyNames();
-			// Every subkey name is compared, not just the first, and the match is case-sensitive,
-			// so "bobbin1" and "Bobbin1" count as different names here.
+			// Every subkey name is compared, not just the first, and the match ignores case,
+			// as registry key names do, so "bobbin1" and "Bobbin1" count as the same name here.
 			foreach (string sKey in subKeyNames) {
-				if (Operators.CompareString(sKey, TextBox1.Text, false) == 0) {
+				if (Operators.CompareString(sKey, TextBox1.Text, true) == 0) {
 					object result = MessageBox.Show(TextBox1.Text + " already exists, do you want to overwrite?", "***** Warning *****", MessageBoxButtons.YesNo);
 					if (Operators.ConditionalCompareObjectEqual(result, DialogResult.No, false)) {
 						passit = 1;
