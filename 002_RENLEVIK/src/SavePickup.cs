@@ -248,7 +248,7 @@ namespace RENLEVIK
                 // Retrieve all the subkey names.
                 var rkey = Registry.CurrentUser.OpenSubKey("Software\\CyvaLor\\CNC Coil Winder Arm\\Guitar Pickups");
                
-                // May show the overwrite prompt once for each subkey whose name matches exactly.
+                // May show the overwrite prompt once for each subkey whose name matches, ignoring case.
                 PrintKeys(rkey);
                 rkey.Close();
 
@@ -366,9 +366,9 @@ namespace RENLEVIK
             foreach (string subKeyName in subKeyNames)
             {
 
-                // The comparison is exact and case-sensitive, so only an identical spelling
-                // triggers the prompt.
-                if (subKeyName == TextBox1.Text)
+                // The comparison ignores case, as registry key names do, so any spelling
+                // that names the same key triggers the prompt.
+                if (string.Equals(subKeyName, TextBox1.Text, StringComparison.OrdinalIgnoreCase))
                 {
                     var answer = MessageBox.Show(TextBox1.Text + " already exists, do you want to overwrite?", "***** Warning *****", MessageBoxButtons.YesNo);
                 
