@@ -7,6 +7,11 @@ namespace RENLEVIK
 		private void Button67_Click(object sender, global::System.EventArgs e)
 		{
 			TPLWireSizeResult.Text = Microsoft.VisualBasic.CompilerServices.Conversions.ToString(Microsoft.VisualBasic.Conversion.Val(RequiredBobbinWidthCALC.Text) / Microsoft.VisualBasic.Conversion.Val(RequiredTPLCALC.Text));
+			if (Microsoft.VisualBasic.Conversion.Val(TPLfeederCALC.Text) == 0)
+			{
+				Microsoft.VisualBasic.Interaction.MsgBox("Sorry you cannot have the feeder set to zero, please change your settings.");
+				return;
+			}
 			int optr1 = checked((int)System.Math.Round(Microsoft.VisualBasic.Conversion.Val(TPLWireSizeResult.Text) / Microsoft.VisualBasic.Conversion.Val(TPLfeederCALC.Text)));
 			TPLWireSizeResult.Text = Microsoft.VisualBasic.CompilerServices.Conversions.ToString(optr1 * Microsoft.VisualBasic.Conversion.Val(TPLfeederCALC.Text));
 			TPLBobbinWidthResult.Text = Microsoft.VisualBasic.CompilerServices.Conversions.ToString(Microsoft.VisualBasic.Conversion.Val(RequiredTPLCALC.Text) * Microsoft.VisualBasic.Conversion.Val(TPLWireSizeResult.Text));
