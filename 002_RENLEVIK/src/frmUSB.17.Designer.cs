@@ -218,7 +218,7 @@ namespace RENLEVIK
                                 decimal remainder = default(decimal);
                                 decimal resolution = new decimal(Conversion.Val(this.stepmm.Text));
                                 decimal requestedPosition = new decimal(Conversion.Val(feederField));
-                                remainder = decimal.Remainder(requestedPosition, resolution);
+                                remainder = decimal.Remainder(decimal.Divide(decimal.Multiply(requestedPosition, new decimal(Conversion.Val(this.FeederStepsPerRev.Text))), new decimal(Conversion.Val(this.ballscrewpitch.Text))), decimal.One);
                                 bool feederMisaligned = decimal.Compare(remainder, decimal.Zero) != 0;
                                 if (feederMisaligned)
                                 {
@@ -256,7 +256,7 @@ namespace RENLEVIK
                                 remainder = default(decimal);
                                 resolution = new decimal(1.0 / Conversion.Val(this.stepsrev.Text));
                                 requestedPosition = new decimal(Conversion.Val(bobbinField));
-                                remainder = decimal.Remainder(requestedPosition, resolution);
+                                remainder = decimal.Remainder(decimal.Multiply(requestedPosition, new decimal(Conversion.Val(this.stepsrev.Text))), decimal.One);
                                 bool bobbinMisaligned = decimal.Compare(remainder, decimal.Zero) != 0;
                                 if (bobbinMisaligned)
                                 {
@@ -541,6 +541,14 @@ namespace RENLEVIK
                                 Application.DoEvents();
                                 lineIndex++;
                             }
+                            else
+                            {
+                                this.part1BobbinPosStore[lineIndex + 1] = this.part1BobbinPosStore[lineIndex];
+                                this.part2FeedPosStore[lineIndex + 1] = this.part2FeedPosStore[lineIndex];
+                                this.part3SpeedPosStore[lineIndex + 1] = this.part3SpeedPosStore[lineIndex];
+                                this.commentsinline[lineIndex + 1] = "";
+                                lineIndex++;
+                            }
                             bool stopRequested = Operators.ConditionalCompareObjectEqual(this.stopit, 1, false);
                             if (stopRequested)
                             {
@@ -612,9 +620,9 @@ namespace RENLEVIK
                             bool paused = Operators.ConditionalCompareObjectEqual(this.pauseit, 1, false);
                             if (paused)
                             {
-                                currentLine = this.Sinmrichtextbox4.Lines[(int)Math.Round(Conversion.Val(this.CommandNumber.Text) - 1.0)];
+                                currentLine = this.Sinmrichtextbox4.Lines[Math.Max(0, (int)Math.Round(Conversion.Val(this.CommandNumber.Text) - 1.0))];
                                 this.Sinmrichtextbox4.HideSelection = false;
-                                this.Sinmrichtextbox4.Select(this.Sinmrichtextbox4.GetFirstCharIndexFromLine((int)Math.Round(Conversion.Val(this.CommandNumber.Text) - 1.0)), Strings.Len(currentLine));
+                                this.Sinmrichtextbox4.Select(this.Sinmrichtextbox4.GetFirstCharIndexFromLine(Math.Max(0, (int)Math.Round(Conversion.Val(this.CommandNumber.Text) - 1.0))), Strings.Len(currentLine));
                                 this.SinSinBETfeederpos.Text = Conversions.ToString(this.part2FeedPosStore[(int)Math.Round(Conversion.Val(this.CommandNumber.Text))]);
                                 this.BETbobbinpos.Text = Conversions.ToString(this.part1BobbinPosStore[(int)Math.Round(Conversion.Val(this.CommandNumber.Text))]);
                                 this.comments.BackColor = Color.Yellow;
