@@ -252,8 +252,8 @@ namespace RENLEVIK
 
 			}
 			// The 200ESkit and MiniESkit blocks both write limitinstalled and esinstalled. The
-			// MiniESkit block runs second, so when MiniESkit is not 1 it clears those two boxes
-			// even if 200ESkit set them.
+			// MiniESkit block runs second; when MiniESkit is not 1 it leaves those two boxes as
+			// the 200ESkit block set them.
 			object skit200 = RENLEVIK.My.MyProject.Computer.Registry.GetValue("HKEY_CURRENT_USER\\Software\\CyvaLor\\CNC Coil Winder Arm", "200ESkit", null);
 			if (Operators.ConditionalCompareObjectEqual(skit200, 1, false))
 			{
@@ -283,8 +283,8 @@ namespace RENLEVIK
 			{
 
 				MiniESkitinstalled.Checked = false;
-				limitinstalled.Checked = false;
-				esinstalled.Checked = false;
+				limitinstalled.Checked = ESkitinstalled.Checked;
+				esinstalled.Checked = ESkitinstalled.Checked;
 			}
 
 			// A missing MachineModel brings back the chooser even if MachineChoose hid it above.
@@ -1160,24 +1160,24 @@ namespace RENLEVIK
 			pauseboundary.Text = Conversions.ToString(PauseBoundary);
 
 
-			// BobJogSpeed gets "80" here, but the read further down replaces it with an empty text
-			// if bobbinjogspeed is absent.
+			// BobJogSpeed gets "80" here, and the read further down keeps it if bobbinjogspeed is
+			// absent.
 			if (RENLEVIK.My.MyProject.Computer.Registry.GetValue("HKEY_CURRENT_USER\\Software\\CyvaLor\\CNC Coil Winder Arm" + "", "bobbinjogspeed", null) == null)
 			{
 				BobJogSpeed.Text = "80";
 			}
 
 
-			// The same pattern applies: when MaxManualRPM is absent, the read below replaces this
-			// default with an empty text.
+			// The same pattern applies: when MaxManualRPM is absent, the read below keeps this
+			// default.
 			if (RENLEVIK.My.MyProject.Computer.Registry.GetValue("HKEY_CURRENT_USER\\Software\\CyvaLor\\CNC Coil Winder Arm" + "\\Guitar Pickups", "MaxManualRPM", null) == null)
 			{
 				MaxManualRPM.Text = "1000";
 			}
 			object getmaxrpmman = RENLEVIK.My.MyProject.Computer.Registry.GetValue("HKEY_CURRENT_USER\\Software\\CyvaLor\\CNC Coil Winder Arm" + "\\Guitar Pickups", "MaxManualRPM", null);
-			MaxManualRPM.Text = Conversions.ToString(getmaxrpmman);
+			MaxManualRPM.Text = Conversions.ToString(getmaxrpmman ?? MaxManualRPM.Text);
 			object bobbinjogspeed = RENLEVIK.My.MyProject.Computer.Registry.GetValue("HKEY_CURRENT_USER\\Software\\CyvaLor\\CNC Coil Winder Arm" + "", "bobbinjogspeed", null);
-			BobJogSpeed.Text = Conversions.ToString(bobbinjogspeed);
+			BobJogSpeed.Text = Conversions.ToString(bobbinjogspeed ?? BobJogSpeed.Text);
 
 
 			// These boxes are read first and given their default afterwards, so an absent value
