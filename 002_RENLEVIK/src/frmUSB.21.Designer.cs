@@ -74,7 +74,7 @@ namespace RENLEVIK
             for (int i = 0, loopTo2 = windsPerLayer - 2; i <= loopTo2; i++)
                 adddatarows2();
             var coll = new List<int>();
-            for (int i = 0, loopTo3 = (int)Math.Round(Val(SCATwindsperlayer.Text) - 1d); i <= loopTo3; i++)
+            for (int i = 0, loopTo3 = windsPerLayer - 1; i <= loopTo3; i++)
                 coll.Add(i + 1);
             for (int i = 0, loopTo4 = windsPerLayer - 1; i <= loopTo4; i++)
             {
