@@ -12,6 +12,7 @@ namespace RENLEVIK
         private void Button24_Click(System.Object sender, EventArgs e)
         {
             object savedPulselay = null, savedBit0 = null, savedSpeed = null;
+            bool jogRan = false;
             if (Operators.CompareString(TextBox40.Text, "Un-Plugged", false) == 0)
             {
                 MessageBox.Show("The Coil Winder does not seem to be connected to the USB Port", "CNC Design Coil Winder Arm Controller Software");
@@ -76,6 +77,7 @@ namespace RENLEVIK
 
 
                         itisrunning = 1;
+                        jogRan = true;
                         readone = 0;
                         countup = 0;
                         replytype = 1;
@@ -159,15 +161,18 @@ namespace RENLEVIK
             if (Operators.ConditionalCompareObjectEqual(pauseit, 1, false))
             {
                 Button19.Enabled = true;
-                // savedBit0 is still null if the jog branch never ran, so bit0value is then set
-                // from a null object.
-                bit0value = Conversions.ToString(savedBit0);
+                // savedBit0 is still null if the jog branch never ran, so bit0value is then left
+                // as it is.
+                if (savedBit0 != null)
+                {
+                    bit0value = Conversions.ToString(savedBit0);
+                }
                 Button12.Enabled = true;
                 itisrunning = 1;
             }
             else
             {
-                if (CheckBox3.Checked)
+                if (CheckBox3.Checked && jogRan)
                 {
                     // With CheckBox3 ticked, the jogged distance is taken off the feeder position
                     // display in "000.0000" form. For example, 12.5 - 2.5 gives "010.0000".
@@ -213,9 +218,11 @@ namespace RENLEVIK
                 bobbinjogrev.Enabled = true;
                 DisengageMotors.Enabled = true;
             }
-            // tempstep is restored into increments on every path. When the jog never ran, it holds
-            // whatever an earlier call left there.
-            increments.Text = Conversions.ToString(tempstep);
+            // tempstep is restored into increments only when this call read it from increments.
+            if (savedSpeed != null)
+            {
+                increments.Text = Conversions.ToString(tempstep);
+            }
             Button25.Enabled = true;
             Button24.Enabled = true;
             jogit = 0;
