@@ -578,10 +578,13 @@ namespace RENLEVIK
 			limitsenable = 1;
 			// limits on
 			commanddone = 0;
-			// There is no timeout here. Only commanddone becoming 1 ends the loop, and stopit is
-			// not checked, so a stop request cannot break out of this wait.
+			// There is no timeout here. Only commanddone becoming 1 or stopit becoming 1 ends the
+			// loop.
 			while (true) {
 				if (Operators.ConditionalCompareObjectEqual(commanddone, 1, false)) {
+					break;
+				}
+				if (Operators.ConditionalCompareObjectEqual(stopit, 1, false)) {
 					break;
 				}
 				Application.DoEvents();
