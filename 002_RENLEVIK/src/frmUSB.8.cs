@@ -19,6 +19,11 @@ namespace RENLEVIK
             FRRichTextBox5.Text = "";
             ANARichTextBox1.Focus();
             object lineCount = ANARichTextBox1.Lines.Length;
+            if (Conversions.ToInteger(lineCount) == 0)
+            {
+                return;
+            }
+
             object lastText = ANARichTextBox1.Lines[Conversions.ToInteger(Operators.SubtractObject(lineCount, 1))];
             if (Operators.ConditionalCompareObjectEqual(lastText, "", false))
             {
@@ -168,6 +173,7 @@ namespace RENLEVIK
             position = 0.0;
             // Slot 0 acts as the start point, so that step - 1 is valid for the first segment.
             cumulativeTurns[0] = 0;
+            cumulativePositions[0] = 0.0;
             for (int step = 1; step <= row - 1; step++)
             {
                 // This is the number of turns left from the start of this segment to the end of
@@ -202,9 +208,9 @@ namespace RENLEVIK
                         double turnLimit = Conversions.ToDouble(wholeTurns);
                         for (int turn = 1; turn <= turnLimit; turn++)
                         {
-                            // The direction test compares a position against a cumulative turn
-                            // count, not against a previous position.
-                            if (position >= Conversion.Val(RuntimeHelpers.GetObjectValue(cumulativeTurns[step - 1])))
+                            // The direction test compares the segment's end position against its
+                            // start position.
+                            if (Conversion.Val(RuntimeHelpers.GetObjectValue(cumulativePositions[step])) >= Conversion.Val(RuntimeHelpers.GetObjectValue(cumulativePositions[step - 1])))
                             {
                                 position = Conversions.ToDouble(Strings.Format(Operators.AddObject(position, stepRatios[step]), "0000.0000000"));
                             }
