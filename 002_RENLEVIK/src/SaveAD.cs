@@ -175,8 +175,8 @@ namespace RENLEVIK
         }
 
         /// <summary>
-        /// Asks about overwriting once for each subkey whose name equals the text box under an
-        /// ordinal, case-sensitive compare. Only a "No" answer sets passit to 1, and nothing here
+        /// Asks about overwriting once for each subkey whose name equals the text box, ignoring
+        /// case as registry key names do. Only a "No" answer sets passit to 1, and nothing here
         /// sets it back, so Button1_Click must reset it to 0 before each call.
         /// </summary>
         private void PrintKeys(Microsoft.Win32.RegistryKey rkey)
@@ -184,7 +184,7 @@ namespace RENLEVIK
             string[] names = rkey.GetSubKeyNames();
             foreach (string s in names)
             {
-                if (Operators.CompareString(s, this.TextBox1.Text, false) == 0)
+                if (Operators.CompareString(s, this.TextBox1.Text, true) == 0)
                 {
                     object result = MessageBox.Show(this.TextBox1.Text + " already exists, do you want to overwrite?", "***** Warning *****", MessageBoxButtons.YesNo);
                     // MessageBox.Show returns a DialogResult enum, and this compares it as an
