@@ -405,15 +405,15 @@ Partial Public Class frmUSB
 
                 storeline = bigstorestring(j)
 
-                ' Empty entries and "*" entries are neither parsed nor sent.
-                If storeline = "" Then
+                ' Empty entries and "*" entries are neither parsed nor sent. Their slot repeats the
+                ' previous line's targets, so the next line's move is measured from there.
+                If storeline = "" Or storeline = "*" Then
+                    part1BobbinPosStore(j + 1) = part1BobbinPosStore(j)
+                    part2FeedPosStore(j + 1) = part2FeedPosStore(j)
+                    part3SpeedPosStore(j + 1) = part3SpeedPosStore(j)
+                    commentsinline(j + 1) = ""
+                    j = j + 1
                 Else
-
-                    If storeline = "*" Then
-
-                        GoTo bufferLinesbyArduino
-
-                    End If
 
 
                     temp = ""
@@ -506,10 +506,12 @@ n1:
 
                     tempfeedpos = Val(part2)
 
-                    ' Feeder positions must be exact multiples of stepmm, the feeder distance per
-                    ' pulse. Decimal Mod keeps the test exact: 1.25 with 0.05 passes, while 1.23
-                    ' leaves 0.03 and fails.
-                    remaindervalue2 = tempfeedpos Mod stepmm1
+                    ' Feeder positions must be whole numbers of pulses, stepmm being the feeder
+                    ' distance per pulse (pitch / steps per rev). The pulses are worked out from
+                    ' the pitch and steps, as a stepmm such as 4 / 600 has no exact decimal.
+                    ' Decimal Mod keeps the test exact: 1.25 with 0.05 passes, while 1.23 is 24.6
+                    ' pulses and fails.
+                    remaindervalue2 = (tempfeedpos * CDec(Val(FeederStepsPerRev.Text)) / CDec(Val(ballscrewpitch.Text))) Mod 1
 
                     If remaindervalue2 = 0 Then
                     Else
@@ -584,12 +586,13 @@ n1:
                     remaindervalue2 = 0
 
                     ' Bobbin resolution is one step as a fraction of a revolution. With 200 steps
-                    ' per rev that is 0.005, so 10.0025 fails with a remainder of 0.0025.
+                    ' per rev that is 0.005, so 10.0025 fails: it is 2000.5 steps. The steps are
+                    ' counted from stepsrev, as a resolution such as 1 / 600 has no exact decimal.
                     stepmm1 = 1 / Val(stepsrev.Text)
 
                     tempfeedpos = Val(part1)
 
-                    remaindervalue2 = tempfeedpos Mod stepmm1
+                    remaindervalue2 = (tempfeedpos * CDec(Val(stepsrev.Text))) Mod 1
 
                     If remaindervalue2 = 0 Then
                     Else
@@ -1050,8 +1053,6 @@ n1:
                     Application.DoEvents()
 
                     j = j + 1
-
-bufferlinesbyArduino:
 
                 End If
 

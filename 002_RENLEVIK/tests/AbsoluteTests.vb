@@ -118,6 +118,25 @@ Public Class AbsoluteTests
     End Sub
 
     <Fact>
+    Sub StartSkipsBlankLinesAndTakesWholeStepsOfResolutionsWithoutExactDecimals()
+        Run(Sub()
+                Dim form = StartWith("0.5,0.02,300,a" & vbLf & vbLf & "*" & vbLf & "1,0.04,300,b" & vbLf & "0,0,0, End")
+                ' A turn of 600 steps and a 4 mm pitch of 600 steps: 0.5 turns is 300 steps and
+                ' 0.02 mm is 3, though neither resolution has an exact decimal.
+                form.stepsrev.Text = "600"
+                form.FeederStepsPerRev.Text = "600"
+                form.ballscrewpitch.Text = "4"
+                Dim sent = RunResuming(form, New List(Of String))
+                Assert.Empty(Boxes)
+                Dim lines = sent.Where(Function(p) p(60) = 1).ToList()
+                Assert.Equal(3, lines.Count)
+                Assert.Equal({3L, 300L, 3L, 300L, 0L, 0L}, {U32(lines(0), 2), U32(lines(0), 6), U32(lines(1), 2), U32(lines(1), 6), U32(lines(2), 2), U32(lines(2), 6)})
+                Assert.Contains(sent, Function(p) p(62) = 1)
+                Assert.True(form.SinmADSTART.Enabled)
+            End Sub)
+    End Sub
+
+    <Fact>
     Sub RepeatLoopRunsTheScriptCountofloopTimes()
         Run(Sub()
                 Dim form = StartWith(ThreeLines)
