@@ -13,11 +13,14 @@ Partial Public Class frmUSB
 
 
         TPLWireSizeResult.Text = Val(RequiredBobbinWidthCALC.Text) / Val(RequiredTPLCALC.Text)
+        If Val(TPLfeederCALC.Text) = 0 Then
+            MsgBox("Sorry you cannot have the feeder set to zero, please change your settings.")
+            Exit Sub
+        End If
 
         ' Assigning to an Integer rounds the quotient, so the wire size snaps to a whole multiple
         ' of the feeder increment. For example, 20 / 100 = 0.2 with feeder 0.03 gives 6.67, which
-        ' rounds to 7, so the size becomes 0.21. A zero or empty feeder value gives an infinite or
-        ' NaN quotient, and the Integer conversion then throws OverflowException.
+        ' rounds to 7, so the size becomes 0.21.
         Dim wiresizingtemp As Integer = Val(TPLWireSizeResult.Text) / Val(TPLfeederCALC.Text)
         TPLWireSizeResult.Text = wiresizingtemp * Val(TPLfeederCALC.Text)
         ' The bobbin width is recomputed from the snapped wire size, so it can differ from the

@@ -103,6 +103,12 @@ Public Class SettingsTests
                 form.Button68.PerformClick()
                 Assert.Equal({"20.0625", "0.200625", "1000"}, {form.GBBobbinHeight.Text, form.Bwire.Text, form.GBTotalWinds.Text})
                 Assert.Empty(Boxes)
+                ' A ball screw pitch of 0 leaves no feeder step to snap the wire size to.
+                form.ballscrewpitch.Text = "0"
+                form.TabControl1.SelectedTab = form.TabPage8
+                form.TabControl1.SelectedTab = form.TabPage9
+                form.Button67.PerformClick()
+                Assert.Equal("Sorry you cannot have the feeder set to zero, please change your settings.", Boxes.Single())
             End Sub)
     End Sub
 End Class
