@@ -19,9 +19,10 @@ Partial Public Class frmUSB
         Dim tempspeed
 
         Dim hoodtemp
+        Dim jogsent As Boolean
 
-        ' Nothing is sent while the status box reads "Un-Plugged". This path skips label 2, so no
-        ' control is locked or unlocked.
+        ' Nothing is sent while the status box reads "Un-Plugged", and label 2 then puts back none
+        ' of the saved values, as this call saved none.
         If TextBox40.Text = "Un-Plugged" Then
 
             MessageBox.Show("The Coil Winder does not seem to be connected to the USB Port", "CyvaLor Coil Winder Arm Controller Software")
@@ -34,8 +35,8 @@ Partial Public Class frmUSB
 
             Else
                 MessageBox.Show("Sorry you need to uprade your firmware to use this software. You should be running Ver  " & firmwarecheck, "CyvaLor Coil Winder Arm Controller Software")
-                ' Label 2 still runs after this jump, but the saved speed and step values have not
-                ' been captured yet.
+                ' Label 2 still runs after this jump. It puts back the saved speed and step values
+                ' only once the jog was sent.
                 GoTo 2
             End If
 
@@ -194,6 +195,7 @@ Partial Public Class frmUSB
             calcit()
 
             sendit()
+            jogsent = True
 
             ' basespeed becomes 10 only after sendit, so the jog itself uses the Jogs value.
             basespeed.Text = 10
@@ -292,16 +294,17 @@ Partial Public Class frmUSB
 
         End If
 
-        ' This restore runs on every path through label 2, including the early exits.
-        increments.Text = tempstep
+        ' The saved values go back only when the jog was sent; the early exits leave the boxes as
+        ' the operator set them.
+        If jogsent Then increments.Text = tempstep
 
         Button25.Enabled = True
         Button24.Enabled = True
         jogit = 0
 
-        Pulselay.Text = tempspeed
+        If jogsent Then Pulselay.Text = tempspeed
 
-        calculatedspeed.Text = hoodtemp
+        If jogsent Then calculatedspeed.Text = hoodtemp
 
         If autolayerpause = 1 Then
             reversebobbinjog.Enabled = True
@@ -317,6 +320,7 @@ Partial Public Class frmUSB
         Dim tempspeed
 
         Dim hoodtemp
+        Dim jogsent As Boolean
 
         Dim tempfeederdir
 
@@ -468,6 +472,7 @@ Partial Public Class frmUSB
             calcit()
 
             sendit()
+            jogsent = True
 
             basespeed.Text = 10
 
@@ -490,13 +495,13 @@ Partial Public Class frmUSB
 
 
             Button19.Enabled = True
-            bit0value = tempfeederdir
+            If jogsent Then bit0value = tempfeederdir
             Button12.Enabled = True
             itisrunning = 1
         Else
-            ' The reverse readout is subtracted only after the wait finishes and only when not
+            ' The reverse readout is subtracted only after the jog was sent and only when not
             ' paused. For example, 15.0 - 2.5 gives "012.5000000".
-            If CheckBox3.Checked = True Then
+            If CheckBox3.Checked = True And jogsent Then
 
                 Fpos.Text = Format((Val(Fpos.Text) - Val(TextBox39.Text)), "000.0000000")
 
@@ -555,7 +560,7 @@ Partial Public Class frmUSB
 
         End If
 
-        increments.Text = tempstep
+        If jogsent Then increments.Text = tempstep
 
         Button25.Enabled = True
         Button24.Enabled = True
@@ -571,9 +576,9 @@ Partial Public Class frmUSB
         itisrunning = 0
         jogit = 0
 
-        Pulselay.Text = tempspeed
+        If jogsent Then Pulselay.Text = tempspeed
 
-        calculatedspeed.Text = hoodtemp
+        If jogsent Then calculatedspeed.Text = hoodtemp
 
     End Sub
 

@@ -364,6 +364,12 @@ Public Class DeviceTests
                 Dim form = Start()
                 form.ScriptWindow.Text = "G1-SR1-WS000.2000000-WI000050.000-BD1-WD1-PA0-SP0300-FR1" & vbLf
                 TypeBobbin(form)
+                ' The feeder stands at 5 mm, counted, and the increments are the operator's own;
+                ' neither may change while unplugged.
+                form.CheckBox3.Checked = True
+                form.TextBox39.Text = "5"
+                Job(Sub() form.Button25.PerformClick())
+                form.increments.Text = "25"
                 HIDDLLInterface.Unplug()
                 Assert.True(Pump(Function() form.TextBox40.Text = "Un-Plugged"))
                 Assert.Equal("Un-Plugged", form.TextBox11.Text)
@@ -387,6 +393,8 @@ Public Class DeviceTests
                     Assert.True(HIDDLLInterface.Written.Count = first, tabAndButton.Item2.Name & " wrote to the controller")
                     Assert.Equal(0, CInt(Field("itisrunning")))
                 Next
+                Assert.Equal("005.0000000", form.Fpos.Text)
+                Assert.Equal("25", form.increments.Text)
             End Sub)
     End Sub
 End Class
