@@ -396,6 +396,7 @@ jumpout:
         checkhood()
         Application.DoEvents()
         Seekitnow()
+        If stopit = 1 Then GoTo jumptwo
         Seek = 0
 
         ' The second homeguide call sees the operator's own travel and offset, restored above.
@@ -588,6 +589,7 @@ jumptwo:
         checkhood()
         Application.DoEvents()
         Seekitnow()
+        If stopit = 1 Then GoTo jumptwo
         ' Fpos is zeroed only once Seekitnow has returned. Jumps to jumptwo skip this line.
         Fpos.Text = "000.0000000"
         Seek = 0

@@ -55,10 +55,11 @@ Partial Public Class frmUSB
         Call sendit()
         ' cleared so a leftover "LH" cannot end the wait below at once
         replyback.Text = "--"
-        ' the loop ends only when replyback reads "LH"; DoEvents lets Timer2 and other handlers
-        ' run meanwhile
+        ' the loop ends when replyback reads "LH", or on a stop, which skips the offset move;
+        ' DoEvents lets Timer2 and other handlers run meanwhile
         Do
             Application.DoEvents()
+            If stopit = 1 Then GoTo startingover
         Loop Until replyback.Text = "LH"
         Application.DoEvents()
 
@@ -131,10 +132,13 @@ Partial Public Class frmUSB
         Call calcit()
         Call sendit()
         limitsenable = 1
-        ' reset here; the loop below ends only when commanddone becomes 1
+        ' reset here; the loop below ends when commanddone becomes 1 or on a stop
         commanddone = 0
         Do
             If commanddone = 1 Then
+                Exit Do
+            End If
+            If stopit = 1 Then
                 Exit Do
             End If
             If replyback.Text = "LH" Then

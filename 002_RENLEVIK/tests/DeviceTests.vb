@@ -236,6 +236,24 @@ Public Class DeviceTests
                 Assert.True(form.Button21.Enabled)
                 Assert.Equal(0, CInt(Field("itisrunning")))
                 Assert.Empty(Boxes)
+
+                ' Stop during the move off the switch ends the homing, though the controller never
+                ' confirms a stopped move (a stand-in confirmation after 8 s keeps a hang finite).
+                form.OffsetMM.Text = "50"
+                first = HIDDLLInterface.Written.Count
+                AsSoonAs(Function() MovesSince(first).SkipWhile(Function(p) p(46) = 0).Any(Function(p) p(46) = 0),
+                         Sub() form.Button12.PerformClick())
+                Dim confirm As New Timer With {.Interval = 8000}
+                AddHandler confirm.Tick, Sub()
+                                             confirm.Stop()
+                                             GetType(frmUSB).GetField("commanddone", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(form, 1)
+                                         End Sub
+                confirm.Start()
+                Job(Sub() form.homeit.PerformClick(), 5000, "homing stopped during the offset move")
+                confirm.Dispose()
+                Assert.Equal(&H80, HIDDLLInterface.Written.Last()(1) And &H80)
+                Assert.True(form.homeit.Enabled)
+                Assert.Equal(0, CInt(Field("itisrunning")))
             End Sub)
     End Sub
 
