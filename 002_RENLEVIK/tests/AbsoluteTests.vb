@@ -39,13 +39,23 @@ Public Class AbsoluteTests
     ''' <summary>
     ''' Starts the run and, as a user does, presses Resume each time the program shows the comment
     ''' of the line the controller holds at (yellow); gives back the packets sent from Start to the
-    ''' run's end and, in held, each such line's number, comment and the feeder position shown.
+    ''' run's end and, in held, each such line's number, comment and the feeder position shown. Like
+    ''' a user, it reacts to what stays on the screen for two of its looks (20 ms apart), not to
+    ''' what the program shows for a moment only (the end of a repeated pass, which the program
+    ''' resumes itself).
     ''' </summary>
     Private Function RunResuming(form As frmUSB, held As List(Of String)) As List(Of Byte())
         Dim n = HIDDLLInterface.Written.Count
         Dim user As New Timer With {.Interval = 20}
+        Dim looks = 0
         AddHandler user.Tick, Sub()
                                   If form.SinmButton15.Enabled AndAlso form.SinmButton15.Text = "Resume" AndAlso form.comments.BackColor = Drawing.Color.Yellow Then
+                                      looks += 1
+                                  Else
+                                      looks = 0
+                                  End If
+                                  If looks = 2 Then
+                                      looks = 0
                                       held.Add(form.CommandNumber.Text & " " & form.comments.Text.Trim() & " " & form.SinSinBETfeederpos.Text)
                                       form.SinmButton15.PerformClick()
                                   End If
