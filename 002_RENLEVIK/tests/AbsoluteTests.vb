@@ -39,13 +39,23 @@ Public Class AbsoluteTests
     ''' <summary>
     ''' Starts the run and, as a user does, presses Resume each time the program shows the comment
     ''' of the line the controller holds at (yellow); gives back the packets sent from Start to the
-    ''' run's end and, in held, each such line's number, comment and the feeder position shown.
+    ''' run's end and, in held, each such line's number, comment and the feeder position shown. Like
+    ''' a user, it reacts to what stays on the screen for two of its looks (20 ms apart), not to
+    ''' what the program shows for a moment only (the end of a repeated pass, which the program
+    ''' resumes itself).
     ''' </summary>
     Private Function RunResuming(form As frmUSB, held As List(Of String)) As List(Of Byte())
         Dim n = HIDDLLInterface.Written.Count
         Dim user As New Timer With {.Interval = 20}
+        Dim looks = 0
         AddHandler user.Tick, Sub()
                                   If form.SinmButton15.Enabled AndAlso form.SinmButton15.Text = "Resume" AndAlso form.comments.BackColor = Drawing.Color.Yellow Then
+                                      looks += 1
+                                  Else
+                                      looks = 0
+                                  End If
+                                  If looks = 2 Then
+                                      looks = 0
                                       held.Add(form.CommandNumber.Text & " " & form.comments.Text.Trim() & " " & form.SinSinBETfeederpos.Text)
                                       form.SinmButton15.PerformClick()
                                   End If
@@ -114,6 +124,25 @@ Public Class AbsoluteTests
                 Assert.Equal(0, CInt(Field("bufferloaded")))
                 Assert.True(form.SinmADSTART.Enabled)
                 Assert.True(form.SinBETWINDPITCH.Enabled)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Sub StartSkipsBlankLinesAndTakesWholeStepsOfResolutionsWithoutExactDecimals()
+        Run(Sub()
+                Dim form = StartWith("0.5,0.02,300,a" & vbLf & vbLf & "*" & vbLf & "1,0.04,300,b" & vbLf & "0,0,0, End")
+                ' A turn of 600 steps and a 4 mm pitch of 600 steps: 0.5 turns is 300 steps and
+                ' 0.02 mm is 3, though neither resolution has an exact decimal.
+                form.stepsrev.Text = "600"
+                form.FeederStepsPerRev.Text = "600"
+                form.ballscrewpitch.Text = "4"
+                Dim sent = RunResuming(form, New List(Of String))
+                Assert.Empty(Boxes)
+                Dim lines = sent.Where(Function(p) p(60) = 1).ToList()
+                Assert.Equal(3, lines.Count)
+                Assert.Equal({3L, 300L, 3L, 300L, 0L, 0L}, {U32(lines(0), 2), U32(lines(0), 6), U32(lines(1), 2), U32(lines(1), 6), U32(lines(2), 2), U32(lines(2), 6)})
+                Assert.Contains(sent, Function(p) p(62) = 1)
+                Assert.True(form.SinmADSTART.Enabled)
             End Sub)
     End Sub
 

@@ -236,6 +236,24 @@ Public Class DeviceTests
                 Assert.True(form.Button21.Enabled)
                 Assert.Equal(0, CInt(Field("itisrunning")))
                 Assert.Empty(Boxes)
+
+                ' Stop during the move off the switch ends the homing, though the controller never
+                ' confirms a stopped move (a stand-in confirmation after 8 s keeps a hang finite).
+                form.OffsetMM.Text = "50"
+                first = HIDDLLInterface.Written.Count
+                AsSoonAs(Function() MovesSince(first).SkipWhile(Function(p) p(46) = 0).Any(Function(p) p(46) = 0),
+                         Sub() form.Button12.PerformClick())
+                Dim confirm As New Timer With {.Interval = 8000}
+                AddHandler confirm.Tick, Sub()
+                                             confirm.Stop()
+                                             GetType(frmUSB).GetField("commanddone", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(form, 1)
+                                         End Sub
+                confirm.Start()
+                Job(Sub() form.homeit.PerformClick(), 5000, "homing stopped during the offset move")
+                confirm.Dispose()
+                Assert.Equal(&H80, HIDDLLInterface.Written.Last()(1) And &H80)
+                Assert.True(form.homeit.Enabled)
+                Assert.Equal(0, CInt(Field("itisrunning")))
             End Sub)
     End Sub
 
@@ -364,6 +382,12 @@ Public Class DeviceTests
                 Dim form = Start()
                 form.ScriptWindow.Text = "G1-SR1-WS000.2000000-WI000050.000-BD1-WD1-PA0-SP0300-FR1" & vbLf
                 TypeBobbin(form)
+                ' The feeder stands at 5 mm, counted, and the increments are the operator's own;
+                ' neither may change while unplugged.
+                form.CheckBox3.Checked = True
+                form.TextBox39.Text = "5"
+                Job(Sub() form.Button25.PerformClick())
+                form.increments.Text = "25"
                 HIDDLLInterface.Unplug()
                 Assert.True(Pump(Function() form.TextBox40.Text = "Un-Plugged"))
                 Assert.Equal("Un-Plugged", form.TextBox11.Text)
@@ -387,6 +411,8 @@ Public Class DeviceTests
                     Assert.True(HIDDLLInterface.Written.Count = first, tabAndButton.Item2.Name & " wrote to the controller")
                     Assert.Equal(0, CInt(Field("itisrunning")))
                 Next
+                Assert.Equal("005.0000000", form.Fpos.Text)
+                Assert.Equal("25", form.increments.Text)
             End Sub)
     End Sub
 End Class
