@@ -1,7 +1,7 @@
 // Stand-in for the USB HID winding controller and the Windows HID DLL that the program talked to
 // it through; neither can be had here. It answers each 65-byte packet the way the controller does
-// as the program builds the packets (frmUSB.9.vb sendit) and reads the replies (frmUSB.6.vb OnRead
-// and the loops that wait on it). Replies are never given inside hidWriteEx: they are queued with
+// as the program builds the packets (frmUSB.PacketSend.vb sendit) and reads the replies
+// (frmUSB.UsbDeviceEvents.vb OnRead and the loops that wait on it). Replies are never given inside hidWriteEx: they are queued with
 // a due time and a WinForms Timer hands them over on the UI thread by calling the form's Public
 // OnPlugged / OnUnplugged / OnChanged / OnRead, as the DLL's window messages did.
 using System;
@@ -114,7 +114,7 @@ namespace RENLEVIK
         }
 
         // First matching rule wins. Many packets carry bytes left over from earlier ones (BufferOut
-        // is reused from packet to packet, frmUSB.9.vb sendit), so the order matters.
+        // is reused from packet to packet, frmUSB.PacketSend.vb sendit), so the order matters.
         static void Answer(byte[] p)
         {
             int b1 = p[1];
@@ -237,7 +237,7 @@ namespace RENLEVIK
         }
 
         // A frequency as the program sends it: a DDS tuning word, Hz x 2^28 / 10^6 (its hidden
-        // RawDDS option, checked by default; frmUSB.8.vb calcit).
+        // RawDDS option, checked by default; frmUSB.PacketCalc.vb calcit).
         static double Hz(byte[] s, int i) { return U32(s, i) / 268.435456; }
 
         static double AxisMs(long pulses, double hz)
@@ -327,8 +327,8 @@ namespace RENLEVIK
         // turn and the turn at which the feeder turns round at a layer's end; the next turn report
         // is then held back 50 ms (heldUntil), so that the program's loops see each of those
         // before the next reply (the winding loop turns its own feeder count round between two
-        // turns, frmUSB.13.vb startcoilwinding; a timer due at once would fire again within the
-        // same DoEvents). OnRead pumps DoEvents and reads BufferIn again afterwards. Mono does not
+        // turns, frmUSB.AutoWindingRun.vb startcoilwinding; a timer due at once would fire again
+        // within the same DoEvents). OnRead pumps DoEvents and reads BufferIn again afterwards. Mono does not
         // fire a timer again while its Tick handler is running, so the timer is left running: were
         // it stopped, each of those DoEvents that found nothing to do would sleep until another
         // timer fell due (15 ms or more). Arm restarts it, counting from the tick's end. The plug
