@@ -6,7 +6,7 @@ Partial Class frmUSB
     'It can be modified using the Windows Form Designer.  
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponentPart11()
+    Private Sub InitializeAbsoluteScriptingTab()
         Me.Label56.Size = New System.Drawing.Size(119, 13)
         Me.Label56.TabIndex = 2
         Me.Label56.Text = "Bobbin Width Input Box"

@@ -6,7 +6,7 @@ Partial Class frmUSB
     'It can be modified using the Windows Form Designer.  
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponentPart5()
+    Private Sub InitializeKeyMappingTab()
         Me.Button75.Location = New System.Drawing.Point(273, 132)
         Me.Button75.Name = "Button75"
         Me.Button75.Size = New System.Drawing.Size(24, 22)

@@ -6,7 +6,7 @@ Partial Class frmUSB
     'It can be modified using the Windows Form Designer.  
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponentPart7()
+    Private Sub InitializeSettingsAndDiagnostics()
 
         Me.GroupBox21.Controls.Add(Me.SWitout)
         Me.GroupBox21.Controls.Add(Me.Label94)

@@ -6,7 +6,7 @@ Partial Class frmUSB
     'It can be modified using the Windows Form Designer.  
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponentPart15()
+    Private Sub InitializeRemoteFirmwareAndDebug()
         Dim resources As ComponentModel.ComponentResourceManager = New ComponentModel.ComponentResourceManager(GetType(frmUSB))
         OrthWireSize.TabIndex = 5
         OrthWireSize.Text = "0.25"
