@@ -458,7 +458,7 @@ namespace RENLEVIK
 				while (i < array.Length)
 				{
 					string strA = array[i];
-					bool flag = Operators.CompareString(strA, mixtplname.Text, false) == 0;
+					bool flag = Operators.CompareString(strA, mixtplname.Text, true) == 0;
 					if (flag)
 					{
 						object obj = global::System.Windows.Forms.MessageBox.Show(mixtplname.Text + " already exists, do you want to overwrite?", "***** Warning *****", global::System.Windows.Forms.MessageBoxButtons.YesNo);
