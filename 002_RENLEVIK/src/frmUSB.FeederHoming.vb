@@ -685,7 +685,8 @@ jumpone:
             checkhood()
             Application.DoEvents()
             Seekitnow()
-            SinSinBETfeederpos.Text = "0000.0000000"
+            ' As on the winding tab, a stop during the seek leaves the position shown as it was.
+            If stopit = 0 Then SinSinBETfeederpos.Text = "0000.0000000"
             Seek = 0
         End If
         homechosen = 0
