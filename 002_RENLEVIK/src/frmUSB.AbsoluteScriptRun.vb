@@ -502,8 +502,6 @@ n1:
 
                     remaindervalue2 = 0
 
-                    stepmm1 = Val(stepmm.Text)
-
                     tempfeedpos = Val(part2)
 
                     ' Feeder positions must be whole numbers of pulses, stepmm being the feeder
