@@ -5,7 +5,7 @@ Namespace RENLEVIK
 Public Class debugform
 
     Private Sub Label3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label3.Click
-        Label3 = incount
+        Label3.Text = incount.Text
 
     End Sub
 End Class
