@@ -129,7 +129,7 @@ Partial Class frmUSB
         '
         Me.Button55.BackColor = System.Drawing.Color.SteelBlue
         Me.Button55.ForeColor = System.Drawing.Color.White
-        Me.Button55.Location = New System.Drawing.Point(212, 324)
+        Me.Button55.Location = New System.Drawing.Point(215, 45)
         Me.Button55.Name = "Button55"
         Me.Button55.Size = New System.Drawing.Size(66, 25)
         Me.Button55.TabIndex = 183

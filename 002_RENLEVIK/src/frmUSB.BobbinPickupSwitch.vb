@@ -22,6 +22,7 @@ Partial Public Class frmUSB
             Dim selected As Object = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\CyvaLor\CNC Coil Winder Arm\basic", "LastSelected", Nothing)
             SelectStored(ComboBox1, selected)
             Button33.Visible = False
+            Button55.Visible = True
             ' Resistance and length inputs apply to pickups only, so they are hidden for bobbins.
             reslabel.Visible = False
             Resistance.Visible = False
@@ -43,6 +44,9 @@ Partial Public Class frmUSB
             Button32.Text = "Switch to Bobbins"
             LoadSaveBobbin.Text = "Load/Save Pickup"
             Button33.Visible = True
+            ' Help shares its place beside Remove with Populate Default Pickups, so it shows for
+            ' bobbins only.
+            Button55.Visible = False
             PictureBox4.Visible = False
             PictureBox9.Visible = True
             ' The same label prompts for bobbin width or pickup height, depending on the mode.
