@@ -700,8 +700,8 @@ continue1:
 
 
         Dim tempvalue As Integer = 0
-        ' The calculation is skipped only when both values are zero.
-        If Val(Bwire.Text) = 0 And Val(stepmm.Text) = 0 Then
+        ' The calculation is skipped when either value is zero.
+        If Val(Bwire.Text) = 0 Or Val(stepmm.Text) = 0 Then
             GoTo skipcalc1
 
         End If
