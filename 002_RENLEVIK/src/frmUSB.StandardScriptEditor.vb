@@ -237,7 +237,7 @@ ADallllzero:
                 Exit Sub
             End If
         ElseIf MotorConfig.Text = "Mini Coil Winder" Then
-            If tempcheck4 > 401 Then
+            If tempcheck4 > 40 Then
                 MessageBox.Show("Sorry max Bobbin Width is 40mm", "CNC Design Coil Winder Arm Controller Software")
                 Exit Sub
             End If
