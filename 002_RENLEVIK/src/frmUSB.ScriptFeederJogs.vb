@@ -221,6 +221,8 @@ Partial Public Class frmUSB
         okayish = 0
         savx = bit0value
         whattab = 2
+        Dim moved
+        moved = 0
 
         ' Saved before the connection check, so the restore at the end writes back the operator's
         ' value even when no move is sent.
@@ -339,6 +341,7 @@ Partial Public Class frmUSB
 
 
                 sendit()
+                moved = 1
 
 
                 ' basespeed is changed only after sendit(), so the move goes out at the Jogs
@@ -366,9 +369,9 @@ Partial Public Class frmUSB
             itisrunning = 1
         Else
             If ScriptPaused = 0 Then
-                ' Outside a pause, with CheckBox4 ticked, the count drops by the jog distance. For
-                ' example, 12.5 less 2.25 shows as "010.2500000".
-                If CheckBox4.Checked = True Then ADFpos.Text = Format(Val(ADFpos.Text) - Val(ADTextBox39.Text), "000.0000000")
+                ' Outside a pause, with CheckBox4 ticked and a move sent, the count drops by the jog
+                ' distance. For example, 12.5 less 2.25 shows as "010.2500000".
+                If CheckBox4.Checked = True And moved = 1 Then ADFpos.Text = Format(Val(ADFpos.Text) - Val(ADTextBox39.Text), "000.0000000")
             End If
             itisrunning = 0
             If ScriptPaused = 0 Then
