@@ -186,6 +186,7 @@ Partial Public Class frmUSB
                 ADAxisThreeTRAVEL.Enabled = False
                 ADAxisThreeOFFSET.Enabled = False
                 ADHomeAxisthree.Enabled = False
+                thirdaxisadd.Enabled = False
             End If
         End If
 
