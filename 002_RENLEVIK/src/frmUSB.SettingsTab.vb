@@ -638,7 +638,7 @@ Partial Public Class frmUSB
         Dim t As New ColorDialog
         t.AllowFullOpen = True
         t.ShowHelp = True
-        t.Color = TabPage1.ForeColor
+        t.Color = TabPage1.BackColor
         If (t.ShowDialog = System.Windows.Forms.DialogResult.OK) Then
             TabPage1.BackColor = t.Color
             TabPage2.BackColor = t.Color
