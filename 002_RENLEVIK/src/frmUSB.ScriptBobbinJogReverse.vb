@@ -116,9 +116,11 @@ Partial Public Class frmUSB
     ''' </summary>
     Private Sub showhelpfile()
         Dim readerAcrobat As Boolean = False
-        If My.Computer.Registry.CurrentUser.OpenSubKey("Software\adobe\Acrobat Reader") IsNot Nothing Then
-            readerAcrobat = True
-        End If
+        Using readerKey = My.Computer.Registry.CurrentUser.OpenSubKey("Software\adobe\Acrobat Reader")
+            If readerKey IsNot Nothing Then
+                readerAcrobat = True
+            End If
+        End Using
 
         If readerAcrobat = True Then
             HelpPDF.Show()
