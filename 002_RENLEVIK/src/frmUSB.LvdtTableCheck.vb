@@ -168,11 +168,11 @@ Partial Public Class frmUSB
                         If endchecker = True AndAlso IsNumeric(LVDT_Val) Then
 
 
-                            If endchecker2 = False Then
+                            If firstvalue = False Then
                                 ' Every numeric cell after the first must sit exactly at lastgood,
                                 ' the next cell expected on the winding path. A gap, or a value
                                 ' off the path, is flagged here.
-                                If Not (errorpostion(0) = lastgood(0)) Or Not (errorpostion(1) = lastgood(1)) Then
+                                If endchecker2 = True OrElse Not (errorpostion(0) = lastgood(0)) Or Not (errorpostion(1) = lastgood(1)) Then
                                     LV_error = True
                                     ' Highlighting uses grid cells at the same indices as
                                     ' LV_table, so the grid must show the table's rows and columns
