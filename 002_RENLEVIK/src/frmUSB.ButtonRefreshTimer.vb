@@ -302,7 +302,7 @@ Partial Public Class frmUSB
         Else
             Ssimulate.BackColor = Color.LightGray
         End If
-        If Ssimulate.Enabled Then
+        If Asimulate.Enabled Then
             Asimulate.BackColor = Color.Chartreuse
         Else
             Asimulate.BackColor = Color.LightGray
