@@ -187,7 +187,7 @@ Partial Public Class frmUSB
                         End If
 
                         If sumrpm < Val(SCATstartRPM.Text) Then
-                            rpmout = Val(startRPM.Text)
+                            rpmout = Val(SCATstartRPM.Text)
                         Else
                             rpmout = Int(sumrpm)
                         End If
