@@ -61,7 +61,7 @@ Partial Public Class frmUSB
         Else
             BobJogSpeed.Text = "100"
         End If
-        If RPMtoFREQ.Text > 0 Then
+        If Val(RPMtoFREQ.Text) > 0 Then
             'do nothing
         Else
             RPMtoFREQ.Text = "300"
@@ -544,6 +544,7 @@ Partial Public Class frmUSB
             MessageBox.Show("The Coil Winder does not seem to be connected to the USB Port", "Northwind Machines Coil Winder Arm Controller Software")
         Else
 
+            stopit = 0
             checkhood()
             ' Gives the winder 100 ms after the hood check before hoodon is read.
             Ndelay(100)
@@ -820,9 +821,11 @@ Partial Public Class frmUSB
 
         End If
         homeoption = 0
-        ' Both tabs show zero once homing has finished.
-        GPOS.Text = "00.0000"
-        ADGpos.Text = "00.0000"
+        ' Both tabs show zero once homing has finished without a stop.
+        If stopit <> 1 Then
+            GPOS.Text = "00.0000"
+            ADGpos.Text = "00.0000"
+        End If
 
 
     End Sub
