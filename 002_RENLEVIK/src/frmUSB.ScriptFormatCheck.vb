@@ -206,6 +206,7 @@ Partial Public Class frmUSB
                 If counterp = 1 Then
                     If x <> 3 Then
                         ' format error
+                        showformaterror(linenum)
                         RichTextBox5.Text += "G1 format is incorrect"
                         RichTextBox5.Text += vbNewLine
                         RichTextBox5.Text += vbNewLine
@@ -218,6 +219,7 @@ Partial Public Class frmUSB
 
                 If counterp = 2 Then
                     If x <> 7 Then
+                        showformaterror(linenum)
                         RichTextBox5.Text += "SR format is incorrect"
                         RichTextBox5.Text += vbNewLine
                         RichTextBox5.Text += vbNewLine
@@ -227,6 +229,7 @@ Partial Public Class frmUSB
                 End If
                 If counterp = 3 Then
                     If x <> 21 Then
+                        showformaterror(linenum)
                         RichTextBox5.Text += "WS format is incorrect, check the wire size format is 11 digits 000.0000000"
                         RichTextBox5.Text += vbNewLine
                         RichTextBox5.Text += vbNewLine
@@ -236,6 +239,7 @@ Partial Public Class frmUSB
                 End If
                 If counterp = 4 Then
                     If x <> 34 Then
+                        showformaterror(linenum)
                         RichTextBox5.Text += "WI format is format is incorrect, check the windings format is 6 digits 000000"
                         RichTextBox5.Text += vbNewLine
                         RichTextBox5.Text += vbNewLine
@@ -245,6 +249,7 @@ Partial Public Class frmUSB
                 End If
                 If counterp = 5 Then
                     If x <> 38 Then
+                        showformaterror(linenum)
                         RichTextBox5.Text += "BD format is incorrect"
                         RichTextBox5.Text += vbNewLine
                         RichTextBox5.Text += vbNewLine
@@ -254,6 +259,7 @@ Partial Public Class frmUSB
                 End If
                 If counterp = 6 Then
                     If x <> 42 Then
+                        showformaterror(linenum)
                         RichTextBox5.Text += "WD format is incorrect"
                         RichTextBox5.Text += vbNewLine
                         RichTextBox5.Text += vbNewLine
@@ -265,6 +271,7 @@ Partial Public Class frmUSB
 
                 If counterp = 7 Then
                     If x <> 46 Then
+                        showformaterror(linenum)
                         RichTextBox5.Text += "PA format is incorrect"
                         RichTextBox5.Text += vbNewLine
                         RichTextBox5.Text += vbNewLine
@@ -274,6 +281,7 @@ Partial Public Class frmUSB
                 End If
                 If counterp = 8 Then
                     If x <> 53 Then
+                        showformaterror(linenum)
                         RichTextBox5.Text += "SP format is incorrect"
                         RichTextBox5.Text += vbNewLine
                         RichTextBox5.Text += vbNewLine
@@ -339,6 +347,16 @@ finishcheck:
         RichTextBox5.Focus()
         ' Moves the caret to the end of the report so the newest message is in view.
         RichTextBox5.Select(RichTextBox5.Text.Length - 1, 0)
+    End Sub
+
+    Private Sub showformaterror(linenum As Double)
+        RichTextBox5.Visible = True
+        RichTextBox5.BringToFront()
+        Label307.Visible = True
+        Button77.Visible = True
+        Label315.Visible = False
+        RichTextBox5.Text += "Line number:" & Val(linenum)
+        RichTextBox5.Text += "  "
     End Sub
 
 
