@@ -386,7 +386,15 @@ Partial Public Class frmUSB
             SerialPort1.DataBits = 8
             SerialPort1.Encoding = System.Text.Encoding.Default
             SerialPort1.ReadTimeout = 100
-            SerialPort1.Open()
+            Try
+                SerialPort1.Open()
+            Catch ex As UnauthorizedAccessException
+                MessageBox.Show("Could not open the selected Comm Port.", "ARM Controller MKII Software")
+                Exit Sub
+            Catch ex As IOException
+                MessageBox.Show("Could not open the selected Comm Port.", "ARM Controller MKII Software")
+                Exit Sub
+            End Try
             ' serialconnected is set only after Open returns.
             serialconnected = 1
             BtnConnect.Enabled = False
