@@ -63,7 +63,8 @@ Partial Public Class frmUSB
         countflasher = 0
         disableALLKEYS = 0
         Astarttrig = 0
-        Astoptrig = (Apausetrig = 0)
+        Astoptrig = 0
+        Apausetrig = 0
         Ahometrig = 0
         processorid = 0
 
