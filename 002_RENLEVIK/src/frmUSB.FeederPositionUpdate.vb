@@ -11,7 +11,7 @@ Partial Public Class frmUSB
     Dim dirstatvalue
     Dim modtemp
     Dim whattab
-    Private Declare Function GetTickCount Lib "kernel32" () As Long
+    Private Declare Function GetTickCount Lib "kernel32" () As UInteger
     Private Sub Dopulseupdate()
         ' Only tab 1 derives the position from layer arithmetic. Other tabs offset from the pulse
         ' count held in tempADFPOS.
