@@ -103,14 +103,14 @@ skipit:
 
             If PulseTemp = "" Then
             Else
-                ' The fraction digits are compared as a whole number, so "12.7" rounds to 13 while
+                ' The fraction digits are read as a decimal fraction, so "12.7" rounds to 13 while
                 ' "12.4" stays 12.
-                If Val(PulseTemp) > 4 Then
-                    resultis = resultis + 1
+                If Val("." & PulseTemp) >= 0.5 Then
+                    resultis = Val(resultis) + 1
                 End If
             End If
 
-            ' String plus 1 yields a number under late binding, and Val keeps only the
+            ' Val of the whole digits plus 1 yields a number, and Val keeps only the
             ' whole-number count.
             xpulses.Text = Val(resultis)
 
