@@ -349,6 +349,10 @@ finishcheck:
         RichTextBox5.Select(RichTextBox5.Text.Length - 1, 0)
     End Sub
 
+    ''' <summary>
+    ''' Shows the report box, as a wrong length does, and starts the message with the line number
+    ''' for a misplaced dash found by the Checkformat routines.
+    ''' </summary>
     Private Sub showformaterror(linenum As Double)
         RichTextBox5.Visible = True
         RichTextBox5.BringToFront()
@@ -392,6 +396,7 @@ finishcheck:
                 If counterp = 1 Then
                     If x <> 3 Then
                         ' format error
+                        showformaterror(linenum)
                         RichTextBox5.Text += "G2 format is incorrect"
                         RichTextBox5.Text += vbNewLine
                         RichTextBox5.Text += vbNewLine
@@ -402,6 +407,7 @@ finishcheck:
 
                 If counterp = 2 Then
                     If x <> 7 Then
+                        showformaterror(linenum)
                         RichTextBox5.Text += "SR format is incorrect"
                         RichTextBox5.Text += vbNewLine
                         RichTextBox5.Text += vbNewLine
@@ -411,6 +417,7 @@ finishcheck:
                 End If
                 If counterp = 3 Then
                     If x <> 21 Then
+                        showformaterror(linenum)
                         RichTextBox5.Text += "WS format is incorrect, check the wire size format is 11 digits 000.0000000"
                         RichTextBox5.Text += vbNewLine
                         RichTextBox5.Text += vbNewLine
@@ -420,6 +427,7 @@ finishcheck:
                 End If
                 If counterp = 4 Then
                     If x <> 30 Then
+                        showformaterror(linenum)
                         RichTextBox5.Text += "WI format is incorrect, check the windings format is 6 digits 000000"
                         RichTextBox5.Text += vbNewLine
                         RichTextBox5.Text += vbNewLine
@@ -429,6 +437,7 @@ finishcheck:
                 End If
                 If counterp = 5 Then
                     If x <> 34 Then
+                        showformaterror(linenum)
                         RichTextBox5.Text += "BD format is incorrect"
                         RichTextBox5.Text += vbNewLine
                         RichTextBox5.Text += vbNewLine
@@ -438,6 +447,7 @@ finishcheck:
                 End If
                 If counterp = 6 Then
                     If x <> 38 Then
+                        showformaterror(linenum)
                         RichTextBox5.Text += "WD format is incorrect"
                         RichTextBox5.Text += vbNewLine
                         RichTextBox5.Text += vbNewLine
@@ -449,6 +459,7 @@ finishcheck:
 
                 If counterp = 7 Then
                     If x <> 42 Then
+                        showformaterror(linenum)
                         RichTextBox5.Text += "PA format is incorrect"
                         RichTextBox5.Text += vbNewLine
                         RichTextBox5.Text += vbNewLine
@@ -458,6 +469,7 @@ finishcheck:
                 End If
                 If counterp = 8 Then
                     If x <> 49 Then
+                        showformaterror(linenum)
                         RichTextBox5.Text += "SP format is incorrect"
                         RichTextBox5.Text += vbNewLine
                         RichTextBox5.Text += vbNewLine

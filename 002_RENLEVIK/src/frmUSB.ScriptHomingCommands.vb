@@ -32,6 +32,7 @@ Partial Public Class frmUSB
                 Wi2 += 1
                 If Wi2 = 1 Then
                     If counting <> 3 Then
+                        showformaterror(linenum)
                         RichTextBox5.Text += "G5 format is incorrect" & Chr(13) & Chr(10) & Chr(13) & Chr(10)
                         checkscript = 1
                         Exit For
@@ -39,6 +40,7 @@ Partial Public Class frmUSB
                 End If
                 If Wi2 = 2 Then
                     If counting <> 13 Then
+                        showformaterror(linenum)
                         RichTextBox5.Text += "GM format is incorrect, check the wire size format is 7 digits 00.0000" & Chr(13) & Chr(10) & Chr(13) & Chr(10)
                         checkscript = 1
                         Exit For
@@ -46,6 +48,7 @@ Partial Public Class frmUSB
                 End If
                 If Wi2 = 3 Then
                     If counting <> 17 Then
+                        showformaterror(linenum)
                         RichTextBox5.Text += "GD format is incorrect" & Chr(13) & Chr(10) & Chr(13) & Chr(10)
                         checkscript = 1
                         Exit For
@@ -53,6 +56,7 @@ Partial Public Class frmUSB
                 End If
                 If Wi2 = 4 Then
                     If counting <> 21 Then
+                        showformaterror(linenum)
                         RichTextBox5.Text += "PA format is incorrect " & Chr(13) & Chr(10) & Chr(13) & Chr(10)
                         checkscript = 1
                         Exit For
@@ -60,6 +64,7 @@ Partial Public Class frmUSB
                 End If
                 If Wi2 = 5 Then
                     If counting <> 34 Then
+                        showformaterror(linenum)
                         RichTextBox5.Text += "SP format is incorrect" & Chr(13) & Chr(10) & Chr(13) & Chr(10)
                         checkscript = 1
                         Exit For
@@ -160,6 +165,7 @@ Partial Public Class frmUSB
                 Wi2 += 1
                 If Wi2 = 1 Then
                     If counting <> 3 Then
+                        showformaterror(linenum)
                         RichTextBox5.Text += "M8 format is incorrect" & Chr(13) & Chr(10) & Chr(13) & Chr(10)
                         checkscript = 1
                         Exit For
@@ -167,6 +173,7 @@ Partial Public Class frmUSB
                 End If
                 If Wi2 = 2 Then
                     If counting <> 17 Then
+                        showformaterror(linenum)
                         RichTextBox5.Text += "HF format is incorrect, check the wire size format is 11 digits 000.0000000" & Chr(13) & Chr(10) & Chr(13) & Chr(10)
                         checkscript = 1
                         Exit For
@@ -174,6 +181,7 @@ Partial Public Class frmUSB
                 End If
                 If Wi2 = 3 Then
                     If counting <> 21 Then
+                        showformaterror(linenum)
                         RichTextBox5.Text += "PA format is incorrect" & Chr(13) & Chr(10) & Chr(13) & Chr(10)
                         checkscript = 1
                         Exit For
@@ -209,6 +217,7 @@ Partial Public Class frmUSB
                 Wi2 += 1
                 If Wi2 = 1 Then
                     If counting <> 3 Then
+                        showformaterror(linenum)
                         RichTextBox5.Text += "M9 format is incorrect" & Chr(13) & Chr(10) & Chr(13) & Chr(10)
                         checkscript = 1
                         Exit For
@@ -216,6 +225,7 @@ Partial Public Class frmUSB
                 End If
                 If Wi2 = 2 Then
                     If counting <> 13 Then
+                        showformaterror(linenum)
                         RichTextBox5.Text += "HF format is incorrect, check the wire size format is 7 digits 00.0000" & Chr(13) & Chr(10) & Chr(13) & Chr(10)
                         checkscript = 1
                         Exit For
@@ -223,6 +233,7 @@ Partial Public Class frmUSB
                 End If
                 If Wi2 = 3 Then
                     If counting <> 17 Then
+                        showformaterror(linenum)
                         RichTextBox5.Text += "PA format is incorrect" & Chr(13) & Chr(10) & Chr(13) & Chr(10)
                         checkscript = 1
                         Exit For
