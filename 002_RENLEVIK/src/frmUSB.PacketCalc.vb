@@ -149,10 +149,10 @@ skipit1:
 
             If PulseTemp = "" Then
             Else
-                ' The Y threshold is 5, not 4, so "12.5" stays 12 here but would become 13 on the
-                ' X axis.
-                If Val(PulseTemp) > 5 Then
-                    resultis = resultis + 1
+                ' The fraction digits are read as a decimal fraction. Y rounds up only above one
+                ' half, so "12.5" stays 12 here but would become 13 on the X axis.
+                If Val("." & PulseTemp) > 0.5 Then
+                    resultis = Val(resultis) + 1
                 End If
             End If
 
