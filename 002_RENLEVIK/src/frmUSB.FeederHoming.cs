@@ -255,6 +255,7 @@ namespace RENLEVIK
 						MessageBox.Show("Sorry you need to uprade your firmware to use this software. You should be running Ver  " + Conversions.ToString(firmwarecheck), "CyvaLor Coil Winder Arm Controller Software");
 						return;
 					}
+					stopit = 0;
 					checkhood();
 					Application.DoEvents();
 					// Again, a hood value of "1" aborts silently. In this method the firmware
@@ -386,6 +387,7 @@ namespace RENLEVIK
 						MessageBox.Show("Sorry you need to uprade your firmware to use this software. You should be running Ver  " + Conversions.ToString(firmwarecheck), "CyvaLor Coil Winder Arm Controller Software");
 						return;
 					}
+					stopit = 0;
 					checkhood();
 					Application.DoEvents();
 					if (Operators.ConditionalCompareObjectEqual(hoodon, "1", false)) {

@@ -300,6 +300,7 @@ jumpout:
         End If
 
 
+        stopit = 0
         checkhood()
         Application.DoEvents()
         If hoodon = "1" Then Exit Sub
@@ -511,6 +512,7 @@ jumptwo:
             GoTo jumpone
         End If
 
+        stopit = 0
         checkhood()
         Application.DoEvents()
         If hoodon = "1" Then GoTo jumpone

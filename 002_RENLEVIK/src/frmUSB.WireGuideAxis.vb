@@ -672,6 +672,7 @@ Partial Public Class frmUSB
     End Sub
 
     Private Sub ADHomeAxisthree_Click(sender As Object, e As EventArgs) Handles ADHomeAxisthree.Click
+        stopit = 0
         If guideready() Then
             ' An empty offset is set to 10 so that homeguide has a distance to read.
             If ADAxisThreeOFFSET.Text = "" Then

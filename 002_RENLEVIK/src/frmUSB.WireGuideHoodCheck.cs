@@ -444,6 +444,7 @@ namespace RENLEVIK
             }
             else
             {
+                stopit = 0;
                 checkhood();
                 global::System.Windows.Forms.Application.DoEvents();
                 if (Operators.ConditionalCompareObjectEqual(hoodon, "1", false) == false)
@@ -575,8 +576,11 @@ namespace RENLEVIK
             }
             homeoption = 0;
 
-            GPOS.Text = "00.0000";
-            ADGpos.Text = "00.0000";
+            if (Operators.ConditionalCompareObjectEqual(stopit, 1, false) == false)
+            {
+                GPOS.Text = "00.0000";
+                ADGpos.Text = "00.0000";
+            }
         }
 
         private void AxisThreeOFFSET_click(object sender, System.EventArgs e)

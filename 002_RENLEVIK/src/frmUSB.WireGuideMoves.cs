@@ -331,6 +331,7 @@ namespace RENLEVIK
 			}
 			else
 			{
+				stopit = 0;
 				checkhood();
 				Application.DoEvents();
                 if (!Operators.ConditionalCompareObjectEqual(hoodon, "1", false))
