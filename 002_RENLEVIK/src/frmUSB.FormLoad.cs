@@ -88,9 +88,8 @@ namespace RENLEVIK
 			countflasher = 0;
 			disableALLKEYS = 0;
 			Astarttrig = 0;
-			// Astoptrig starts true only when Apausetrig currently compares equal to 0 under VB
-			// object comparison. A Nothing value also compares equal to 0.
-			Astoptrig = Conversions.ToBoolean(Operators.CompareObjectEqual(Apausetrig, 0, false));
+			Astoptrig = 0;
+			Apausetrig = 0;
 			Ahometrig = 0;
 			processorid = 0;
 			Timer4.Start();

@@ -397,6 +397,7 @@ namespace RENLEVIK
             ADAxisThreeTRAVEL.Enabled = false;
             ADAxisThreeOFFSET.Enabled = false;
             ADHomeAxisthree.Enabled = false;
+            thirdaxisadd.Enabled = false;
             Jogs.Text = Conversions.ToString(Conversion.Val(RPMtoFREQ.Text) * Conversion.Val(FEEDERspeedmultiplier.Text));
             BobbinJogFreq.Text = Conversions.ToString(Conversion.Val(BobJogSpeed.Text) * Conversion.Val(speedmultiplier.Text));
             SeekFspeed.Text = Conversions.ToString(Conversion.Val(HomeAspeed.Text) * Conversion.Val(FEEDERspeedmultiplier.Text));

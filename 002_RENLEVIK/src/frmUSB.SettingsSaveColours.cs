@@ -599,7 +599,7 @@ namespace RENLEVIK
             MyDialog.AllowFullOpen = true;
             // Allows the user to get help. (The default is false.)
             MyDialog.ShowHelp = true;
-            MyDialog.Color = TabPage1.ForeColor;
+            MyDialog.Color = TabPage1.BackColor;
 
             // The colour is applied and saved only when the user presses OK.
             if (MyDialog.ShowDialog() == System.Windows.Forms.DialogResult.OK)

@@ -82,7 +82,9 @@ namespace RENLEVIK
             // The Reader registry key is only a hint that a PDF viewer is present. When the key is
             // missing, the user is asked instead. The help form is shown only on Yes, and the
             // default button is No.
-            if ((My.MyProject.Computer.Registry.CurrentUser.OpenSubKey("Software\\adobe\\Acrobat Reader") != null))
+            using (var readerKey = My.MyProject.Computer.Registry.CurrentUser.OpenSubKey("Software\\adobe\\Acrobat Reader"))
+                a = readerKey != null;
+            if (a)
             {
                 a = true;
                 My.MyProject.Forms.HelpPDF.Show();
