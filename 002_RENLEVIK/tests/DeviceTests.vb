@@ -388,6 +388,9 @@ Public Class DeviceTests
                 form.TextBox39.Text = "5"
                 Job(Sub() form.Button25.PerformClick())
                 form.increments.Text = "25"
+                form.CheckBox4.Checked = True
+                form.ADTextBox39.Text = "2"
+                form.ADFpos.Text = "005.0000000"
                 HIDDLLInterface.Unplug()
                 Assert.True(Pump(Function() form.TextBox40.Text = "Un-Plugged"))
                 Assert.Equal("Un-Plugged", form.TextBox11.Text)
@@ -401,7 +404,8 @@ Public Class DeviceTests
                     Tuple.Create(form.TabPage1, form.Button6),
                     Tuple.Create(form.TabPage1, form.DisengageMotors),
                     Tuple.Create(form.Settings, form.Button28),
-                    Tuple.Create(form.TabPage2, form.ADButton18)}
+                    Tuple.Create(form.TabPage2, form.ADButton18),
+                    Tuple.Create(form.TabPage2, form.ADButton24)}
                 For Each tabAndButton In jobs
                     form.TabControl2.SelectedTab = tabAndButton.Item1
                     Boxes.Clear()
@@ -412,6 +416,7 @@ Public Class DeviceTests
                     Assert.Equal(0, CInt(Field("itisrunning")))
                 Next
                 Assert.Equal("005.0000000", form.Fpos.Text)
+                Assert.Equal("005.0000000", form.ADFpos.Text)
                 Assert.Equal("25", form.increments.Text)
             End Sub)
     End Sub

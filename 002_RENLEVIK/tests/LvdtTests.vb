@@ -100,6 +100,14 @@ Public Class LvdtTests
                 Assert.Equal("Errors found in the table:" & Environment.NewLine & "Segment Size cannot be 0 in column 2.", Boxes.Single())
                 Assert.Equal(0, form.LV_LVDT_Tab_Control.SelectedIndex)
                 Assert.Equal("", form.LV_LVDT_RTB.Text)
+                ' Layer 1 now ends at S2, and a value stands past that end.
+                form.LV_LVDT_Table.Rows(0).Cells(1).Value = "2"
+                form.LV_LVDT_Table.Rows(2).Cells(1).Value = ""
+                form.LV_LVDT_Table.Rows(2).Cells(2).Value = "10"
+                Boxes.Clear()
+                form.LV_CreateCommands.PerformClick()
+                Assert.Equal("Errors found in the table:" & Environment.NewLine & "Value outside of winding parameters: Segment: S3 Layer: 2.", Boxes.Single())
+                Assert.Equal("", form.LV_LVDT_RTB.Text)
             End Sub)
     End Sub
 End Class

@@ -31,6 +31,10 @@ Public Class OtherTabsTests
                     Try
                         Assert.True(Pump(Function() File.Exists(port) AndAlso File.Exists(hostPort)))
                         form.TabControl2.SelectedTab = form.TabPage4
+                        ' A port that is not there is refused with a message.
+                        form.CmbPort.Text = Path.Combine(folder, "missing")
+                        form.BtnConnect.PerformClick()
+                        Assert.Equal("Could not open the selected Comm Port.", Boxes.Single())
                         form.CmbPort.Text = port
                         form.BtnConnect.PerformClick()
                         Using host As New SerialPort(hostPort, 115200)

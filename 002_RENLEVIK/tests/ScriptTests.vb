@@ -69,6 +69,14 @@ Public Class ScriptTests
                 form.limitinstalled.Checked = False
                 form.Button79.PerformClick()
                 Assert.False(form.Addhomefeedercom.Enabled)
+                ' A winding command wider than the Mini's 40 mm is refused.
+                form.MotorConfig.Text = "Mini Coil Winder"
+                form.morecommands.PerformClick()
+                Dim before = form.ScriptWindow.Text
+                form.ADwiresize2.Text = "0.5" : form.ADWinds2.Text = "100"
+                form.ADButton7.PerformClick()
+                Assert.Equal("Sorry max Bobbin Width is 40mm", Boxes.Last())
+                Assert.Equal(before, form.ScriptWindow.Text)
             End Sub)
     End Sub
 
@@ -94,6 +102,11 @@ Public Class ScriptTests
                 form.analyse.PerformClick()
                 Assert.Equal(" Your Script contains Bobbins, which at the moment cannot be converted", Boxes.Last())
                 Assert.Equal("", form.Sinmrichtextbox4.Text)
+                ' A line of the right length with a misplaced dash is reported with its line number.
+                form.ScriptWindow.Text = "M4" & vbLf & "G1-SR0-WS000.1000000-WI000020.000-BD1-WD1-PA0-SP030-0FR0"
+                form.analyse.PerformClick()
+                Assert.True(form.RichTextBox5.Visible)
+                Assert.Contains("Line number:2  SP format is incorrect", form.RichTextBox5.Text)
             End Sub)
     End Sub
 

@@ -96,7 +96,10 @@ Public Class WindingTests
                 form.WireMotorPPmm.Text = "200"
                 form.ADAxisThreeTRAVEL.Text = "1.5"
                 form.CheckBox4.Checked = True
+                ' A blank feeder RPM setting gets its default at the hood check.
+                form.RPMtoFREQ.Text = ""
                 form.Button73.PerformClick()
+                Assert.Equal("300", form.RPMtoFREQ.Text)
                 Dim packet = LastSent()
                 Assert.Equal(300L, U32(packet, 2))
                 Assert.Equal(1, CInt(packet(6)))
