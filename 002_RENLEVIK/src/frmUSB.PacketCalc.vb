@@ -103,14 +103,14 @@ skipit:
 
             If PulseTemp = "" Then
             Else
-                ' The fraction digits are compared as a whole number, so "12.7" rounds to 13 while
+                ' The fraction digits are read as a decimal fraction, so "12.7" rounds to 13 while
                 ' "12.4" stays 12.
-                If Val(PulseTemp) > 4 Then
-                    resultis = resultis + 1
+                If Val("." & PulseTemp) >= 0.5 Then
+                    resultis = Val(resultis) + 1
                 End If
             End If
 
-            ' String plus 1 yields a number under late binding, and Val keeps only the
+            ' Val of the whole digits plus 1 yields a number, and Val keeps only the
             ' whole-number count.
             xpulses.Text = Val(resultis)
 
@@ -149,10 +149,10 @@ skipit1:
 
             If PulseTemp = "" Then
             Else
-                ' The Y threshold is 5, not 4, so "12.5" stays 12 here but would become 13 on the
-                ' X axis.
-                If Val(PulseTemp) > 5 Then
-                    resultis = resultis + 1
+                ' The fraction digits are read as a decimal fraction. Y rounds up only above one
+                ' half, so "12.5" stays 12 here but would become 13 on the X axis.
+                If Val("." & PulseTemp) > 0.5 Then
+                    resultis = Val(resultis) + 1
                 End If
             End If
 
