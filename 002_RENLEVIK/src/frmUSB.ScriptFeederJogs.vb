@@ -221,8 +221,7 @@ Partial Public Class frmUSB
         okayish = 0
         savx = bit0value
         whattab = 2
-        Dim moved
-        moved = 0
+        Dim jogsent As Boolean
 
         ' Saved before the connection check, so the restore at the end writes back the operator's
         ' value even when no move is sent.
@@ -341,7 +340,7 @@ Partial Public Class frmUSB
 
 
                 sendit()
-                moved = 1
+                jogsent = True
 
 
                 ' basespeed is changed only after sendit(), so the move goes out at the Jogs
@@ -371,7 +370,7 @@ Partial Public Class frmUSB
             If ScriptPaused = 0 Then
                 ' Outside a pause, with CheckBox4 ticked and a move sent, the count drops by the jog
                 ' distance. For example, 12.5 less 2.25 shows as "010.2500000".
-                If CheckBox4.Checked = True And moved = 1 Then ADFpos.Text = Format(Val(ADFpos.Text) - Val(ADTextBox39.Text), "000.0000000")
+                If CheckBox4.Checked = True And jogsent Then ADFpos.Text = Format(Val(ADFpos.Text) - Val(ADTextBox39.Text), "000.0000000")
             End If
             itisrunning = 0
             If ScriptPaused = 0 Then
