@@ -182,13 +182,8 @@ Partial Public Class frmUSB
         ' A wrong length is reported but checking continues, so dash and resolution messages can
         ' follow it for the same line.
         If Len(datagetformat) <> 56 Then
-            RichTextBox5.Visible = True
-            RichTextBox5.BringToFront()
-            Label307.Visible = True
-            Button77.Visible = True
-            Label315.Visible = False
-            RichTextBox5.Text += "Line number:" & Val(linenum)
-            RichTextBox5.Text += "  Command incorrect length"
+            showformaterror(linenum)
+            RichTextBox5.Text += "Command incorrect length"
             RichTextBox5.Text += vbNewLine
             RichTextBox5.Text += "Checking Command formatting"
             RichTextBox5.Text += vbNewLine
@@ -350,8 +345,8 @@ finishcheck:
     End Sub
 
     ''' <summary>
-    ''' Shows the report box, as a wrong length does, and starts the message with the line number
-    ''' for a misplaced dash found by the Checkformat routines.
+    ''' Shows the report box and starts the message with the line number, for a wrong length or a
+    ''' misplaced dash found by the Checkformat routines.
     ''' </summary>
     Private Sub showformaterror(linenum As Double)
         RichTextBox5.Visible = True
@@ -374,13 +369,8 @@ finishcheck:
         linenum += 1
         Dim counterp = 0
         If Len(datagetformat) <> 52 Then
-            RichTextBox5.Visible = True
-            RichTextBox5.BringToFront()
-            Label307.Visible = True
-            Button77.Visible = True
-            Label315.Visible = False
-            RichTextBox5.Text += "Line number:" & Val(linenum)
-            RichTextBox5.Text += "  Command incorrect length"
+            showformaterror(linenum)
+            RichTextBox5.Text += "Command incorrect length"
             RichTextBox5.Text += vbNewLine
             RichTextBox5.Text += "Checking Command formatting"
             RichTextBox5.Text += vbNewLine

@@ -14,13 +14,8 @@ Partial Public Class frmUSB
         ' A wrong length does not stop the dash checks below, so one line can get both messages.
         ' checkscript = 1 marks the script as failed.
         If Len(datagetformat) <> 27 Then
-            RichTextBox5.Visible = True
-            RichTextBox5.BringToFront()
-            Label307.Visible = True
-            Button77.Visible = True
-            Label315.Visible = False
-            RichTextBox5.Text += "Line number:" & Val(linenum)
-            RichTextBox5.Text += "  Command incorrect length"
+            showformaterror(linenum)
+            RichTextBox5.Text += "Command incorrect length"
             RichTextBox5.Text += Chr(13) & Chr(10)
             RichTextBox5.Text += "Checking Command formatting" & Chr(13) & Chr(10) & Chr(13) & Chr(10)
             checkscript = 1
@@ -149,13 +144,8 @@ Partial Public Class frmUSB
         ' "Home Feeder".
         If Len(datagetformat) <> 32 Then
             MsgBox("length format is incorrect")
-            RichTextBox5.Visible = True
-            RichTextBox5.BringToFront()
-            Label307.Visible = True
-            Button77.Visible = True
-            Label315.Visible = False
-            RichTextBox5.Text += "Line number:" & Val(linenum)
-            RichTextBox5.Text += "  Command incorrect length"
+            showformaterror(linenum)
+            RichTextBox5.Text += "Command incorrect length"
             RichTextBox5.Text += Chr(13) & Chr(10)
             RichTextBox5.Text += "Checking Command formatting" & Chr(13) & Chr(10) & Chr(13) & Chr(10)
             checkscript = 1
@@ -201,13 +191,8 @@ Partial Public Class frmUSB
         ' 7-character offset, then the PA field, then the 15 characters of "Home Wire Guide".
         If Len(datagetformat) <> 32 Then
             MsgBox("length format is incorrect")
-            RichTextBox5.Visible = True
-            RichTextBox5.BringToFront()
-            Label307.Visible = True
-            Button77.Visible = True
-            Label315.Visible = False
-            RichTextBox5.Text += "Line number:" & Val(linenum)
-            RichTextBox5.Text += "  Command incorrect length"
+            showformaterror(linenum)
+            RichTextBox5.Text += "Command incorrect length"
             RichTextBox5.Text += Chr(13) & Chr(10)
             RichTextBox5.Text += "Checking Command formatting" & Chr(13) & Chr(10) & Chr(13) & Chr(10)
             checkscript = 1
