@@ -384,10 +384,7 @@ Partial Public Class frmUSB
             SerialPort1.ReadTimeout = 100
             Try
                 SerialPort1.Open()
-            Catch ex As UnauthorizedAccessException
-                MessageBox.Show("Could not open the selected Comm Port.", "ARM Controller MKII Software")
-                Exit Sub
-            Catch ex As IOException
+            Catch ex As Exception When TypeOf ex Is UnauthorizedAccessException OrElse TypeOf ex Is IOException
                 MessageBox.Show("Could not open the selected Comm Port.", "ARM Controller MKII Software")
                 Exit Sub
             End Try
