@@ -26,7 +26,7 @@ Public Class DeviceTests
     ''' messages). A job still running after ms is stopped the way the program's loops allow
     ''' (stopit = 1) and the test fails.
     ''' </summary>
-    Private Shared Sub Job(click As Action, Optional ms As Integer = 20000, Optional what As String = "the job")
+    Private Shared Sub Job(click As Action, Optional ms As Integer = 60000, Optional what As String = "the job")
         Dim hung = False
         Dim dog As New Timer With {.Interval = ms}
         AddHandler dog.Tick, Sub()

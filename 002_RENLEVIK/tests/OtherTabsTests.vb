@@ -43,7 +43,10 @@ Public Class OtherTabsTests
                             Dim send = Sub(command As String)
                                            host.Write(command)
                                            Assert.True(Pump(Function() host.BytesToRead >= 2))
-                                           Assert.Equal("OK", host.ReadExisting())
+                                           ' two bytes: a stop sent while the script runs may be answered before this reads
+                                           Dim reply(1) As Byte
+                                           host.Read(reply, 0, 2)
+                                           Assert.Equal("OK", Text.Encoding.ASCII.GetString(reply))
                                        End Sub
                             send("M4-")
                             send("BM5-")
