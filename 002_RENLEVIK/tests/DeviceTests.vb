@@ -150,7 +150,10 @@ Public Class DeviceTests
                 ' bobbin; here in the second layer, on the way back.
                 AsSoonAs(Function() form.Button19.Enabled AndAlso Val(form.GBwindscomplete.Text) >= 50,
                          Sub() form.Button19.PerformClick())
-                AsSoonAs(Function() form.Button19.Text = "Resume" AndAlso form.Button19.Enabled,
+                ' Read once no turn report is being handled: a pause pressed while OnRead pumps
+                ' messages shows Resume before that report's count is written.
+                AsSoonAs(Function() form.Button19.Text = "Resume" AndAlso form.Button19.Enabled AndAlso
+                                    Not New StackTrace().GetFrames().Any(Function(f) f.GetMethod().Name = "OnRead"),
                          Sub()
                              pausedAt = form.GBwindscomplete.Text
                              Later(400, Sub()
