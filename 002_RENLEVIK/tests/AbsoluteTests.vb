@@ -13,11 +13,6 @@ Public Class AbsoluteTests
         Return form
     End Function
 
-    ''' <summary>Runs stepToRun once cond holds, while the program spins in a loop of its own.</summary>
-    Private Sub Once(cond As Func(Of Boolean), stepToRun As Action)
-        Later(20, Sub() If cond() Then stepToRun() Else Once(cond, stepToRun))
-    End Sub
-
     ''' <summary>Packets the controller got since count n.</summary>
     Private Function Since(n As Integer) As List(Of Byte())
         Return HIDDLLInterface.Written.Skip(n).ToList()

@@ -37,11 +37,12 @@ Public Class KeyTests
                 form.TabControl2.SelectedTab = form.TabPage1
                 form.GBTotalWinds.Text = "40"
                 Dim from = HIDDLLInterface.Written.Count
-                Later(300, Sub() Press(Keys.F6))
+                Dim wind = Function(p As Byte()) BitConverter.ToInt32(p, 6) = 40 * Val(form.stepsrev.Text) And (p(1) And 128) = 0
+                Once(Function() HIDDLLInterface.Written.Skip(from).Any(wind), Sub() Press(Keys.F6))
                 Press(Keys.F5)
                 ' The wind's move (all 40 turns), then the stop.
                 Dim got = HIDDLLInterface.Written.Skip(from).ToList()
-                Assert.Contains(got, Function(p) BitConverter.ToInt32(p, 6) = 40 * Val(form.stepsrev.Text) And (p(1) And 128) = 0)
+                Assert.Contains(got, wind)
                 Assert.Equal(128, got.Last()(1) And 128)
                 Assert.True(form.Button21.Enabled)
             End Sub)

@@ -84,6 +84,11 @@ Friend Module Program
         timer.Start()
     End Sub
 
+    ''' <summary>Runs stepToRun once cond holds, while the program spins in a loop of its own.</summary>
+    Sub Once(cond As Func(Of Boolean), stepToRun As Action)
+        Later(20, Sub() If cond() Then stepToRun() Else Once(cond, stepToRun))
+    End Sub
+
     ''' <summary>Answers the next file dialog with path; call before the click that opens it.</summary>
     Sub AnswerFile(path As String)
         Later(50, Sub()
