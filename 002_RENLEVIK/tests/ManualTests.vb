@@ -73,12 +73,13 @@ Public Class ManualTests
                 form.GBTotalWinds.Text = "10"
                 Dim before = HIDDLLInterface.Written.Count
                 Dim sentBefore = -1
-                Later(300, Sub()
-                               Dim notice = Global.My.MyProject.Forms.Manualwinding
-                               If notice.Visible Then sentBefore = HIDDLLInterface.Written.Count
-                               notice.CheckBox1.Checked = True
-                               notice.Button1.PerformClick()
-                           End Sub)
+                Dim notice = Global.My.MyProject.Forms.Manualwinding
+                Once(Function() notice.Visible,
+                     Sub()
+                         sentBefore = HIDDLLInterface.Written.Count
+                         notice.CheckBox1.Checked = True
+                         notice.Button1.PerformClick()
+                     End Sub)
                 form.Button21.PerformClick()
                 Assert.True(sentBefore > 0, "the wind did not wait for the notice")
                 Assert.DoesNotContain(HIDDLLInterface.Written.Skip(before).Take(sentBefore - before), Function(p) p(44) = 1)
