@@ -183,7 +183,7 @@ Partial Public Class frmUSB
         ' follow it for the same line.
         If Len(datagetformat) <> 56 Then
             showformaterror(linenum)
-            RichTextBox5.Text += "Command incorrect length"
+            RichTextBox5.Text += "  Command incorrect length"
             RichTextBox5.Text += vbNewLine
             RichTextBox5.Text += "Checking Command formatting"
             RichTextBox5.Text += vbNewLine
@@ -202,7 +202,7 @@ Partial Public Class frmUSB
                     If x <> 3 Then
                         ' format error
                         showformaterror(linenum)
-                        RichTextBox5.Text += "G1 format is incorrect"
+                        RichTextBox5.Text += "  G1 format is incorrect"
                         RichTextBox5.Text += vbNewLine
                         RichTextBox5.Text += vbNewLine
                         checkscript = 1
@@ -215,7 +215,7 @@ Partial Public Class frmUSB
                 If counterp = 2 Then
                     If x <> 7 Then
                         showformaterror(linenum)
-                        RichTextBox5.Text += "SR format is incorrect"
+                        RichTextBox5.Text += "  SR format is incorrect"
                         RichTextBox5.Text += vbNewLine
                         RichTextBox5.Text += vbNewLine
                         checkscript = 1
@@ -225,7 +225,7 @@ Partial Public Class frmUSB
                 If counterp = 3 Then
                     If x <> 21 Then
                         showformaterror(linenum)
-                        RichTextBox5.Text += "WS format is incorrect, check the wire size format is 11 digits 000.0000000"
+                        RichTextBox5.Text += "  WS format is incorrect, check the wire size format is 11 digits 000.0000000"
                         RichTextBox5.Text += vbNewLine
                         RichTextBox5.Text += vbNewLine
                         checkscript = 1
@@ -235,7 +235,7 @@ Partial Public Class frmUSB
                 If counterp = 4 Then
                     If x <> 34 Then
                         showformaterror(linenum)
-                        RichTextBox5.Text += "WI format is format is incorrect, check the windings format is 6 digits 000000"
+                        RichTextBox5.Text += "  WI format is format is incorrect, check the windings format is 6 digits 000000"
                         RichTextBox5.Text += vbNewLine
                         RichTextBox5.Text += vbNewLine
                         checkscript = 1
@@ -245,7 +245,7 @@ Partial Public Class frmUSB
                 If counterp = 5 Then
                     If x <> 38 Then
                         showformaterror(linenum)
-                        RichTextBox5.Text += "BD format is incorrect"
+                        RichTextBox5.Text += "  BD format is incorrect"
                         RichTextBox5.Text += vbNewLine
                         RichTextBox5.Text += vbNewLine
                         checkscript = 1
@@ -255,7 +255,7 @@ Partial Public Class frmUSB
                 If counterp = 6 Then
                     If x <> 42 Then
                         showformaterror(linenum)
-                        RichTextBox5.Text += "WD format is incorrect"
+                        RichTextBox5.Text += "  WD format is incorrect"
                         RichTextBox5.Text += vbNewLine
                         RichTextBox5.Text += vbNewLine
                         checkscript = 1
@@ -267,7 +267,7 @@ Partial Public Class frmUSB
                 If counterp = 7 Then
                     If x <> 46 Then
                         showformaterror(linenum)
-                        RichTextBox5.Text += "PA format is incorrect"
+                        RichTextBox5.Text += "  PA format is incorrect"
                         RichTextBox5.Text += vbNewLine
                         RichTextBox5.Text += vbNewLine
                         checkscript = 1
@@ -277,7 +277,7 @@ Partial Public Class frmUSB
                 If counterp = 8 Then
                     If x <> 53 Then
                         showformaterror(linenum)
-                        RichTextBox5.Text += "SP format is incorrect"
+                        RichTextBox5.Text += "  SP format is incorrect"
                         RichTextBox5.Text += vbNewLine
                         RichTextBox5.Text += vbNewLine
                         checkscript = 1
@@ -298,12 +298,7 @@ Partial Public Class frmUSB
         ' ".", so nothing is reported.
         Dim str As String = windings
         If str.Contains(".") Then
-            RichTextBox5.Visible = True
-            RichTextBox5.BringToFront()
-            Label307.Visible = True
-            Button77.Visible = True
-            Label315.Visible = False
-            RichTextBox5.Text += "Line number:" & Val(linenum)
+            showformaterror(linenum)
             RichTextBox5.Text += vbNewLine
             RichTextBox5.Text += vbNewLine
             RichTextBox5.Text += "Wire Size/Pitch is not divisable by resolution of the machine."
@@ -322,12 +317,7 @@ Partial Public Class frmUSB
         str = windings
         If str.Contains(".") Then
 
-            RichTextBox5.Visible = True
-            RichTextBox5.BringToFront()
-            Label307.Visible = True
-            Button77.Visible = True
-            Label315.Visible = False
-            RichTextBox5.Text += "Line number:" & Val(linenum)
+            showformaterror(linenum)
             RichTextBox5.Text += vbNewLine
             RichTextBox5.Text += vbNewLine
             RichTextBox5.Text += "Windings is not divisable by resolution of the machine."
@@ -345,8 +335,8 @@ finishcheck:
     End Sub
 
     ''' <summary>
-    ''' Shows the report box and starts the message with the line number, for a wrong length or a
-    ''' misplaced dash found by the Checkformat routines.
+    ''' Shows the report box and starts the message with the line number, for a wrong length, a
+    ''' misplaced dash or a size the machine cannot step, found by the Checkformat routines.
     ''' </summary>
     Private Sub showformaterror(linenum As Double)
         RichTextBox5.Visible = True
@@ -355,7 +345,6 @@ finishcheck:
         Button77.Visible = True
         Label315.Visible = False
         RichTextBox5.Text += "Line number:" & Val(linenum)
-        RichTextBox5.Text += "  "
     End Sub
 
 
@@ -370,7 +359,7 @@ finishcheck:
         Dim counterp = 0
         If Len(datagetformat) <> 52 Then
             showformaterror(linenum)
-            RichTextBox5.Text += "Command incorrect length"
+            RichTextBox5.Text += "  Command incorrect length"
             RichTextBox5.Text += vbNewLine
             RichTextBox5.Text += "Checking Command formatting"
             RichTextBox5.Text += vbNewLine
@@ -387,7 +376,7 @@ finishcheck:
                     If x <> 3 Then
                         ' format error
                         showformaterror(linenum)
-                        RichTextBox5.Text += "G2 format is incorrect"
+                        RichTextBox5.Text += "  G2 format is incorrect"
                         RichTextBox5.Text += vbNewLine
                         RichTextBox5.Text += vbNewLine
                         checkscript = 1
@@ -398,7 +387,7 @@ finishcheck:
                 If counterp = 2 Then
                     If x <> 7 Then
                         showformaterror(linenum)
-                        RichTextBox5.Text += "SR format is incorrect"
+                        RichTextBox5.Text += "  SR format is incorrect"
                         RichTextBox5.Text += vbNewLine
                         RichTextBox5.Text += vbNewLine
                         checkscript = 1
@@ -408,7 +397,7 @@ finishcheck:
                 If counterp = 3 Then
                     If x <> 21 Then
                         showformaterror(linenum)
-                        RichTextBox5.Text += "WS format is incorrect, check the wire size format is 11 digits 000.0000000"
+                        RichTextBox5.Text += "  WS format is incorrect, check the wire size format is 11 digits 000.0000000"
                         RichTextBox5.Text += vbNewLine
                         RichTextBox5.Text += vbNewLine
                         checkscript = 1
@@ -418,7 +407,7 @@ finishcheck:
                 If counterp = 4 Then
                     If x <> 30 Then
                         showformaterror(linenum)
-                        RichTextBox5.Text += "WI format is incorrect, check the windings format is 6 digits 000000"
+                        RichTextBox5.Text += "  WI format is incorrect, check the windings format is 6 digits 000000"
                         RichTextBox5.Text += vbNewLine
                         RichTextBox5.Text += vbNewLine
                         checkscript = 1
@@ -428,7 +417,7 @@ finishcheck:
                 If counterp = 5 Then
                     If x <> 34 Then
                         showformaterror(linenum)
-                        RichTextBox5.Text += "BD format is incorrect"
+                        RichTextBox5.Text += "  BD format is incorrect"
                         RichTextBox5.Text += vbNewLine
                         RichTextBox5.Text += vbNewLine
                         checkscript = 1
@@ -438,7 +427,7 @@ finishcheck:
                 If counterp = 6 Then
                     If x <> 38 Then
                         showformaterror(linenum)
-                        RichTextBox5.Text += "WD format is incorrect"
+                        RichTextBox5.Text += "  WD format is incorrect"
                         RichTextBox5.Text += vbNewLine
                         RichTextBox5.Text += vbNewLine
                         checkscript = 1
@@ -450,7 +439,7 @@ finishcheck:
                 If counterp = 7 Then
                     If x <> 42 Then
                         showformaterror(linenum)
-                        RichTextBox5.Text += "PA format is incorrect"
+                        RichTextBox5.Text += "  PA format is incorrect"
                         RichTextBox5.Text += vbNewLine
                         RichTextBox5.Text += vbNewLine
                         checkscript = 1
@@ -460,7 +449,7 @@ finishcheck:
                 If counterp = 8 Then
                     If x <> 49 Then
                         showformaterror(linenum)
-                        RichTextBox5.Text += "SP format is incorrect"
+                        RichTextBox5.Text += "  SP format is incorrect"
                         RichTextBox5.Text += vbNewLine
                         RichTextBox5.Text += vbNewLine
                         checkscript = 1
@@ -475,12 +464,7 @@ finishcheck:
         windings = (Val(Mid(datagetformat, 10, 11))) / Val(stepmm.Text)
         Dim str As String = windings
         If str.Contains(".") Then
-            RichTextBox5.Visible = True
-            RichTextBox5.BringToFront()
-            Label307.Visible = True
-            Button77.Visible = True
-            Label315.Visible = False
-            RichTextBox5.Text += "Line number:" & Val(linenum)
+            showformaterror(linenum)
             RichTextBox5.Text += vbNewLine
             RichTextBox5.Text += vbNewLine
             RichTextBox5.Text += "Wire Size/Pitch is not divisable by resolution of the machine."
@@ -498,12 +482,7 @@ finishcheck:
         str = windings
         If str.Contains(".") Then
 
-            RichTextBox5.Visible = True
-            RichTextBox5.BringToFront()
-            Label307.Visible = True
-            Button77.Visible = True
-            Label315.Visible = False
-            RichTextBox5.Text += "Line number:" & Val(linenum)
+            showformaterror(linenum)
             RichTextBox5.Text += vbNewLine
             RichTextBox5.Text += vbNewLine
             RichTextBox5.Text += "Degree of turn is not divisable by resolution of the machine."

@@ -15,7 +15,7 @@ Partial Public Class frmUSB
         ' checkscript = 1 marks the script as failed.
         If Len(datagetformat) <> 27 Then
             showformaterror(linenum)
-            RichTextBox5.Text += "Command incorrect length"
+            RichTextBox5.Text += "  Command incorrect length"
             RichTextBox5.Text += Chr(13) & Chr(10)
             RichTextBox5.Text += "Checking Command formatting" & Chr(13) & Chr(10) & Chr(13) & Chr(10)
             checkscript = 1
@@ -28,7 +28,7 @@ Partial Public Class frmUSB
                 If Wi2 = 1 Then
                     If counting <> 3 Then
                         showformaterror(linenum)
-                        RichTextBox5.Text += "G5 format is incorrect" & Chr(13) & Chr(10) & Chr(13) & Chr(10)
+                        RichTextBox5.Text += "  G5 format is incorrect" & Chr(13) & Chr(10) & Chr(13) & Chr(10)
                         checkscript = 1
                         Exit For
                     End If
@@ -36,7 +36,7 @@ Partial Public Class frmUSB
                 If Wi2 = 2 Then
                     If counting <> 13 Then
                         showformaterror(linenum)
-                        RichTextBox5.Text += "GM format is incorrect, check the wire size format is 7 digits 00.0000" & Chr(13) & Chr(10) & Chr(13) & Chr(10)
+                        RichTextBox5.Text += "  GM format is incorrect, check the wire size format is 7 digits 00.0000" & Chr(13) & Chr(10) & Chr(13) & Chr(10)
                         checkscript = 1
                         Exit For
                     End If
@@ -44,7 +44,7 @@ Partial Public Class frmUSB
                 If Wi2 = 3 Then
                     If counting <> 17 Then
                         showformaterror(linenum)
-                        RichTextBox5.Text += "GD format is incorrect" & Chr(13) & Chr(10) & Chr(13) & Chr(10)
+                        RichTextBox5.Text += "  GD format is incorrect" & Chr(13) & Chr(10) & Chr(13) & Chr(10)
                         checkscript = 1
                         Exit For
                     End If
@@ -52,7 +52,7 @@ Partial Public Class frmUSB
                 If Wi2 = 4 Then
                     If counting <> 21 Then
                         showformaterror(linenum)
-                        RichTextBox5.Text += "PA format is incorrect " & Chr(13) & Chr(10) & Chr(13) & Chr(10)
+                        RichTextBox5.Text += "  PA format is incorrect " & Chr(13) & Chr(10) & Chr(13) & Chr(10)
                         checkscript = 1
                         Exit For
                     End If
@@ -60,7 +60,7 @@ Partial Public Class frmUSB
                 If Wi2 = 5 Then
                     If counting <> 34 Then
                         showformaterror(linenum)
-                        RichTextBox5.Text += "SP format is incorrect" & Chr(13) & Chr(10) & Chr(13) & Chr(10)
+                        RichTextBox5.Text += "  SP format is incorrect" & Chr(13) & Chr(10) & Chr(13) & Chr(10)
                         checkscript = 1
                         Exit For
                     End If
@@ -145,7 +145,7 @@ Partial Public Class frmUSB
         If Len(datagetformat) <> 32 Then
             MsgBox("length format is incorrect")
             showformaterror(linenum)
-            RichTextBox5.Text += "Command incorrect length"
+            RichTextBox5.Text += "  Command incorrect length"
             RichTextBox5.Text += Chr(13) & Chr(10)
             RichTextBox5.Text += "Checking Command formatting" & Chr(13) & Chr(10) & Chr(13) & Chr(10)
             checkscript = 1
@@ -156,7 +156,7 @@ Partial Public Class frmUSB
                 If Wi2 = 1 Then
                     If counting <> 3 Then
                         showformaterror(linenum)
-                        RichTextBox5.Text += "M8 format is incorrect" & Chr(13) & Chr(10) & Chr(13) & Chr(10)
+                        RichTextBox5.Text += "  M8 format is incorrect" & Chr(13) & Chr(10) & Chr(13) & Chr(10)
                         checkscript = 1
                         Exit For
                     End If
@@ -164,7 +164,7 @@ Partial Public Class frmUSB
                 If Wi2 = 2 Then
                     If counting <> 17 Then
                         showformaterror(linenum)
-                        RichTextBox5.Text += "HF format is incorrect, check the wire size format is 11 digits 000.0000000" & Chr(13) & Chr(10) & Chr(13) & Chr(10)
+                        RichTextBox5.Text += "  HF format is incorrect, check the wire size format is 11 digits 000.0000000" & Chr(13) & Chr(10) & Chr(13) & Chr(10)
                         checkscript = 1
                         Exit For
                     End If
@@ -172,7 +172,7 @@ Partial Public Class frmUSB
                 If Wi2 = 3 Then
                     If counting <> 21 Then
                         showformaterror(linenum)
-                        RichTextBox5.Text += "PA format is incorrect" & Chr(13) & Chr(10) & Chr(13) & Chr(10)
+                        RichTextBox5.Text += "  PA format is incorrect" & Chr(13) & Chr(10) & Chr(13) & Chr(10)
                         checkscript = 1
                         Exit For
                     End If
@@ -192,7 +192,7 @@ Partial Public Class frmUSB
         If Len(datagetformat) <> 32 Then
             MsgBox("length format is incorrect")
             showformaterror(linenum)
-            RichTextBox5.Text += "Command incorrect length"
+            RichTextBox5.Text += "  Command incorrect length"
             RichTextBox5.Text += Chr(13) & Chr(10)
             RichTextBox5.Text += "Checking Command formatting" & Chr(13) & Chr(10) & Chr(13) & Chr(10)
             checkscript = 1
@@ -203,7 +203,7 @@ Partial Public Class frmUSB
                 If Wi2 = 1 Then
                     If counting <> 3 Then
                         showformaterror(linenum)
-                        RichTextBox5.Text += "M9 format is incorrect" & Chr(13) & Chr(10) & Chr(13) & Chr(10)
+                        RichTextBox5.Text += "  M9 format is incorrect" & Chr(13) & Chr(10) & Chr(13) & Chr(10)
                         checkscript = 1
                         Exit For
                     End If
@@ -211,7 +211,7 @@ Partial Public Class frmUSB
                 If Wi2 = 2 Then
                     If counting <> 13 Then
                         showformaterror(linenum)
-                        RichTextBox5.Text += "HF format is incorrect, check the wire size format is 7 digits 00.0000" & Chr(13) & Chr(10) & Chr(13) & Chr(10)
+                        RichTextBox5.Text += "  HF format is incorrect, check the wire size format is 7 digits 00.0000" & Chr(13) & Chr(10) & Chr(13) & Chr(10)
                         checkscript = 1
                         Exit For
                     End If
@@ -219,7 +219,7 @@ Partial Public Class frmUSB
                 If Wi2 = 3 Then
                     If counting <> 17 Then
                         showformaterror(linenum)
-                        RichTextBox5.Text += "PA format is incorrect" & Chr(13) & Chr(10) & Chr(13) & Chr(10)
+                        RichTextBox5.Text += "  PA format is incorrect" & Chr(13) & Chr(10) & Chr(13) & Chr(10)
                         checkscript = 1
                         Exit For
                     End If
