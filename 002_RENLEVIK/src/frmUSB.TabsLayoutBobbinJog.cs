@@ -86,7 +86,6 @@ namespace RENLEVIK
                 a = readerKey != null;
             if (a)
             {
-                a = true;
                 My.MyProject.Forms.HelpPDF.Show();
                 My.MyProject.Forms.HelpPDF.WindowState = System.Windows.Forms.FormWindowState.Normal;
                 My.MyProject.Forms.HelpPDF.BringToFront();
