@@ -754,7 +754,7 @@ n1:
 
                                     ' For negative positions the difference comes out negative,
                                     ' and its leading minus is cut off as text.
-                                    tempwirecalc = Mid(tempwirecalc, 2, Len(tempwirecalc) - 1)
+                                    tempwirecalc = Mid(tempwirecalc, 2)
 
                                     ypulses.Text = tempwirecalc * steps2
 
@@ -811,7 +811,7 @@ n1:
 
                                     tempwirecalc = Math.Round(c1, 6)
 
-                                    tempwirecalc = Mid(tempwirecalc, 2, Len(tempwirecalc) - 1)
+                                    tempwirecalc = Mid(tempwirecalc, 2)
 
                                     ypulses.Text = tempwirecalc * steps2
 
@@ -940,7 +940,7 @@ n1:
                             ' negative.
                             If Mid$(c1, 1, 1) = "-" Then
 
-                                c1 = Mid$(c1, 2, Len(c1))
+                                c1 = Mid$(c1, 2)
 
                             End If
 

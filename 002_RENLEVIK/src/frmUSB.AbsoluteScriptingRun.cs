@@ -356,7 +356,7 @@ namespace RENLEVIK
                                             {
                                                 distance = previous - distance;
                                                 this.tempwirecalc = Math.Round(distance, 6);
-                                                this.tempwirecalc = Strings.Mid(Conversions.ToString(this.tempwirecalc), 2, checked(Strings.Len(RuntimeHelpers.GetObjectValue(this.tempwirecalc)) - 1));
+                                                this.tempwirecalc = Strings.Mid(Conversions.ToString(this.tempwirecalc), 2);
                                                 this.ypulses.Text = Conversions.ToString(Operators.MultiplyObject(this.tempwirecalc, scale));
                                                 bool reversed = this.Reversebobbin.Checked;
                                                 if (reversed)
@@ -393,7 +393,7 @@ namespace RENLEVIK
                                             {
                                                 distance = distance - previous;
                                                 this.tempwirecalc = Math.Round(distance, 6);
-                                                this.tempwirecalc = Strings.Mid(Conversions.ToString(this.tempwirecalc), 2, checked(Strings.Len(RuntimeHelpers.GetObjectValue(this.tempwirecalc)) - 1));
+                                                this.tempwirecalc = Strings.Mid(Conversions.ToString(this.tempwirecalc), 2);
                                                 this.ypulses.Text = Conversions.ToString(Operators.MultiplyObject(this.tempwirecalc, scale));
                                                 bool reversed = this.Reversebobbin.Checked;
                                                 if (reversed)
@@ -492,7 +492,7 @@ namespace RENLEVIK
                                         bool distanceNegative = Operators.CompareString(Strings.Mid(Conversions.ToString(distance), 1, 1), "-", false) == 0;
                                         if (distanceNegative)
                                         {
-                                            distance = Conversions.ToDouble(Strings.Mid(Conversions.ToString(distance), 2, Strings.Len(distance)));
+                                            distance = Conversions.ToDouble(Strings.Mid(Conversions.ToString(distance), 2));
                                         }
                                         bool hasDistance = distance > 0.0;
                                         if (hasDistance)

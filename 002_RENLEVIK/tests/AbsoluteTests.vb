@@ -138,6 +138,11 @@ Public Class AbsoluteTests
                 Assert.Equal({3L, 300L, 3L, 300L, 0L, 0L}, {U32(lines(0), 2), U32(lines(0), 6), U32(lines(1), 2), U32(lines(1), 6), U32(lines(2), 2), U32(lines(2), 6)})
                 Assert.Contains(sent, Function(p) p(62) = 1)
                 Assert.True(form.SinmADSTART.Enabled)
+
+                ' A move to a negative position keeps every digit: 1000.125 turns are 600075 steps.
+                form.Sinmrichtextbox4.Text = "-1000.125,0,300,a" & vbLf & "0,0,0, End"
+                lines = RunResuming(form, New List(Of String)).Where(Function(p) p(60) = 1).ToList()
+                Assert.Equal(600075L, U32(lines(0), 6))
             End Sub)
     End Sub
 
