@@ -390,7 +390,7 @@ Partial Public Class frmUSB
         Dim Cntr, TempTtl, TempStrnew
         Dim TempSValue
 
-        TempTtl = ""
+        TempTtl = 0
 
         TempStrnew = StrReverse(UCase(value))
 

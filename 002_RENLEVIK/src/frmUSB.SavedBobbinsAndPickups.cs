@@ -133,7 +133,7 @@ public partial class frmUSB : System.Windows.Forms.Form
 	public string baseN2dec(object value, object inBase)
 	{
 		string functionReturnValue = null;
-		object baseN2dec = "";
+		object baseN2dec = 0;
 		object bv_1 = null;
 		object tmp = null, x, tmp1;
 		// Conversion of value to string letters may be required.
