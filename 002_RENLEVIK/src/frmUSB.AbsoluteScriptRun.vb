@@ -680,9 +680,10 @@ n1:
                     ' Now we check if there is any movement and/or direction
                     ' check for Bobbin
 
-                    If part3 = 0 Then
+                    If Val(part3) = 0 Then
 
-                        ' A zero-speed line moves nothing. Its positions are replaced by the
+                        ' A zero-speed line, or one whose speed is missing, moves nothing, as its
+                        ' stored speed is 0. Its positions are replaced by the
                         ' previous line's, so the next line's movement is measured from where the
                         ' machine really is. The appended 0,0,0 end line takes this path.
                         xpulses.Text = "0"

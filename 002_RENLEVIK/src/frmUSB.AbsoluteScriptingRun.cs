@@ -304,7 +304,7 @@ namespace RENLEVIK
                                 {
                                     this.part3SpeedPosStore[next] = Strings.Format(Conversion.Val(speedField), "0000");
                                 }
-                                bool noSpeed = Operators.ConditionalCompareObjectEqual(speedField, 0, false);
+                                bool noSpeed = Conversion.Val(speedField) == 0;
                                 if (noSpeed)
                                 {
                                     this.xpulses.Text = "0";

@@ -100,6 +100,12 @@ Public Class AbsoluteTests
                 ' An edited script is buffered afresh by the next Start.
                 form.Sinmrichtextbox4.Text &= vbLf & "6,1,300,"
                 Assert.Equal(0, CInt(Field("bufferloaded")))
+                ' A line with no speed field is held as a zero-speed line, its feeder kept still.
+                held.Clear()
+                form.Sinmrichtextbox4.Text = "2,1"
+                lines = RunResuming(form, held).Where(Function(p) p(60) = 1).ToList()
+                Assert.Equal({0L, 0L}, {U32(lines(0), 2), U32(lines(0), 6)})
+                Assert.Equal(2, held.Count)
             End Sub)
     End Sub
 
