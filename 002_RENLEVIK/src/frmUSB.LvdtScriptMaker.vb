@@ -546,14 +546,15 @@ Partial Public Class frmUSB
                     Case Keys.V
                         ' Clipboard text is split into rows on line breaks and into cells on tabs,
                         ' the layout spreadsheets copy. Pasting starts at the current cell, values
-                        ' past the grid edge are dropped, and read-only cells are kept.
+                        ' past the grid edge are dropped, and read-only cells are kept. The empty
+                        ' piece after a closing line break is no row: the cell below keeps its value.
                         Dim rowText() As String = Clipboard.GetText.Split(New String() {Environment.NewLine}, StringSplitOptions.None)
                         Dim i As Integer, j As Integer
                         Dim colText() As String
                         Dim firstCell As Object = LV_LVDT_Table.CurrentCell
 
                         For i = 0 To rowText.Length - 1
-                            If rowText.Length > 0 Then
+                            If rowText.Length > 0 AndAlso (i < rowText.Length - 1 OrElse rowText(i) <> "") Then
 
                                 colText = rowText(i).Split(vbTab)
                                 If firstCell.RowIndex + i < LV_LVDT_Table.RowCount Then
@@ -637,15 +638,24 @@ Partial Public Class frmUSB
         If result = System.Windows.Forms.DialogResult.OK Then
             Dim filenameload As String = open.FileName
 
+            Dim shown As DataTable = LV_table
             LV_table = New DataTable
 
             ' The last row read is the parameter row, so it is applied before being removed. The
             ' layer count of Rows.Count - 3 leaves out the width row, the parameter row and one
             ' more row.
-            LV_table.ReadXml(filenameload)
+            Try
+                LV_table.ReadXml(filenameload)
 
-            'reload the Params
-            LV_SetParams(CStr(LV_table.Rows(LV_table.Rows.Count - 1)(0)))
+                'reload the Params
+                LV_SetParams(CStr(LV_table.Rows(LV_table.Rows.Count - 1)(0)))
+            Catch ex As Exception
+                ' A file that is not a saved table leaves the shown table in place.
+                LV_table = shown
+                MessageBox.Show("Invalid File Type, Please load the correct type of Table File for the Coil Winder", "CyvaLor Coil Winder Arm Controller Software")
+                LV_TableGen = False
+                Exit Sub
+            End Try
 
             'get the number of segments 
             LV_Segment_Gen.Text = (LV_table.Columns.Count).ToString()

@@ -62,6 +62,11 @@ Public Class LvdtTests
                 Assert.Contains("28,2.8000000,600,Segment: S2 Layer:2", lines)
                 Assert.Equal("32,2,50,", lines(lines.Length - 2))
                 Assert.Empty(Boxes)
+                ' A spreadsheet's copy ends with a line break; the cell below the paste is kept.
+                Clipboard.SetText("11" & Environment.NewLine)
+                SelectCells(form, {1, 1})
+                KeyOnTable(form, Keys.Control Or Keys.V)
+                Assert.Equal({"10,11,", ",10,"}, Layers(form))
             End Sub)
     End Sub
 
@@ -86,6 +91,14 @@ Public Class LvdtTests
                 ' The editor gets the script without its last line break (Mono keeps the CRs).
                 Assert.Equal(script.Replace(vbCr, "").TrimEnd(vbLf(0)), form.Sinmrichtextbox4.Text.Replace(vbCr, ""))
                 Assert.Equal(Format(form.Sinmrichtextbox4.Lines.Length, "0000000"), form.Sinlinesloaded.Text)
+                ' A file that is not a saved table is refused; the table and its handlers stay.
+                IO.File.WriteAllText(file, "10,1,300,")
+                form.TabControl2.SelectedIndex = 6
+                AnswerFile(file)
+                form.LV_Load_Table.PerformClick()
+                Assert.StartsWith("Invalid File Type", Boxes.Single())
+                form.LV_LVDT_Table.Rows(0).Cells(0).Value = "3"
+                Assert.Equal({"10,12,", ",10,", "7"}, Layers(form).Append(form.LV_Total_Coil_Width.Text))
                 IO.File.Delete(file)
             End Sub)
     End Sub
