@@ -122,9 +122,9 @@ namespace RENLEVIK
                     object snapped = Operators.DivideObject(distance, Conversion.Val(ANATraversemotorresolution.Text));
                     snapped = Operators.MultiplyObject(Conversion.Int(RuntimeHelpers.GetObjectValue(snapped)), Conversion.Val(ANATraversemotorresolution.Text));
                     distance = RuntimeHelpers.GetObjectValue(snapped);
-                    // The ratio is traverse travel per turn for this segment. It divides by the
-                    // step, so a row whose snapped turns match the previous total divides by zero.
-                    ratios[row] = Strings.Format(Operators.DivideObject(distance, turnSteps[row]), "0000.0000000");
+                    // The ratio is traverse travel per turn for this segment. A row whose snapped
+                    // turns match the previous total has no turns to spread it over: its ratio is 0.
+                    ratios[row] = Conversion.Val(turnSteps[row]) == 0 ? "0000.0000000" : Strings.Format(Operators.DivideObject(distance, turnSteps[row]), "0000.0000000");
                     // Conversions.ToInteger rounds the quotient to the nearest integer rather than
                     // truncating, so the per-turn ratio is rounded to the nearest traverse step.
                     // Example: with a resolution of 0.01, a ratio of 0.0266 becomes 3 steps,
@@ -144,7 +144,7 @@ namespace RENLEVIK
                     object snapped = Operators.DivideObject(distance, Conversion.Val(ANATraversemotorresolution.Text));
                     snapped = Operators.MultiplyObject(Conversion.Int(RuntimeHelpers.GetObjectValue(snapped)), Conversion.Val(ANATraversemotorresolution.Text));
                     distance = RuntimeHelpers.GetObjectValue(snapped);
-                    ratios[row] = Strings.Format(Operators.DivideObject(distance, turnSteps[row]), "0000.0000000");
+                    ratios[row] = Conversion.Val(turnSteps[row]) == 0 ? "0000.0000000" : Strings.Format(Operators.DivideObject(distance, turnSteps[row]), "0000.0000000");
                     int stepCount = Conversions.ToInteger(Operators.DivideObject(ratios[row], Conversion.Val(ANATraversemotorresolution.Text)));
                     stepRatios[row] = stepCount * Conversion.Val(ANATraversemotorresolution.Text);
                     object delta = Operators.MultiplyObject(turnSteps[row], stepRatios[row]);
