@@ -1397,8 +1397,7 @@ namespace CoilGenerator
                 Generate_Start();
                 return;
             }
-            MessageBox.Show("Error Collecting data", "Error", MessageBoxButton.OK);
-            this.Close();
+            // Cancelling keeps the settings and the model shown.
             return;
         }
         bool Active;
